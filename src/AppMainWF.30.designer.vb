@@ -1,0 +1,57 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents KMStatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents TGprojectnameentry As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents Panel1Toolbar As System.Windows.Forms.Panel
+    Friend WithEvents ToolsGeneral As System.Windows.Forms.ToolStrip
+    Friend WithEvents TGsave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TGunits As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents MetricToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents USAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TGliquids As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TGproject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TGvessel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TGimpellers As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TsSeparatorAftSpeed As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TGDrawing As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TGrefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel2MenuBar As System.Windows.Forms.Panel
+    Friend WithEvents PanelBottom As System.Windows.Forms.Panel
+    Friend WithEvents LVdesignlist As System.Windows.Forms.ListView
+    Friend WithEvents ColumnStatus As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnDesignID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyInputsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DuplicateDesignToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteDesignToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortDesignsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DesignToTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DesignUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DesignDownToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DesignToBottomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DesignToPositionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProcessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TB021density1 As System.Windows.Forms.TextBox
+    Friend WithEvents LB052viscliq1 As System.Windows.Forms.Label
+    Friend WithEvents TB022viscosity1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label50flowindex As System.Windows.Forms.Label
+    Friend WithEvents TB023flowindex1 As System.Windows.Forms.TextBox
+    Friend WithEvents LB053yieldstressliq1 As System.Windows.Forms.Label
+    Friend WithEvents TB024yieldstress1 As System.Windows.Forms.TextBox
+    Friend WithEvents CB012primaryliquid As System.Windows.Forms.ComboBox
+    Friend WithEvents CB015secondaryliquid As System.Windows.Forms.ComboBox
+    Friend WithEvents TlpSolidSuspension As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LB060particlediameter As System.Windows.Forms.Label
+    Friend WithEvents LB061particlefsv As System.Windows.Forms.Label
+    Friend WithEvents LB062hinderedsv As System.Windows.Forms.Label
+    Friend WithEvents Label30weightpercent As System.Windows.Forms.Label
+    Friend WithEvents Label31volumepercent As System.Windows.Forms.Label
+    Friend WithEvents TB052particlefsv As System.Windows.Forms.TextBox
+    Friend WithEvents Label32SolidMaterial As System.Windows.Forms.Label
+    Friend WithEvents LB260hinderedsv As System.Windows.Forms.Label
+    Friend WithEvents TB053weightpercent As System.Windows.Forms.TextBox
+    Friend WithEvents LB063mixturedensity As System.Windows.Forms.Label
+    Friend WithEvents LB261mixturedensity As System.Windows.Forms.Label
+    Friend WithEvents TB054volumepercent As System.Windows.Forms.TextBox
+    Friend WithEvents Label28SolidDescription As System.Windows.Forms.Label
+    Friend WithEvents TB049solidsdescription As System.Windows.Forms.TextBox
+    Friend WithEvents TabParticleSize As System.Windows.Forms.TabPage
+    Friend WithEvents LB058weighteddiameter As System.Windows.Forms.Label
+    Friend WithEvents LB083 As System.Windows.Forms.Label
+    Friend WithEvents LB084 As System.Windows.Forms.Label
+    Friend WithEvents LB081kgs As System.Windows.Forms.Label
+    Friend WithEvents LB082kghr As System.Windows.Forms.Label
+    Friend WithEvents LB083actm3s As System.Windows.Forms.Label
+    Friend WithEvents LB084stdm3s As System.Windows.Forms.Label
+    Friend WithEvents LB085 As System.Windows.Forms.Label
+    Friend WithEvents LB086 As System.Windows.Forms.Label
+    Friend WithEvents LB085vvm As System.Windows.Forms.Label
+    Friend WithEvents LB086vsgms As System.Windows.Forms.Label
+    Friend WithEvents LB081 As System.Windows.Forms.Label
+    Friend WithEvents LB082 As System.Windows.Forms.Label
+    Friend WithEvents CB001industry As System.Windows.Forms.ComboBox
+    Friend WithEvents CB002application As System.Windows.Forms.ComboBox
+    Friend WithEvents TlpBaffleHeader As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents RbBafflesManual As System.Windows.Forms.RadioButton
+    Friend WithEvents RbBafflesAutomatic As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelBaffleDesignCaption As System.Windows.Forms.Label
+    Friend WithEvents TlpBaffleGeometry As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LabelBaffleStyle As System.Windows.Forms.Label
+    Friend WithEvents LabelNumberofBaffles As System.Windows.Forms.Label
+    Friend WithEvents LB108bafflewidth As System.Windows.Forms.Label
+    Friend WithEvents LB110baffletowall As System.Windows.Forms.Label
+    Friend WithEvents LB111bafflebottom As System.Windows.Forms.Label
+    Friend WithEvents LB112baffletop As System.Windows.Forms.Label
+    Friend WithEvents LabelBaffleFirstLocDeg As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CK024impset4 As CheckBox
+    Friend WithEvents LabelApplicationDescription As Label
+    Friend WithEvents Label100VesselDesign As Label
+    Friend WithEvents Label110safetyliquid1 As Label
+    Friend WithEvents Label112safetyliquid2 As Label
+    Friend WithEvents TabProcess As TabPage
+    Friend WithEvents TlpProcessOperatingConditions As TableLayoutPanel
+    Friend WithEvents LB032oppressure As Label
+    Friend WithEvents LB035 As Label
+    Friend WithEvents Label97operatingConditions As Label
+    Friend WithEvents TB018operatingtemp As TextBox
+    Friend WithEvents LB031optemp As Label
+    Friend WithEvents TB019operatingpressure As TextBox
+    Friend WithEvents LB033volume As Label
+    Friend WithEvents TB020level As TextBox
+    Friend WithEvents LB064solidsweight As Label
+    Friend WithEvents LB262solidsweight As Label
+    Friend WithEvents Label374solidsafety As Label
+    Friend WithEvents CB80solidsafety As ComboBox
+    Friend WithEvents CB014safetyliquid1 As ComboBox
+    Friend WithEvents CB017safetyliquid2 As ComboBox
+    Friend WithEvents ColorDialog1 As ColorDialog
+    Friend WithEvents LB028headvolume1 As Label
+    Friend WithEvents LB026bottomvolume2 As Label
+    Friend WithEvents LB029headvolume2 As Label
+    Friend WithEvents Label43vesselMaterial As Label
+    Friend WithEvents Label379wallthickness As Label
+    Friend WithEvents CB010vesselmaterial As ComboBox
+    Friend WithEvents TB016wallthickness As TextBox
+    Friend WithEvents Label380bottomThickness As Label
+    Friend WithEvents TB017bottomthickness As TextBox
+    Friend WithEvents Label381viscmodel As Label
+    Friend WithEvents CB013viscmodel1 As ComboBox
+    Friend WithEvents TB234nrholes1 As TextBox
+    Friend WithEvents TB236holediameter1 As TextBox
+    Friend WithEvents TB239fractiongasflow1 As TextBox
+    Friend WithEvents TB231spargerd2 As TextBox
+    Friend WithEvents TB234nrholes2 As TextBox
+    Friend WithEvents LB201 As Label
+    Friend WithEvents LB203 As Label
+    Friend WithEvents LB204 As Label
+    Friend WithEvents LB205 As Label
+    Friend WithEvents LB206 As Label
+    Friend WithEvents LB207 As Label
+    Friend WithEvents LB208 As Label
+    Friend WithEvents LB211 As Label
+    Friend WithEvents LB213 As Label
+    Friend WithEvents LB214 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LB215 As Label
+    Friend WithEvents LB216 As Label
+    Friend WithEvents LB217 As Label
+    Friend WithEvents LB218 As Label
+    Friend WithEvents LB221 As Label
+    Friend WithEvents LB223 As Label
+    Friend WithEvents LB224 As Label
+    Friend WithEvents LB225 As Label
+    Friend WithEvents LB226 As Label
+    Friend WithEvents LB227 As Label
+    Friend WithEvents LB228 As Label
+    Friend WithEvents LB231 As Label
+    Friend WithEvents LB233 As Label
+    Friend WithEvents LB234 As Label
+    Friend WithEvents LB235 As Label
+    Friend WithEvents LB236 As Label
+    Friend WithEvents LB237 As Label
+    Friend WithEvents LB238 As Label
+    Friend WithEvents LabelBaffleLastLocDeg As Label
+    Friend WithEvents TB215lblocdeg1 As TextBox
+    Friend WithEvents TB216lblocdeg2 As TextBox
+    Friend WithEvents TB217lblocdeg3 As TextBox
+    Friend WithEvents TB218lblocdeg4 As TextBox
+    Friend WithEvents TlpSpargerDesign As TableLayoutPanel
+    Friend WithEvents LblGasSpargerDesign As Label
+    Friend WithEvents RB101spargerauto As RadioButton
+    Friend WithEvents RB102spargermanual As RadioButton
+    Friend WithEvents TlpDraftTube2 As TableLayoutPanel
+    Friend WithEvents Label3drafttopedge As Label
+    Friend WithEvents RB051dttopstraight As RadioButton
+    Friend WithEvents RB052dttoprounded As RadioButton
+    Friend WithEvents RB057dttopflared As RadioButton
+    Friend WithEvents TlpDraftTube3 As TableLayoutPanel
+    Friend WithEvents Label10draftbottomedge As Label
+    Friend WithEvents RB054dtbottomstraight As RadioButton
+    Friend WithEvents RB055dtbottomrounded As RadioButton
+    Friend WithEvents RB056dtbottomflared As RadioButton
+    Friend WithEvents TlpDraftTube4 As TableLayoutPanel
+    Friend WithEvents Label14statorOB As Label
+    Friend WithEvents Label15statorheight As Label
+    Friend WithEvents TB480statoroffbottom As TextBox
+    Friend WithEvents TB481statorheight As TextBox
+    Friend WithEvents CK057dtstator As CheckBox
+    Friend WithEvents TlpDrivesTop As TableLayoutPanel
+    Friend WithEvents TBDriveName2 As TextBox
+    Friend WithEvents TBDriveName1 As TextBox
+    Friend WithEvents CKDrivesSet4 As CheckBox
+End Class

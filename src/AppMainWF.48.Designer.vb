@@ -1,0 +1,49 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TgProcess As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TgDrive As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblInterfacialTension As System.Windows.Forms.Label
+    Friend WithEvents TgCopyTab As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TgPasteTab As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripPowerDrawZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTagZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMscaleZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMotorLoadZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripVolumeZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMotorSizeZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripVesselZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripLevelZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMotorLoadAZ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripRotationSpeedZA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblTotalVolume As System.Windows.Forms.Label
+    Friend WithEvents LblTotalVolumeValue As System.Windows.Forms.Label
+    Friend WithEvents TGApplication As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents BtnGasFlowRightTab As Button
+    Friend WithEvents BtnSpargerRightTab As Button
+    Friend WithEvents LabelGasResults As Label
+End Class

@@ -1,0 +1,67 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SwapImp34 As System.Windows.Forms.Button
+    Friend WithEvents SwapImp23 As System.Windows.Forms.Button
+    Friend WithEvents LbResidenceTime As System.Windows.Forms.Label
+    Friend WithEvents LbResidenceTimeValue As System.Windows.Forms.Label
+    Friend WithEvents TsBtnFileInfo As ToolStripButton
+    Friend WithEvents LbGassedLevel As Label
+    Friend WithEvents LbGassedLevelValue As Label
+    Friend WithEvents CommentColumnHeader As ColumnHeader
+    Friend WithEvents LbDropletVolumePercentage As Label
+    Friend WithEvents TbDropletVolumePercentageValue As TextBox
+    Friend WithEvents LbDropletDia As Label
+    Friend WithEvents LbDropletDiaValue As Label
+    Friend WithEvents LbDispersionTime As Label
+    Friend WithEvents LbDispersionTimeValue As Label
+    Friend WithEvents LbDriveSpeedInRPM As Label
+    Friend WithEvents TsConfirmOverwrite As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents Label11 As Label
+    Friend WithEvents LbWtSolLiqZwtX As Label
+    Friend WithEvents LbLiqWt As Label
+    Friend WithEvents LbMixWt As Label
+    Friend WithEvents LbLiqWtValue As Label
+    Friend WithEvents LbMixWtValue As Label
+    Friend WithEvents LbDrivesMainDrive As Label
+    Friend WithEvents TsDrive1SpeedLabel As ToolStripLabel
+    Friend WithEvents TsDrive1Speed As ToolStripTextBox
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents TlpHTInternals As TableLayoutPanel
+    Friend WithEvents TableSecondaryLiquid As TableLayoutPanel
+    Friend WithEvents TabPowerLoads As TabPage
+    Friend WithEvents TabBlendTime2 As TabPage
+    Friend WithEvents TabSuspension2 As TabPage
+    Friend WithEvents TabHeatTransfer2 As TabPage
+    Friend WithEvents TabGas2 As TabPage
+    Friend WithEvents LabelHeatResults As Label
+    Friend WithEvents TlpLoadsDrive As TableLayoutPanel
+    Friend WithEvents LB122 As Label
+    Friend WithEvents LabelPowerDrawCaption As Label
+    Friend WithEvents LB122totalpower As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents LB123powerungassed As Label
+    Friend WithEvents LB124pgpu As Label
+    Friend WithEvents LB124 As Label
+    Friend WithEvents LB125pv As Label
+    Friend WithEvents LB125 As Label
+    Friend WithEvents LB126pvungassed As Label
+    Friend WithEvents LBDrive4Caption As Label
+    Friend WithEvents LbLoad4U As Label
+    Friend WithEvents LbLoad4G As Label
+    Friend WithEvents LBDrive3Caption As Label
+    Friend WithEvents LbLoad3U As Label
+    Friend WithEvents LbLoad3G As Label
+    Friend WithEvents LBDrive2Caption As Label
+    Friend WithEvents LbLoad2U As Label
+    Friend WithEvents LbLoad2G As Label
+    Friend WithEvents LbLoad1U As Label
+    Friend WithEvents LBDrive1Caption As Label
+    Friend WithEvents LbLoad1G As Label
+    Friend WithEvents LB127 As Label
+    Friend WithEvents LbMotorLoadUngassed As Label
+    Friend WithEvents LB127motorload As Label
+
+End Class

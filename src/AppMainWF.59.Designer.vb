@@ -1,0 +1,49 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TbThick5 As TextBox
+    Friend WithEvents TbThick4 As TextBox
+    Friend WithEvents TbThick3 As TextBox
+    Friend WithEvents TbThick2 As TextBox
+    Friend WithEvents TbThick1 As TextBox
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button1Drive As Button
+    Friend WithEvents CkDetailedMechanical As CheckBox
+    Friend WithEvents LbShaftID As Label
+    Friend WithEvents CbShaftID1 As TextBox
+    Friend WithEvents CbShaftID2 As TextBox
+    Friend WithEvents CbShaftID3 As TextBox
+    Friend WithEvents CbShaftID4 As TextBox
+    Friend WithEvents BtnMechanical As Button
+    Friend WithEvents LbShaftLoad1 As Label
+    Friend WithEvents LbShaftLoad4 As Label
+    Friend WithEvents LbShaftLoad3 As Label
+    Friend WithEvents LbShaftLoad2 As Label
+    Friend WithEvents LbPctCritical1 As Label
+    Friend WithEvents LbPctCritical2 As Label
+    Friend WithEvents LbPctCritical4 As Label
+    Friend WithEvents LbPctCritical3 As Label
+    Friend WithEvents LbPctYield1 As Label
+    Friend WithEvents LbPctYield2 As Label
+    Friend WithEvents LbPctYield3 As Label
+    Friend WithEvents LbPctYield4 As Label
+    Friend WithEvents LbPctTensile1 As Label
+    Friend WithEvents LbPctTensile2 As Label
+    Friend WithEvents LbPctTensile3 As Label
+    Friend WithEvents LbPctTensile4 As Label
+    Friend WithEvents LbPctCriticalSpeed As Label
+    Friend WithEvents LbPctYieldStress As Label
+    Friend WithEvents LbPctTensileStress As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents CbSealingVesselTab As ComboBox
+    Friend WithEvents CbWettedPartsVesselTab As ComboBox
+    Friend WithEvents LblWettedPartsVesselTab As Label
+    Friend WithEvents CbServiceF1 As ComboBox
+    Friend WithEvents CbServiceF2 As ComboBox
+    Friend WithEvents CbServiceF3 As ComboBox
+    Friend WithEvents CbServiceF4 As ComboBox
+    Friend WithEvents TlpAddInfo As TableLayoutPanel
+    Friend WithEvents LbAdditionalInformation As Label
+    Friend WithEvents CkAddSettledSolids As CheckBox
+    Friend WithEvents CkAddLargeVolumeSolids As CheckBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TsTurnOnAllMechanical As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsTurnOffAllMechanical As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LbRt21 As System.Windows.Forms.Label
+    Friend WithEvents LbRt22 As System.Windows.Forms.Label
+    Friend WithEvents LbRt22Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt21Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt24Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt23Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt23 As System.Windows.Forms.Label
+    Friend WithEvents LbRt24 As System.Windows.Forms.Label
+    Friend WithEvents LbRt26 As System.Windows.Forms.Label
+    Friend WithEvents LbRt25 As System.Windows.Forms.Label
+    Friend WithEvents LbRt27 As System.Windows.Forms.Label
+    Friend WithEvents LbRt28 As System.Windows.Forms.Label
+    Friend WithEvents LbRt28Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt27Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt26Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt25Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt31 As System.Windows.Forms.Label
+    Friend WithEvents LbRt30 As System.Windows.Forms.Label
+    Friend WithEvents LbRt29 As System.Windows.Forms.Label
+    Friend WithEvents LbRt32 As System.Windows.Forms.Label
+    Friend WithEvents LbRt33 As System.Windows.Forms.Label
+    Friend WithEvents LbRt33Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt32Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt31Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt30Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt29Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt35Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt34Value As System.Windows.Forms.Label
+    Friend WithEvents LbRt34 As System.Windows.Forms.Label
+    Friend WithEvents LbRt35 As System.Windows.Forms.Label
+    Friend WithEvents LB051densityliq1 As System.Windows.Forms.Button
+    Friend WithEvents LB054densityliq2 As System.Windows.Forms.Button
+    Friend WithEvents LbTubeSideResistance As System.Windows.Forms.Button
+    Friend WithEvents LB024bottomdepth As System.Windows.Forms.Button
+    Friend WithEvents LB027topheaddepth As System.Windows.Forms.Button
+    Friend WithEvents CbInterfacialTension As System.Windows.Forms.ComboBox
+    Friend WithEvents CbSolubilityValue As System.Windows.Forms.ComboBox
+    Friend WithEvents CbSolidsDiffCvalue As System.Windows.Forms.ComboBox
+    Friend WithEvents CB024heatcapacity As System.Windows.Forms.ComboBox
+    Friend WithEvents CB024heatconductivity As System.Windows.Forms.ComboBox
+    Friend WithEvents TsDrawColors As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblFillTopHead As System.Windows.Forms.Label
+    Friend WithEvents CkFillTopHeadAllowed As System.Windows.Forms.CheckBox
+    Friend WithEvents TbCustomCavernAdjustmentValue As System.Windows.Forms.TextBox
+    Friend WithEvents CkCustomCavernAdjustment As System.Windows.Forms.CheckBox
+    Friend WithEvents RbBMRoundCorners As System.Windows.Forms.RadioButton
+    Friend WithEvents PbBMCornerFillets As System.Windows.Forms.PictureBox
+    Friend WithEvents PbBMRoundCorners As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class AppMainWF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TsZoom100 As ToolStripMenuItem
+    Friend WithEvents TsZoom125 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator91 As ToolStripSeparator
+    Friend WithEvents TsZoom150 As ToolStripMenuItem
+    Friend WithEvents TsZoom070 As ToolStripMenuItem
+    Friend WithEvents TsZoom180 As ToolStripMenuItem
+    Friend WithEvents LblBottomJacketFlowVelCaption As Label
+    Friend WithEvents LblActualNq4 As Label
+    Friend WithEvents LblActualNq3 As Label
+    Friend WithEvents LblActualNq2 As Label
+    Friend WithEvents LblActualNq1 As Label
+    Friend WithEvents LblActualPo4 As Label
+    Friend WithEvents LblActualPo3 As Label
+    Friend WithEvents LblActualPo2 As Label
+    Friend WithEvents LblActualPo1 As Label
+    Friend WithEvents LB240 As Label
+    Friend WithEvents LB252 As Label
+    Friend WithEvents LB248 As Label
+    Friend WithEvents LB244 As Label
+    Friend WithEvents GrbDraftTube As GroupBox
+    Friend WithEvents GrbStages As GroupBox
+    Friend WithEvents LblWallJacketHTRcaption As Label
+    Friend WithEvents LblWallJacketFlowVelocity As Label
+    Friend WithEvents LblWallJacketWidth As Label
+    Friend WithEvents LblWallJacketReCaption As Label
+    Friend WithEvents LblBottomJacketHTRcaption As Label
+    Friend WithEvents LblBottomJacketReCaption As Label
+    Friend WithEvents CbCalcBottomJacketHTres As ComboBox
+    Friend WithEvents TxtBottomJacketFlowVel As TextBox
+    Friend WithEvents TxtWallJacketFlowVel As TextBox
+    Friend WithEvents TxtWallJacketWidth As TextBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents LbBottomRey As Label
+    Friend WithEvents LbWallRey As Label
+    Friend WithEvents GrbCompressor As GroupBox
+    Friend WithEvents LbCompressorEfficiency As Label
+    Friend WithEvents TbComPipingDeltaP As TextBox
+    Friend WithEvents LbCompressorPvalue As Label
+    Friend WithEvents LbCompressorP As Label
+    Friend WithEvents TbCompressorEfficiency As TextBox
+    Friend WithEvents LbCompPipingDeltaP As Label
+    Friend WithEvents CkCompressor As CheckBox
+    Friend WithEvents CkReactions As CheckBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TbReaction1Name As TextBox
+    Friend WithEvents TbReaction1Time As TextBox
+    Friend WithEvents TbReaction2Name As TextBox
+    Friend WithEvents TbReaction2Time As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents LbProcessTime As Label
+End Class

@@ -1,0 +1,150 @@
+Partial Module InterfaceScaleDisplay
+
+    ''' <summary>
+    ''' The toolbar, menu bar and bottom panel all get the same fScale, so they stay in proportion
+    ''' to each other. These are the only three panels this sub handles. Any other panel on AppMain
+    ''' is left as it is unless it is passed to ObjectScaleAndRelocate somewhere else.
+    ''' </summary>
+    Public Sub ScaleAndRelocatePanels(ByVal fScale As Double)
+        ' Each control is read through AppMainCODE.AppMain at the moment of the call. These subs
+        ' therefore act on whatever form instance that member holds when they run.
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.Panel1Toolbar, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.Panel2MenuBar, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PanelBottom, fScale)
+    End Sub
+
+    ''' <summary>
+    ''' Every picture box listed here gets the same fScale, so the drawings keep their layout
+    ''' relative to one another. Only the boxes named here are handled. A picture box added to
+    ''' AppMain is not resized or moved until a matching call is added to this list.
+    ''' </summary>
+    Public Sub ScaleAndRelocatePictureBoxes(ByVal fScale As Double)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.EquipmentPicture, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.EquipmentPicture2, fScale)
+        ' ImpBox01 through ImpBox26 are named one by one rather than found in a loop. The count is
+        ' fixed at 26, so an extra impeller box needs its own line here.
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox01, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox02, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox03, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox04, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox05, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox06, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox07, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox08, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox09, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox10, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox11, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox12, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox13, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox14, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox15, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox16, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox17, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox18, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox19, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox20, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox21, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox22, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox23, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox24, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox25, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.ImpBox26, fScale)
+        ' No value passes from one call to the next in this sub. Each call gets only its own
+        ' control and the unchanged fScale, so the order of the lines has no effect on the data
+        ' this sub passes.
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfConcave, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfDstyle, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfFin, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfFinger2, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfFinger3, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfFinger4, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfFlattened, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfHstyle, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBfRoundPipe, fScale)
+        ' Some names share a numeric part, such as the two PbBM13 boxes and the two PbTH13 boxes.
+        ' Each one is a separate control, so each needs its own call. Dropping one leaves that
+        ' control at its old size and position.
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM01_Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM02_ASME, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM03_Conical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM04_Dish, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM05_Elliptical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM06_Hemi, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM07_ASME6, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM08_ASME10, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM09_ASME8010, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM10_ASME806, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM11_DIN28011, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM12_DIN28013, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM13_Elliptical191, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM13_Elliptical21, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM15_AngleLR, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM16_AngleRL, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM17_AngleBF, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBM18_AngleFB, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBMCornerFillets, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbBMRoundCorners, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbComp1, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbComp2, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbComp3, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbComp4, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbConical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbCylindrical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbHideArrow1, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbHideArrow2, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbHorizontal, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbLeft_01Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbLeft_02ASME, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbLeft_04Dish, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbLeft_05Elliptical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbLeft_06Hemi, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbMultiLevel, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbot_01Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbot_15AngledLR, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbot_16AngledRL, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbot_17AngledBF, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbot_18AngledFB, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRbotSemiCylinder, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRectangular, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRectCornerFillets, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRectRoundCorners, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRight_01Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRight_02ASME, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRight_04Dish, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRight_05Elliptical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRight_06Hemi, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRtop_00Open, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbRtop_01Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSmallDrawing, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgBottleCap, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgDipTube, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgPipe, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgPorousPlate, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgQuadPipe, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgRing, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbSprgStraightPipe, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH00_Open, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH01_Flat, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH02_ASME, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH03_Conical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH04_Dish, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH05_Elliptical, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH06_Hemi, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH07_ASME6, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH08_ASME10, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH09_ASME8010, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH10_ASME806, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH11_DIN28011, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH12_DIN28013, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH13_Elliptical191, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbTH13_Elliptical21, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbX_VesselClosePanels, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbXcloseBafflePanels, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbXcloseImpellerPanels, fScale)
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.PbXcloseSpargerPanels, fScale)
+        ' TankSketch comes last only because it sorts last by name. Nothing in this sub depends on
+        ' it running after the others.
+        InterfaceGeneral.ObjectScaleAndRelocate(AppMainCODE.AppMain.TankSketch, fScale)
+    End Sub
+
+End Module

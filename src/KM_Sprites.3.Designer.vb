@@ -1,0 +1,8 @@
+Partial Class KM_Sprites
+    Inherits System.Windows.Forms.Form
+
+
+
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class KM_Sprites
+    Inherits System.Windows.Forms.Form
+
+End Class
