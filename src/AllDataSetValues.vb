@@ -164,14 +164,14 @@ Module AllDataSetValues
 
     Sub SetImpellerSetActive(ByVal ImpNrToSet As Integer, DI As Integer, ByVal ActiveToSet As Boolean)
         'Set Impeller Active True or False
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         ' The impeller slots 213 and up are relative to the offset from ImpAllDataOffset, so every
         ' field here depends on the same offset call.
         AllData(213 + ImpAllDataOffSet, DI) = CBool(ActiveToSet).ToString
     End Sub
     Sub SetImpellerConnectedDrive(ByVal ImpNrToSet As Integer, DI As Integer, ByVal DriveToSet As Integer)
         'Set the connected Drive to the impeller
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         ' Drive numbers 1 to 3 map to the labels Drive 2 to Drive 4; 0 and any other number become
         ' Main Drive.
         Select Case DriveToSet
@@ -202,25 +202,25 @@ Module AllDataSetValues
 
     Sub SetImpellerStyle(ByVal ImpNrToSet As Integer, DI As Integer, ByVal StyleToSet As String)
         'Set The impeller style value STRING
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(214 + ImpAllDataOffSet, DI) = StyleToSet
     End Sub
 
     Sub SetImpellerType(ByVal ImpNrToSet As Integer, DI As Integer, ByVal TypeToSet As String)
         'Set The impeller type value STRING
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(215 + ImpAllDataOffSet, DI) = TypeToSet
     End Sub
 
     Sub SetImpellerPumpDir(ByVal ImpNrToSet As Integer, DI As Integer, ByVal PumpDirToSet As String)
         'Set The impeller Pump Direction value STRING
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(217 + ImpAllDataOffSet, DI) = PumpDirToSet
     End Sub
 
     Sub SetImpellerDiameter(ByVal ImpNrToSet As Integer, DI As Integer, ByVal DtoSet As Double)
         'Set The impeller diameter value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(219 + ImpAllDataOffSet, DI) = DtoSet
         ' The ratio is taken against the vessel effective diameter at the time of the call; D 1.0
         ' in a vessel of 2.5 stores 0.4.
@@ -229,13 +229,13 @@ Module AllDataSetValues
 
     Sub SetImpellerDiskDiameter(ByVal ImpNrToSet As Integer, DI As Integer, ByVal DiskDtoSet As Double)
         'Set The impeller disk diameter value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(220 + ImpAllDataOffSet, DI) = DiskDtoSet
     End Sub
 
     Sub SetImpellerBladeWidth(ByVal ImpNrToSet As Integer, DI As Integer, ByVal WtoSet As Double)
         'Set The impeller blade width value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(221 + ImpAllDataOffSet, DI) = WtoSet
         ' The ratio uses the diameter returned by ImpD at this moment and is only recomputed here;
         ' W 0.2 with D 1.0 stores 0.2. A non-positive width or diameter stores an empty string,
@@ -249,25 +249,25 @@ Module AllDataSetValues
 
     Sub SetImpellerBladeThickness(ByVal ImpNrToSet As Integer, DI As Integer, ByVal ThicknesstoSet As Double)
         'Set The impeller blade thickness value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(222 + ImpAllDataOffSet, DI) = ThicknesstoSet
     End Sub
 
     Sub SetImpellerNrBlades(ByVal ImpNrToSet As Integer, DI As Integer, ByVal NrBladesToSet As Integer)
         'Set The impeller nr of blades value integer
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(216 + ImpAllDataOffSet, DI) = NrBladesToSet
     End Sub
 
     Sub SetImpellerCount(ByVal ImpNrToSet As Integer, DI As Integer, ByVal ImpCountToSet As Integer)
         'Set The impeller count value integer
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(224 + ImpAllDataOffSet, DI) = ImpCountToSet
     End Sub
 
     Sub SetImpellerFirstClearance(ByVal ImpNrToSet As Integer, DI As Integer, ByVal C1toSet As Double)
         'Set The impeller first clearance value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(225 + ImpAllDataOffSet, DI) = C1toSet
         ' The first clearance ratio uses the same divisor as the diameter ratio; the last
         ' clearance gets no ratio.
@@ -276,31 +276,31 @@ Module AllDataSetValues
 
     Sub SetImpellerLastClearance(ByVal ImpNrToSet As Integer, DI As Integer, ByVal C2toSet As Double)
         'Set The impeller last clearance value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(226 + ImpAllDataOffSet, DI) = C2toSet
     End Sub
 
     Sub SetImpellerBladeAngle(ByVal ImpNrToSet As Integer, DI As Integer, ByVal BladeAngleToSet As Double)
         'Set The impeller Blade Angle value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(223 + ImpAllDataOffSet, DI) = BladeAngleToSet
     End Sub
 
     Sub SetImpellerBladeAngle(ByVal ImpNrToSet As Integer, DI As Integer, ByVal BladeAngleToSet As String)
         'Set The impeller Blade Angle value but with a string
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(223 + ImpAllDataOffSet, DI) = BladeAngleToSet
     End Sub
 
     Sub SetImpellerPitchD(ByVal ImpNrToSet As Integer, DI As Integer, ByVal PDtoSet As Double)
         'Set The impeller pitch value double
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(230 + ImpAllDataOffSet, DI) = PDtoSet
     End Sub
 
     Sub SetImpellerPitchD(ByVal ImpNrToSet As Integer, DI As Integer, ByVal PDtoSet As String)
         'Set The impeller pitch value but fed as a string
-        Dim ImpAllDataOffSet As Integer = ImpAllDataOffset(ImpNrToSet, DI)
+        Dim ImpAllDataOffSet As Integer = AllDataFunctionCalls.ImpAllDataOffset(ImpNrToSet, DI)
         AllData(230 + ImpAllDataOffSet, DI) = PDtoSet
     End Sub
 

@@ -240,11 +240,11 @@ Partial Public Class AppMainWF
         AppMain.TabControlRight.SelectTab(0)     ' select the drawing tab
         CalculateAndLVupdate(DsgnActive)
 
-        PrintPreviewDialogPrinter.Document = KMPrintDocument
+        KMPrintPreviewDialog.Document = KMPrintDocument
         Try
             ' Any exception from the preview or from printing leaves the handler before the scroll
             ' reset below.
-            Dim result As DialogResult = PrintPreviewDialogPrinter.ShowDialog() ' Toon de PrintPreviewDialog
+            Dim result As DialogResult = KMPrintPreviewDialog.ShowDialog() ' Toon de PrintPreviewDialog
             If result = DialogResult.OK Then KMPrintDocument.Print() 'Dan nu echt printen.
         Catch ex As Exception
             Exit Sub

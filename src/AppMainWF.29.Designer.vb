@@ -16,7 +16,6 @@ Partial Class AppMainWF
         Me.KMPrintPreviewDialog.Document = Me.KMPrintDocument
         Me.KMPrintPreviewDialog.Enabled = True
         Me.KMPrintPreviewDialog.Icon = CType(Resources.GetObject("KMPrintPreviewDialog.Icon"), System.Drawing.Icon)
-        Me.KMPrintPreviewDialog.MdiChildrenMinimizedAnchorBottom = False
         Me.KMPrintPreviewDialog.Name = "KMPrintPreviewDialog"
         Me.KMPrintPreviewDialog.UseAntiAlias = True
         Me.KMPrintPreviewDialog.Visible = False

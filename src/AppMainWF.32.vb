@@ -364,7 +364,7 @@ Partial Public Class AppMainWF
         AppMain.CB009vesselstyle.Text = "Cylindrical"
         ' AllData is indexed by field then design. The stored value is written before the update
         ' and the recalculation run.
-        AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
         UpdateAfterVesselStyleChange()
         CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
         ' oldinputtekst is kept equal to the combo text after each applied change.
@@ -375,8 +375,8 @@ Partial Public Class AppMainWF
         RbRectangular.Checked = True
         AppMain.CB009vesselstyle.Text = "Rectangular"
         ' A click on the style already stored skips the update and recalculation.
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -386,8 +386,8 @@ Partial Public Class AppMainWF
     Private Sub RbHorizontal_Clicked(sender As Object, e As EventArgs) Handles RbHorizontal.Click
         RbHorizontal.Checked = True
         AppMain.CB009vesselstyle.Text = "Cylindrical - Horizontal"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -397,8 +397,8 @@ Partial Public Class AppMainWF
     Private Sub RbConical_Clicked(sender As Object, e As EventArgs) Handles RbConical.Click
         RbConical.Checked = True
         AppMain.CB009vesselstyle.Text = "Cylindrical - Conical"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -408,8 +408,8 @@ Partial Public Class AppMainWF
     Private Sub RbMultilevel_Clicked(sender As Object, e As EventArgs) Handles RbMultiLevel.Click
         RbMultiLevel.Checked = True
         AppMain.CB009vesselstyle.Text = "Cylindrical - Multilevel"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -424,8 +424,8 @@ Partial Public Class AppMainWF
         ' Focus moves to the option so keyboard focus follows the picture choice.
         RbCylindrical.Focus()
         AppMain.CB009vesselstyle.Text = "Cylindrical"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -436,8 +436,8 @@ Partial Public Class AppMainWF
         RbRectangular.Checked = True
         RbRectangular.Focus()
         AppMain.CB009vesselstyle.Text = "Rectangular"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -448,8 +448,8 @@ Partial Public Class AppMainWF
         RbHorizontal.Checked = True
         RbHorizontal.Focus()
         AppMain.CB009vesselstyle.Text = "Cylindrical - Horizontal"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             Call UpdateAfterVesselStyleChange()
             Call CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -460,8 +460,8 @@ Partial Public Class AppMainWF
         RbConical.Checked = True
         RbConical.Focus()
         AppMain.CB009vesselstyle.Text = "Cylindrical - Conical"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text
@@ -472,8 +472,8 @@ Partial Public Class AppMainWF
         RbMultiLevel.Checked = True
         RbMultiLevel.Focus()
         AppMain.CB009vesselstyle.Text = "Cylindrical - Multilevel"
-        If AllData(vibr_a.Vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
-            AllData(vibr_a.Vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
+        If AllData(AD.vesselstyle, DsgnActive) <> AppMain.CB009vesselstyle.Text Then
+            AllData(AD.vesselstyle, DsgnActive) = AppMain.CB009vesselstyle.Text
             UpdateAfterVesselStyleChange()
             CalculateAndLVupdateDontUpdateImpellerForm(DsgnActive)
             oldinputtekst = AppMain.CB009vesselstyle.Text

@@ -288,7 +288,7 @@ Partial Public Class AppMainWF
 #End Region
 
 #Region "Configuration"
-    Private Sub TsPfaudlerDflt_Click(sender As Object, e As EventArgs) Handles TsPfaudlerDflt.Click
+    Private Sub TsMilatixDflt_Click(sender As Object, e As EventArgs) Handles TsMilatixDflt.Click
 
         ' Clicking a checked vendor item unchecks it and leaves no vendor checked.
         ' CustomizeAllDataDefaultDesign(0) runs in both cases, so it must cope with no vendor
@@ -297,34 +297,34 @@ Partial Public Class AppMainWF
             sender.checked = False
         Else
             sender.checked = True
-            TsMixelDflt.Checked = False
-            TsMixionDflt.Checked = False
+            TsCalnezaDflt.Checked = False
+            TsNorvotixDflt.Checked = False
         End If
 
         CustomizeAllDataDefaultDesign(0)
 
     End Sub
-    Private Sub TsMixelDflt_Click(sender As Object, e As EventArgs) Handles TsMixelDflt.Click
+    Private Sub TsCalnezaDflt_Click(sender As Object, e As EventArgs) Handles TsCalnezaDflt.Click
 
         If sender.checked Then
             sender.checked = False
         Else
             sender.checked = True
-            TsPfaudlerDflt.Checked = False
-            TsMixionDflt.Checked = False
+            TsMilatixDflt.Checked = False
+            TsNorvotixDflt.Checked = False
         End If
 
         CustomizeAllDataDefaultDesign(0)
 
     End Sub
-    Private Sub TsMixionDflt_Click(sender As Object, e As EventArgs) Handles TsMixionDflt.Click
+    Private Sub TsNorvotixDflt_Click(sender As Object, e As EventArgs) Handles TsNorvotixDflt.Click
 
         If sender.checked Then
             sender.checked = False
         Else
             sender.checked = True
-            TsPfaudlerDflt.Checked = False
-            TsMixelDflt.Checked = False
+            TsMilatixDflt.Checked = False
+            TsCalnezaDflt.Checked = False
         End If
 
         CustomizeAllDataDefaultDesign(0)

@@ -134,7 +134,7 @@ Partial Public Class AppMainWF
         ' Only designs from 6 up to DsgnLast are switched. Designs below 6 keep their flag 1494
         ' unchanged. If DsgnLast is below 6, the loop does nothing, but the list and views below
         ' are still refreshed.
-        For Design = 6 To DsgnLast Step 1
+        For Design As Integer = 6 To DsgnLast Step 1
             AllData(1494, Design) = True
             CalculateAll(Design)
         Next
@@ -153,7 +153,7 @@ Partial Public Class AppMainWF
         TabControlProcess.Focus()
         CloseAllPreviewPanels()
         UndoWriteFile()
-        For Design = 6 To DsgnLast Step 1
+        For Design As Integer = 6 To DsgnLast Step 1
             AllData(1494, Design) = False
             CalculateAll(Design)
         Next

@@ -4,11 +4,11 @@ Partial Class AppMainWF
     Friend WithEvents TsCounterClockwise As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator85 As ToolStripSeparator
     Friend WithEvents ToolStripSeparator86 As ToolStripSeparator
-    Friend WithEvents TsPfaudlerDflt As ToolStripMenuItem
-    Friend WithEvents TsMixelDflt As ToolStripMenuItem
-    Friend WithEvents TsPfaudlerSeparator As ToolStripSeparator
+    Friend WithEvents TsMilatixDflt As ToolStripMenuItem
+    Friend WithEvents TsCalnezaDflt As ToolStripMenuItem
+    Friend WithEvents TsMilatixSeparator As ToolStripSeparator
     Friend WithEvents BtnCopyPasteMechanical As Button
-    Friend WithEvents TsMixionDflt As ToolStripMenuItem
+    Friend WithEvents TsNorvotixDflt As ToolStripMenuItem
     Friend WithEvents CkCalculateOTR As CheckBox
     Friend WithEvents LbSolidsDissolution As Label
     Friend WithEvents CbSolidsDissolution As ComboBox

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class AppMainWF
     Inherits System.Windows.Forms.Form
 
@@ -248,10 +249,10 @@ Partial Class AppMainWF
         TsTurnOnAllMechanical = New ToolStripMenuItem()
         TsTurnOffAllMechanical = New ToolStripMenuItem()
         SETTINGSToolStripMenuItem = New ToolStripMenuItem()
-        TsPfaudlerDflt = New ToolStripMenuItem()
-        TsMixelDflt = New ToolStripMenuItem()
-        TsMixionDflt = New ToolStripMenuItem()
-        TsPfaudlerSeparator = New ToolStripSeparator()
+        TsMilatixDflt = New ToolStripMenuItem()
+        TsCalnezaDflt = New ToolStripMenuItem()
+        TsNorvotixDflt = New ToolStripMenuItem()
+        TsMilatixSeparator = New ToolStripSeparator()
         TsMetric = New ToolStripMenuItem()
         TsUSunits = New ToolStripMenuItem()
         ToolStripSeparator62 = New ToolStripSeparator()

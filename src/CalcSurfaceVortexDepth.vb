@@ -29,7 +29,7 @@ Module CalcSurfaceVortexDepth
             Return 0.0
         End If
 
-        For ImpCount = 0 To IntCompEntries
+        For ImpCount As Integer = 0 To IntCompEntries
             ' Only entries with type code 1 and drive connection 0 count. If none qualify, the
             ' result stays 0.
             If IntCompList(0, ImpCount) = 1 And ImpConnectedDrive(IntCompList(1, ImpCount), DI) = 0 Then

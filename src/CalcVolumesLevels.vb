@@ -1,5 +1,36 @@
 Module CalcVolumesLevels
 
+    ' AllData rows that the volume and level routines read and write by name
+    Public Enum AD
+        vesselstyle = 47
+        vesselheadlength = 48
+        lowerstraightside = 49
+        upperstraightside = 50
+        vesseldiameter = 51
+        vesselD2 = 52
+        vesselwidth = 53
+        vessellength = 54
+        bottomdishend = 55
+        bottomdepth = 56
+        bottomvolume = 57
+        topdishend = 58
+        topheaddepth = 59
+        headvolume = 60
+        liquidlevel = 69
+        volumeliquid = 70
+        WeightOfLiquid = 71
+        operatingvolume = 72
+        GassedOperatingLevel = 73
+        oprlevel = 1087
+        operatingvolume2 = 1088
+        HeadFillWhenSolidsSettle = 1988
+        ResLiqVolTopHead = 1989
+        ResLiqTopHead = 1990
+        vesseltotalcalculatedvolume = 1994
+        SettledBedToRisingLevel = 2149 ' scratch flag, no saved row reads it
+    End Enum
+
+
 ' Module with volume and level calculations
 
     Public Sub UpdateOperatingVolumeAndLevel(DI As Integer)

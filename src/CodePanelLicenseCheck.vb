@@ -419,6 +419,32 @@ Module CodePanelLicenseCheck
         Return ValidateKeyResult
     End Function
 
+    Public Function LicensedToProDoMix() As Boolean
+        Dim LicensedToProDoMixResult As Boolean = False
+        Dim tekst As String
+
+        tekst = UCase(LicensedToCustomer)
+        If LicensedToProDoMixResult And tekst.Contains("PRO-DO-MIX") Then
+            LicensedToProDoMix = True
+        Else
+            LicensedToProDoMix = False
+        End If
+
+    End Function
+
+    Public Function LicensedToAgimix() As Boolean
+        Dim LicensedToAgimixResult As Boolean = False
+        Dim tekst As String
+
+        tekst = UCase(LicensedToCustomer)
+        If LicensedToAgimixResult And tekst.Contains("AGIMIX") Then
+            LicensedToAgimix = True
+        Else
+            LicensedToAgimix = False
+        End If
+
+    End Function
+
     Public Function LicensedToFEDAinc() As Boolean
         Dim LicensedToFEDAincResult As Boolean = False
         Dim tekst As String

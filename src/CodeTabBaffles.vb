@@ -1,5 +1,7 @@
 Module CodeTabBaffles
 
+    Const bafflestr As Integer = 291 ' AllData row of the first baffle set; each set takes 11 rows
+
     'Turn off baffle controls if not designing the vessel
     '       Then turn design or manual visibility back on
     Public Sub VisibilityBaffleForm()

@@ -7,6 +7,7 @@ Module CodeTabCompare
     ''' use.
     ''' </summary>
     Public DsgnComp(4) As Integer
+    Const CMKstr As String = """"
     Public TheData As New DataTable
     Private TheDataBindingSource As New BindingSource
     Dim NrClicked As Integer = 0
@@ -1434,12 +1435,11 @@ Module CodeTabCompare
         Dim AnErrorHappened As Boolean = False
         Dim FileWriteName As String = PathComparisonReportFile
         SaveComparisonReport(FileWriteName, AnErrorHappened, True)
-        ' LibreOffice is expected at this fixed path. ArgumentList quotes each argument on its
-        ' own, and "--view" opens the file as a read-only view. A failed start is ignored.
+        ' LibreOffice is expected at this fixed path. The file name is quoted because the path can
+        ' contain spaces, and "--view" opens the file as a read-only view. A failed start is ignored.
         Dim StartInfo As New ProcessStartInfo("C:\Program Files\LibreOffice\program\scalc.exe")
         StartInfo.UseShellExecute = False
-        StartInfo.ArgumentList.Add("--view")
-        StartInfo.ArgumentList.Add(FileWriteName)
+        StartInfo.Arguments = "--view " & CMKstr & FileWriteName & CMKstr
         AppMain.Cursor = Cursors.WaitCursor
         Try
             Process.Start(StartInfo)

@@ -3,16 +3,6 @@ Imports System.Drawing.Drawing2D
 
 Partial Module CodeTabDrawing
 
-    ''' <summary>
-    ''' BottomXY and HeadXY use rows 0 to 5: x, y, slope, intercept, normal slope and normal
-    ''' intercept. The other arrays use rows 0 and 1. All need at least CurveNrPoints + 1 columns
-    ''' before any curve routine runs.
-    ''' </summary>
-    Private BottomXY,
-             ParallelToBottomXY,
-             HeadXY,
-             ParallelToHeadXY,
-             CurveFromBottomStretchedToMinMax As Double(,)
 
     Sub DrawAnchorTopBar(i As Integer, DI As Integer)
         ' DrawAnchorTopBar does not paint topbars beneath side entering agitators, 

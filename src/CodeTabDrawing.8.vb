@@ -162,11 +162,11 @@ Partial Module CodeTabDrawing
                     If DriveShaftSteadyBearing(JJ, DI) And DriveStyle(JJ, DI) = "Top Entering" And AppMain.TsDrawBearing.Checked And False And ShaftDiameter(JJ, DI) <= 0.1 * VesselDrawBeamBottom(DI) Then
                         If LicensedToNorleZa() Then
                             If Not DrawWithColors Then
-                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingNorleZaWhite.BackgroundImage
+                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingProDoMixWhite.BackgroundImage
                             ElseIf ViscosityModel(0, DI) = "Yield Stress" And CavernVolumePct(DI) < 100 Then
-                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingNorleZaStagnant.BackgroundImage
+                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingProDoMixStagnant.BackgroundImage
                             Else
-                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingNorleZa.BackgroundImage
+                                KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Manufacturer_P.SteadyBearingProDoMix.BackgroundImage
                             End If
 
                         ElseIf Not DrawWithColors Then

@@ -1,6 +1,4 @@
 Partial Module CodeTabReport
-    Const StartRow As String = "<tr valign=""top"" align=""left"">" & vbCrLf & ""
-    Const EndCell As String = "</td>" & vbCrLf & ""
     ''' <summary>
     ''' The "0.00E+00" format rounds the value to three significant figures before display. Rows
     ''' from 2063 on are indexed by impeller slot i.

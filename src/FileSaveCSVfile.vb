@@ -26,7 +26,7 @@ Module FileSaveCSVfile
 
         Tekst = "File,Properties,0,Date,," & DateString
         SrW.WriteLine(Tekst)
-        Tekst = "File,Properties,1,Time,," & TimeString
+        Tekst = "File,Properties,1,Time,," & DateAndTime.TimeString
         SrW.WriteLine(Tekst)
         Tekst = "File,Properties,2,CSV Filename,," & FileWritename
         SrW.WriteLine(Tekst)

@@ -193,7 +193,6 @@ Partial Class PanelLicenseCheck
       ImeMode = ImeMode.On
       Margin = New Padding(4)
       MaximizeBox = False
-      MdiChildrenMinimizedAnchorBottom = False
       MinimizeBox = False
       Name = "PanelLicenseCheck"
       ShowInTaskbar = False

@@ -32,13 +32,13 @@ Public Class PanelLicenseCheck
       ' otherwise.
       If LicensedToMILATIX() Then
         AppMain.TsMilatixDflt.Visible = True
-        AppMain.TsMixelDflt.Visible = True
-        AppMain.TsMixionDflt.Visible = True
+        AppMain.TsCalnezaDflt.Visible = True
+        AppMain.TsNorvotixDflt.Visible = True
         AppMain.TsMilatixSeparator.Visible = True
       Else
         AppMain.TsMilatixDflt.Visible = False
-        AppMain.TsMixelDflt.Visible = False
-        AppMain.TsMixionDflt.Visible = False
+        AppMain.TsCalnezaDflt.Visible = False
+        AppMain.TsNorvotixDflt.Visible = False
         AppMain.TsMilatixSeparator.Visible = False
       End If
 

@@ -87,7 +87,6 @@ Partial Class PanelLicensing
         ImeMode = ImeMode.On
         MaximizeBox = False
         MaximumSize = New Size(840, 730)
-        MdiChildrenMinimizedAnchorBottom = False
         MinimizeBox = False
         MinimumSize = New Size(816, 710)
         Name = "PanelLicensing"

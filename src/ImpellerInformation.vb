@@ -1,0 +1,5 @@
+Module ImpellerInformation
+    ' PLACEHOLDER: being written (issue 3)
+    Public Sub FillImpInfo()
+    End Sub
+End Module
