@@ -21,74 +21,7 @@ Public Class ProgramFixture
     End Sub
 
     Private Shared Sub RunMainBehindTheCheck()
-        Starting = True
-        PcDecimalSeparator = Globalization.CultureInfo.CurrentUICulture.NumberFormat.NumberDecimalSeparator
-        PcSystemUICulture = Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
-        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-US")
-        PathStartInFolder = Environment.CurrentDirectory
-        AppProductName = My.Application.Info.ProductName
-        ImpellerInformation.FillImpInfo()
-        DesignList.LvDesignListGetWidths()
-        AppStarting(False)
-        DesignList.FillLVdesignList()
-        FileManagement.StatusBarFileName()
-        CodeTabLiquids.VisibilityLiquidForm()
-        CodeTabImpellers.FillImpellerStyleLists()
-        CodeTabHeatSystem.FillHTRcomboboxLists()
-        CalcAll.CalculateAll(DsgnStart)
-        AllDataToForms.FillFormsFromAllData(DsgnStart, False)
-        CodeTabReport.DisplayReportFile(DsgnStart)
-        SetUnitsAtStartup()
-        ' CheckLicenseAcceptance() and CodePanelLicenseCheck.CheckLicenseKey() stand here in Main.
-        DisableUnsupportedFeatures()
-        SetReportDecimalSeparator()
-        SetDrawBearingNozzle()
-        SetDrawSolidsLevels()
-        SetDrawSurfaceVortex()
-        SetAutoDetect()
-        SetDrawFloor()
-        SetDrawRulers()
-        SetDrawPumpDirection()
-        SetIncludeDrawingInReport()
-        SetPreviews()
-        SetDrawColors()
-        SetBladePassingFrequencies()
-        SetSpeedDLinRPM()
-        SetFlowRateM3HR()
-        SetFlowRateM3SEC()
-        SetParticleDmicron()
-        SetParticleDmm()
-        InterfaceSetCaptionsAndUnits.SetParticleCaptions()
-        SetPressureinBar()
-        SetGUIDecimalSeparator()
-        SetAdditionalNjsMethods()
-        SetTurbulenceDetails()
-        SetShowMphase()
-        SetDfltDriveRotationDirection()
-        SetMilatixDflt()
-        SetCalnezaDflt()
-        SetNorvotixDflt()
-        AddWettedPartsMaterialDuplex()
-        Starting = True
-        RestoreLastSession()
-        AllDataToForms.FillFormsFromAllData(DsgnActive)
-        FileNotSaved = False
-        Starting = True
-        AboutFenviNo.LblKmVersion.Text = "FenviNo™ Student " & KmVersion
-        AppMain.Text = "FenviNo Student " & KmVersion
-        FenviNo.My.MyProject.Forms.PanelLicensing.Text = "FenviNo Student"
-        AboutFenviNo.LblKmDate.Text = KmDate
-        InterfaceWindowManagement.SetScreenSizeFlagsFromOS()
-        InterfaceScaleDisplay.ZoomWindows(InterfaceWindowManagement.ZoomPctThatMatchesScreenSizeFromOS())
-        SetReportSmallerFontSize()
-        InterfaceSetFontSizes.SetReportZoomFactor()
-        CodeTabImpellers.SetTlpImpellersAllRowsToSameHeight(CInt(InterfaceWindowManagement.DispScale))
-        CodeTabImpellers.PerformLayoutImpellerTabControls()
-        CodeTabImpellers.VisibilityImpellerForm()
-        InterfaceClearInputs.SetCbSelectionLength0DesignInfoApplication()
-        UpdateDrawingOnLvDesignListChange = True
-        Starting = False
+        BehindTheCheck.StartUp()
         ' In place of ShowDialog: the window is shown without a modal loop, so tests can drive it.
         AppMain.Show()
         Windows.Forms.Application.DoEvents()

@@ -11,3 +11,14 @@ Public Class SmokeTests
         Assert.Equal(2.5, VesselT(0, DsgnActive))
     End Sub
 End Class
+Public Class BatchSmokeTests
+    <Fact>
+    Public Sub ProcessCsvWritesResults()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "FenviNoBatch" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(dir)
+        Dim csv As String = Path.Combine(dir, "tank.csv")
+        File.WriteAllText(csv, vbCrLf)
+        Batch.Run("-processcsv", csv)
+        Assert.True(File.Exists(Path.Combine(dir, "tank_KM.csv")))
+    End Sub
+End Class
