@@ -351,8 +351,8 @@ Partial Module AllDataInitialize
         AppMainCODE.AllDataConversion(296, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(297, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(298, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(299, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(300, 0) = 39.3700787401575
+        AppMainCODE.AllDataConversion(299, 0) = 1
+        AppMainCODE.AllDataConversion(300, 0) = 1
         AppMainCODE.AllDataConversion(301, 0) = 1
         AppMainCODE.AllDataConversion(302, 0) = 1
         AppMainCODE.AllDataConversion(303, 0) = 1
@@ -362,8 +362,8 @@ Partial Module AllDataInitialize
         AppMainCODE.AllDataConversion(307, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(308, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(309, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(310, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(311, 0) = 39.3700787401575
+        AppMainCODE.AllDataConversion(310, 0) = 1
+        AppMainCODE.AllDataConversion(311, 0) = 1
         AppMainCODE.AllDataConversion(312, 0) = 1
         AppMainCODE.AllDataConversion(313, 0) = 1
         AppMainCODE.AllDataConversion(314, 0) = 1
@@ -373,8 +373,8 @@ Partial Module AllDataInitialize
         AppMainCODE.AllDataConversion(318, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(319, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(320, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(321, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(322, 0) = 39.3700787401575
+        AppMainCODE.AllDataConversion(321, 0) = 1
+        AppMainCODE.AllDataConversion(322, 0) = 1
         AppMainCODE.AllDataConversion(323, 0) = 1
         AppMainCODE.AllDataConversion(324, 0) = 1
         AppMainCODE.AllDataConversion(325, 0) = 1
@@ -384,8 +384,8 @@ Partial Module AllDataInitialize
         AppMainCODE.AllDataConversion(329, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(330, 0) = 39.3700787401575
         AppMainCODE.AllDataConversion(331, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(332, 0) = 39.3700787401575
-        AppMainCODE.AllDataConversion(333, 0) = 39.3700787401575
+        AppMainCODE.AllDataConversion(332, 0) = 1
+        AppMainCODE.AllDataConversion(333, 0) = 1
         AppMainCODE.AllDataConversion(334, 0) = 1
         AppMainCODE.AllDataConversion(335, 0) = 1
         AppMainCODE.AllDataConversion(336, 0) = 1
