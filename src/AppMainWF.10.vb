@@ -340,10 +340,20 @@ Partial Public Class AppMainWF
         End If
     End Sub
 
-    Private Sub CbWettedPartsVesselTab_gotfocus(sender As Object, e As EventArgs) Handles CbWettedPartsVesselTab.GotFocus
+    Private Sub CbWettedPartsVesselTab_gotfocus(sender As Object, e As EventArgs) Handles CbWettedPartsVesselTab.GotFocus, CbSealingVesselTab.GotFocus
         oldinputtekst = sender.Text
         Call CloseVesselBottomAndHeadPanels(True)
         HideGrbVesselStyle()
+    End Sub
+
+    Private Sub CbSealingVesselTab_leave(sender As Object, e As EventArgs) Handles CbSealingVesselTab.Leave
+        newinputtekst = sender.Text
+        If Not Trim(newinputtekst) = Trim(oldinputtekst) Then
+            InvoerString(sender, 39)
+            ' Row 39 and drive 1's sealing row 1474 must agree.
+            AllData(1474, DsgnActive) = AllData(39, DsgnActive)
+            CalculateAndLVupdate(DsgnActive)
+        End If
     End Sub
 
     ''' <summary>

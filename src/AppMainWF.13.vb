@@ -57,6 +57,90 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.Text
     End Sub
 
+    ''' <summary>
+    ''' The number that ends a control's name: 3 for TbBearingSpan3, 10 for CbSieveD10, 0 for
+    ''' CbMdColor0. Handlers shared by a numbered set of boxes take the box's row from it.
+    ''' </summary>
+    Private Function NumberInName(sender As Object) As Integer
+        Dim s As String = sender.Name
+        Return CInt(Val(s.Substring(s.TrimEnd("0123456789".ToCharArray).Length)))
+    End Function
+
+    ''' <summary>
+    ''' Drive-tab and Mechanical-tab boxes of drive 1 to 4 that are stored and recalculated. The box
+    ''' name without its number picks the row of drive 1; i adds the drive's offset.
+    ''' </summary>
+    Private Sub DriveBoxes_leave(sender As Object, e As EventArgs) Handles CBDriveStyle1.Leave, CBDriveStyle2.Leave, CBDriveStyle3.Leave, CBDriveStyle4.Leave,
+            TB508maximumload1.Leave, TB508maximumload2.Leave, TB508maximumload3.Leave, TB508maximumload4.Leave,
+            TB510offcenterdistance1.Leave, TB510offcenterdistance2.Leave, TB510offcenterdistance3.Leave, TB510offcenterdistance4.Leave,
+            TB511offcenterangle1.Leave, TB511offcenterangle2.Leave, TB511offcenterangle3.Leave, TB511offcenterangle4.Leave,
+            CbShaftType1.Leave, CbShaftType2.Leave, CbShaftType3.Leave, CbShaftType4.Leave,
+            CbShaftID1.Leave, CbShaftID2.Leave, CbShaftID3.Leave, CbShaftID4.Leave,
+            TbShaftLength1.Leave, TbShaftLength2.Leave, TbShaftLength3.Leave, TbShaftLength4.Leave,
+            CB007sealing1.Leave, CB007sealing2.Leave, CB007sealing3.Leave, CB007sealing4.Leave,
+            CbServiceF1.Leave, CbServiceF2.Leave, CbServiceF3.Leave, CbServiceF4.Leave,
+            TbBearingSpan1.Leave, TbBearingSpan2.Leave, TbBearingSpan3.Leave, TbBearingSpan4.Leave,
+            TbNozzleHeight1.Leave, TbNozzleHeight2.Leave, TbNozzleHeight3.Leave, TbNozzleHeight4.Leave,
+            TBdriveMtngHeight1.Leave, TBdriveMtngHeight2.Leave, TBdriveMtngHeight3.Leave, TBdriveMtngHeight4.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+
+        Dim i As Integer = NumberInName(sender) - 1
+        Select Case sender.Name.TrimEnd("1234".ToCharArray)
+            Case "CBDriveStyle" : InvoerString(sender, 397 + 20 * i)
+            Case "TB508maximumload" : InvoerDouble(sender, 402 + 20 * i)
+            Case "TB510offcenterdistance" : InvoerDouble(sender, 413 + 20 * i)
+            Case "TB511offcenterangle" : InvoerDoubleLimit(sender, 414 + 20 * i, -45, 45)   'DriveAngle keeps -45 to 45
+            Case "CbShaftType"
+                InvoerString(sender, 1462 + i)
+                Call SetShaftSizeCaptions(sender.Text)
+            Case "CbShaftID" : InvoerDouble(sender, 1466 + i)
+            Case "TbShaftLength" : InvoerDouble(sender, 1416 + 9 * i)
+            Case "CB007sealing"
+                InvoerString(sender, 1474 + i)
+                ' Drive 1's sealing is also the Vessel-tab sealing in row 39; both rows must agree.
+                If i = 0 Then AllData(39, DsgnActive) = AllData(1474, DsgnActive)
+            Case "CbServiceF" : InvoerString(sender, 1478 + i)
+            Case "TbBearingSpan" : InvoerDouble(sender, 1470 + i)
+            Case "TbNozzleHeight" : InvoerDouble(sender, 1414 + 9 * i)
+            Case "TBdriveMtngHeight" : InvoerDouble(sender, 406 + 20 * i)
+        End Select
+        CalculateAndLVupdate(DsgnActive)
+        ' Runs after the fill, as after CKdriveShaftAuto1, because it reads the boxes' new states.
+        VisibilityDriveForm()
+    End Sub
+
+    Private Sub TBDriveName_leave(sender As Object, e As EventArgs) Handles TBDriveName1.Leave, TBDriveName2.Leave, TBDriveName3.Leave, TBDriveName4.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+        ' The name of drive i is row 399 + 20 (i - 1). Only the report uses it.
+        InvoerString(sender, 379 + 20 * NumberInName(sender))
+        If AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+    End Sub
+
+    Private Sub DriveBoxes_gotfocus(sender As Object, e As EventArgs) Handles CBDriveStyle1.GotFocus, CBDriveStyle2.GotFocus, CBDriveStyle3.GotFocus, CBDriveStyle4.GotFocus,
+            TBDriveName1.GotFocus, TBDriveName2.GotFocus, TBDriveName3.GotFocus, TBDriveName4.GotFocus,
+            TB508maximumload1.GotFocus, TB508maximumload2.GotFocus, TB508maximumload3.GotFocus, TB508maximumload4.GotFocus,
+            TB510offcenterdistance1.GotFocus, TB510offcenterdistance2.GotFocus, TB510offcenterdistance3.GotFocus, TB510offcenterdistance4.GotFocus,
+            TB511offcenterangle1.GotFocus, TB511offcenterangle2.GotFocus, TB511offcenterangle3.GotFocus, TB511offcenterangle4.GotFocus,
+            TbShaftLength1.GotFocus, TbShaftLength2.GotFocus, TbShaftLength3.GotFocus, TbShaftLength4.GotFocus,
+            CB007sealing1.GotFocus, CB007sealing2.GotFocus, CB007sealing3.GotFocus, CB007sealing4.GotFocus,
+            CbServiceF1.GotFocus, CbServiceF2.GotFocus, CbServiceF3.GotFocus, CbServiceF4.GotFocus,
+            CbFlange1.GotFocus, CbFlange2.GotFocus, CbFlange3.GotFocus, CbFlange4.GotFocus,
+            TbBearingSpan1.GotFocus, TbBearingSpan2.GotFocus, TbBearingSpan3.GotFocus, TbBearingSpan4.GotFocus,
+            TbNozzleHeight1.GotFocus, TbNozzleHeight2.GotFocus, TbNozzleHeight3.GotFocus, TbNozzleHeight4.GotFocus,
+            TBdriveMtngHeight1.GotFocus, TBdriveMtngHeight2.GotFocus, TBdriveMtngHeight3.GotFocus, TBdriveMtngHeight4.GotFocus,
+            TbDriveNote1.GotFocus, TbDriveNote2.GotFocus, TbDriveNote3.GotFocus, TbDriveNote4.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    Private Sub CbShaftTypeAndID_gotfocus(sender As Object, e As EventArgs) Handles CbShaftType1.GotFocus, CbShaftType2.GotFocus, CbShaftType3.GotFocus, CbShaftType4.GotFocus,
+            CbShaftID1.GotFocus, CbShaftID2.GotFocus, CbShaftID3.GotFocus, CbShaftID4.GotFocus
+        oldinputtekst = sender.Text
+        ' The size captions follow the type chosen for the same shaft number.
+        Call SetShaftSizeCaptions({AppMain.CbShaftType1, AppMain.CbShaftType2, AppMain.CbShaftType3, AppMain.CbShaftType4}(NumberInName(sender) - 1).Text)
+    End Sub
+
     Private Sub CB041impstyle1_leave(sender As Object, e As EventArgs) Handles CB041impstyle1.Leave
         newinputtekst = sender.Text
         If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub

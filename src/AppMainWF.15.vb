@@ -339,4 +339,112 @@ Partial Public Class AppMainWF
         End If
     End Sub
 
+    ''' <summary>
+    ''' With PreviewEquipment the sparger style pictures open for this set; GrbSpargerStyles.Tag
+    ''' tells the pictures which set they serve. Otherwise the pictures are closed.
+    ''' </summary>
+    Private Sub CB31sparger1_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger1.GotFocus
+        oldinputtekst = sender.Text
+        If PreviewEquipment Then
+            GrbSpargerStyles.Tag = 1
+            SetSpargerStylePanels()
+            CheckSpargerStyleRadioButtons(sender.Text)
+        Else
+            CloseSpargerStylePanels(False)
+        End If
+    End Sub
+    Private Sub CB31sparger2_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger2.GotFocus
+        oldinputtekst = sender.Text
+        If PreviewEquipment Then
+            GrbSpargerStyles.Tag = 2
+            SetSpargerStylePanels()
+            CheckSpargerStyleRadioButtons(sender.Text)
+        Else
+            CloseSpargerStylePanels(False)
+        End If
+    End Sub
+    Private Sub CB31sparger3_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger3.GotFocus
+        oldinputtekst = sender.Text
+        If PreviewEquipment Then
+            GrbSpargerStyles.Tag = 3
+            SetSpargerStylePanels()
+            CheckSpargerStyleRadioButtons(sender.Text)
+        Else
+            CloseSpargerStylePanels(False)
+        End If
+    End Sub
+    Private Sub CB31sparger4_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger4.GotFocus
+        oldinputtekst = sender.Text
+        If PreviewEquipment Then
+            GrbSpargerStyles.Tag = 4
+            SetSpargerStylePanels()
+            CheckSpargerStyleRadioButtons(sender.Text)
+        Else
+            CloseSpargerStylePanels(False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Boxes of sparger set 1 to 4. The name without its number picks the row of set 1; each set
+    ''' takes 15 rows.
+    ''' </summary>
+    Private Sub SpargerBoxes_leave(sender As Object, e As EventArgs) _
+        Handles CB31sparger1.Leave, CB31sparger2.Leave, CB31sparger3.Leave, CB31sparger4.Leave,
+                CB32spargerdirection1.Leave, CB32spargerdirection2.Leave, CB32spargerdirection3.Leave, CB32spargerdirection4.Leave,
+                TB231spargerd1.Leave, TB231spargerd2.Leave, TB231spargerd3.Leave, TB231spargerd4.Leave,
+                TB234nrholes1.Leave, TB234nrholes2.Leave, TB234nrholes3.Leave, TB234nrholes4.Leave,
+                TB236holediameter1.Leave, TB236holediameter2.Leave, TB236holediameter3.Leave, TB236holediameter4.Leave,
+                TB237nrspargers1.Leave, TB237nrspargers2.Leave, TB237nrspargers3.Leave, TB237nrspargers4.Leave,
+                TB237spgoffbottom1.Leave, TB237spgoffbottom2.Leave, TB237spgoffbottom3.Leave, TB237spgoffbottom4.Leave,
+                TB238spgoffbottom1.Leave, TB238spgoffbottom2.Leave, TB238spgoffbottom3.Leave, TB238spgoffbottom4.Leave,
+                TB239fractiongasflow1.Leave, TB239fractiongasflow2.Leave, TB239fractiongasflow3.Leave, TB239fractiongasflow4.Leave,
+                TB45spargerodf1.Leave, TB45spargerodf2.Leave, TB45spargerodf3.Leave, TB45spargerodf4.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+
+        Dim i As Integer = NumberInName(sender) - 1
+        Select Case sender.Name.TrimEnd("1234".ToCharArray)
+            Case "CB31sparger"
+                Call InvoerString(sender, 479 + 15 * i)
+                ' Some styles fix the direction and the number of holes.
+                Call SetSpargerInfo()
+            Case "CB32spargerdirection" : Call InvoerString(sender, 484 + 15 * i)
+            Case "TB231spargerd" : Call InvoerDouble(sender, 481 + 15 * i)
+            Case "TB234nrholes" : Call InvoerInteger(sender, 482 + 15 * i)
+            Case "TB236holediameter" : Call InvoerDouble(sender, 483 + 15 * i)
+            Case "TB237nrspargers" : Call InvoerInteger(sender, 485 + 15 * i)
+            Case "TB237spgoffbottom" : Call InvoerDouble(sender, 486 + 15 * i)
+            Case "TB238spgoffbottom" : Call InvoerDouble(sender, 487 + 15 * i)
+            Case "TB239fractiongasflow" : Call InvoerDouble(sender, 480 + 15 * i)
+            Case "TB45spargerodf" : Call InvoerDouble(sender, 489 + 15 * i)
+        End Select
+        Call CalculateAndLVupdate(DsgnActive)
+    End Sub
+
+    Private Sub SpargerGeometry_gotfocus(sender As Object, e As EventArgs) _
+        Handles CB32spargerdirection1.GotFocus, CB32spargerdirection2.GotFocus, CB32spargerdirection3.GotFocus, CB32spargerdirection4.GotFocus,
+                TB231spargerd1.GotFocus, TB231spargerd2.GotFocus, TB231spargerd3.GotFocus, TB231spargerd4.GotFocus,
+                TB234nrholes1.GotFocus, TB234nrholes2.GotFocus, TB234nrholes3.GotFocus, TB234nrholes4.GotFocus,
+                TB236holediameter1.GotFocus, TB236holediameter2.GotFocus, TB236holediameter3.GotFocus, TB236holediameter4.GotFocus,
+                TB237nrspargers1.GotFocus, TB237nrspargers2.GotFocus, TB237nrspargers3.GotFocus, TB237nrspargers4.GotFocus,
+                TB237spgoffbottom1.GotFocus, TB237spgoffbottom2.GotFocus, TB237spgoffbottom3.GotFocus, TB237spgoffbottom4.GotFocus,
+                TB238spgoffbottom1.GotFocus, TB238spgoffbottom2.GotFocus, TB238spgoffbottom3.GotFocus, TB238spgoffbottom4.GotFocus,
+                TB239fractiongasflow1.GotFocus, TB239fractiongasflow2.GotFocus, TB239fractiongasflow3.GotFocus, TB239fractiongasflow4.GotFocus,
+                TB45spargerodf1.GotFocus, TB45spargerodf2.GotFocus, TB45spargerodf3.GotFocus, TB45spargerodf4.GotFocus
+        Call CloseSpargerStylePanels(False)
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' Both buttons store the pair 476 (automatic) and 477 (manual) from the screen.
+    ''' </summary>
+    Private Sub RB101spargerauto_click(sender As Object, e As EventArgs) Handles RB101spargerauto.Click, RB102spargermanual.Click
+        AllData(476, DsgnActive) = RB101spargerauto.Checked
+        AllData(477, DsgnActive) = RB102spargermanual.Checked
+        Call CloseSpargerStylePanels(False)
+        Call VisibilitySpargerForm()
+        Call SetSpargerInfo()
+        Call CalculateAndLVupdate(DsgnActive)
+    End Sub
+
 End Class

@@ -312,9 +312,93 @@ Partial Public Class AppMainWF
 
     End Sub
 
-    Private Sub TB153nrbaffles3_gotfocus(sender As Object, e As EventArgs) Handles TB153nrbaffles3.GotFocus
+    Private Sub TB153nrbaffles3_gotfocus(sender As Object, e As EventArgs) Handles TB153nrbaffles3.GotFocus, TB154nrbaffles4.GotFocus
         CloseBaffleStylePanels(False)
         oldinputtekst = sender.Text
+    End Sub
+
+    Private Sub ImpellerForm_gotfocus(sender As Object, e As EventArgs) _
+        Handles TB091bladewidth1.GotFocus, TB092bladewidth2.GotFocus, TB093bladewidth3.GotFocus, TB094bladewidth4.GotFocus,
+                TB111bladeangle1.GotFocus, TB112bladeangle2.GotFocus, TB113bladeangle3.GotFocus, TB114bladeangle4.GotFocus,
+                TB121impnr1.GotFocus, TB122impnr2.GotFocus, TB123impnr3.GotFocus, TB124impnr4.GotFocus
+        oldinputtekst = sender.Text
+        CloseAllPreviewPanels()
+    End Sub
+
+    Private Sub TB131firstc1_gotfocus(sender As Object, e As EventArgs) Handles TB131firstc1.GotFocus, TB132firstc2.GotFocus
+        oldinputtekst = sender.Text
+        CheckImpMinC(NumberInName(sender) - 1, DsgnActive)
+        CloseAllPreviewPanels()
+    End Sub
+
+    ''' <summary>
+    ''' Boxes of impeller set 1 to 4. The name after its five-character prefix picks the row of set
+    ''' 1; each set takes 18 rows.
+    ''' </summary>
+    Private Sub ImpellerBoxes_leave(sender As Object, e As EventArgs) _
+        Handles TB091bladewidth1.Leave, TB092bladewidth2.Leave, TB093bladewidth3.Leave, TB094bladewidth4.Leave,
+                TB111bladeangle1.Leave, TB112bladeangle2.Leave, TB113bladeangle3.Leave, TB114bladeangle4.Leave,
+                TB121impnr1.Leave, TB122impnr2.Leave, TB123impnr3.Leave, TB124impnr4.Leave,
+                TB131firstc1.Leave, TB132firstc2.Leave, TB133firstc3.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+
+        Dim i As Integer = NumberInName(sender) - 1
+        Select Case sender.Name.Substring(5).TrimEnd("1234".ToCharArray)
+            Case "bladewidth" : InvoerDouble(sender, 221 + 18 * i)
+            Case "bladeangle" : InvoerDoubleLimit(sender, 223 + 18 * i, 0, 90)   'also stores the matching pitch
+            Case "impnr"
+                InvoerInteger(sender, 224 + 18 * i)
+                ' The order of the clearances depends on the count.
+                ArrangeImpellerClearances(DsgnActive)
+            Case "firstc"
+                ' As TB134firstc4_leave: swapped impeller data uses the limit of slot i + 4.
+                InvoerDoubleSetLimit(sender, 225 + 18 * i, MinImpC(If(ImpellerDataIsSwapped(DsgnActive), i + 4, i), DsgnActive), VesselHeight(DsgnActive))
+        End Select
+        FillImpellerFormLabels()
+        CalculateAndLVupdate(DsgnActive)
+    End Sub
+
+    Private Sub BaffleGeometry_gotfocus(sender As Object, e As EventArgs) _
+        Handles TB161bafflewidth1.GotFocus, TB162bafflewidth2.GotFocus, TB163bafflewidth3.GotFocus, TB164bafflewidth4.GotFocus,
+                TB171bafflethickness1.GotFocus, TB172bafflethickness2.GotFocus, TB173bafflethickness3.GotFocus, TB174bafflethickness4.GotFocus,
+                TB181baffletowall1.GotFocus, TB182baffletowall2.GotFocus, TB183baffletowall3.GotFocus, TB184baffletowall4.GotFocus,
+                TB191bafflebottom1.GotFocus, TB192bafflebottom2.GotFocus, TB193bafflebottom3.GotFocus, TB194bafflebottom4.GotFocus,
+                TB201baffletop1.GotFocus, TB202baffletop2.GotFocus, TB203baffletop3.GotFocus, TB204baffletop4.GotFocus,
+                TB211fblocdeg1.GotFocus, TB212fblocdeg2.GotFocus, TB213fblocdeg3.GotFocus, TB214fblocdeg4.GotFocus,
+                TB215lblocdeg1.GotFocus, TB216lblocdeg2.GotFocus, TB217lblocdeg3.GotFocus, TB218lblocdeg4.GotFocus
+        CloseBaffleStylePanels(False)
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' Boxes of baffle set 1 to 4. The name after its five-character prefix picks the row of set 1;
+    ''' each set takes 11 rows.
+    ''' </summary>
+    Private Sub BaffleBoxes_leave(sender As Object, e As EventArgs) _
+        Handles TB154nrbaffles4.Leave,
+                TB161bafflewidth1.Leave, TB162bafflewidth2.Leave, TB163bafflewidth3.Leave, TB164bafflewidth4.Leave,
+                TB171bafflethickness1.Leave, TB172bafflethickness2.Leave, TB173bafflethickness3.Leave, TB174bafflethickness4.Leave,
+                TB181baffletowall1.Leave, TB182baffletowall2.Leave, TB183baffletowall3.Leave, TB184baffletowall4.Leave,
+                TB191bafflebottom1.Leave, TB192bafflebottom2.Leave, TB193bafflebottom3.Leave, TB194bafflebottom4.Leave,
+                TB201baffletop1.Leave, TB202baffletop2.Leave, TB203baffletop3.Leave, TB204baffletop4.Leave,
+                TB211fblocdeg1.Leave, TB212fblocdeg2.Leave, TB213fblocdeg3.Leave, TB214fblocdeg4.Leave,
+                TB215lblocdeg1.Leave, TB216lblocdeg2.Leave, TB217lblocdeg3.Leave, TB218lblocdeg4.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+
+        Dim i As Integer = NumberInName(sender) - 1
+        Select Case sender.Name.Substring(5).TrimEnd("1234".ToCharArray)
+            Case "nrbaffles" : InvoerInteger(sender, 293 + 11 * i)
+            Case "bafflewidth" : InvoerDouble(sender, 294 + 11 * i)
+            Case "bafflethickness" : InvoerDouble(sender, 295 + 11 * i)
+            Case "baffletowall" : InvoerDouble(sender, 296 + 11 * i)
+            Case "bafflebottom" : InvoerDouble(sender, 297 + 11 * i)
+            Case "baffletop" : InvoerDouble(sender, 298 + 11 * i)
+            Case "fblocdeg" : InvoerDouble(sender, 299 + 11 * i)
+            Case "lblocdeg" : InvoerDouble(sender, 300 + 11 * i)
+        End Select
+        CalculateAndLVupdate(DsgnActive)
     End Sub
 
 End Class

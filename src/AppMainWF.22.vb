@@ -191,6 +191,49 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.Text
     End Sub
 
+    Private Sub CB50solidmaterialname_leave(sender As Object, e As EventArgs) Handles CB50solidmaterialname.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerString(sender, 120)
+            ' A material from the list sets flag 1109, as the TabSolids tab selection does, and its
+            ' listed density in slot 652; the fill then locks the density box.
+            AllData(1109, DsgnActive) = False
+            For i = 0 To 16
+                If SolidParticleName(i) = SolidMaterialName(DsgnActive) Then
+                    AllData(1109, DsgnActive) = True
+                    AllData(652, DsgnActive) = SolidParticleDensity(i)
+                End If
+            Next
+            ParticleFSVDisplay()
+            ParticleVolFracDisplay()
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub CB348particlediacalc_leave(sender As Object, e As EventArgs) Handles CB348particlediacalc.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            ' Slot 121 is also written on selection; ParticleSizeDisplay shows or hides the size
+            ' distribution inputs for it.
+            InvoerString(sender, 121)
+            ParticleSizeDisplay()
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub CB80solidsafety_leave(sender As Object, e As EventArgs) Handles CB80solidsafety.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            ' As the gas and liquid margins of safety, this text is used only by the report.
+            InvoerString(sender, 133)
+            If AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub SolidsCombos_gotfocus(sender As Object, e As EventArgs) Handles CB50solidmaterialname.GotFocus, CB348particlediacalc.GotFocus, CB80solidsafety.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
 
     ''' <summary>
     ''' Three checkboxes mirror the gas dispersion flag in slot 30. Click handlers also recalculate.

@@ -47,6 +47,106 @@ Partial Public Class AppMainWF
         If DrawingVisible() Then DrawTankSketch(DsgnActive, 0)
     End Sub
 
+    Private Sub DraftTubeAndStageDivider_gotfocus(sender As Object, e As EventArgs) Handles TB411dtidtop1.GotFocus, TB412dtidtop2.GotFocus, TB413dtidtop3.GotFocus, TB414dtidtop4.GotFocus,
+            TB421dtidbottom1.GotFocus, TB422dtidbottom2.GotFocus, TB423dtidbottom3.GotFocus, TB424dtidbottom4.GotFocus,
+            TB431dtoffbottom1.GotFocus, TB432dtoffbottom2.GotFocus, TB433dtoffbottom3.GotFocus, TB434dtoffbottom4.GotFocus,
+            TB441dtheight1.GotFocus, TB442dtheight2.GotFocus, TB443dtheight3.GotFocus, TB444dtheight4.GotFocus,
+            TB451dtthickness1.GotFocus, TB452dtthickness2.GotFocus, TB453dtthickness3.GotFocus, TB454dtthickness4.GotFocus,
+            TB480statoroffbottom.GotFocus, TB481statorheight.GotFocus, TB271nrdividers1.GotFocus, TB272nrdividers2.GotFocus,
+            TB273nrdividers3.GotFocus, TB274nrdividers4.GotFocus, TB281dividerthickness1.GotFocus, TB282dividerthickness2.GotFocus,
+            TB283dividerthickness3.GotFocus, TB284dividerthickness4.GotFocus, TB291dividerid1.GotFocus, TB292dividerid2.GotFocus,
+            TB293dividerid3.GotFocus, TB294dividerid4.GotFocus, TB301dividerod1.GotFocus, TB302dividerod2.GotFocus,
+            TB303dividerod3.GotFocus, TB304dividerod4.GotFocus, TB401dividerbottom1.GotFocus, TB402dividerbottom2.GotFocus,
+            TB403dividerbottom3.GotFocus, TB404dividerbottom4.GotFocus, TB405dividerbottom5.GotFocus, TB402dividerbottom6.GotFocus,
+            TB407dividerbottom7.GotFocus, TB408dividerbottom8.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' Draft tube 1 uses 364-368 and the stator 376-377; tubes 2-4 start at 379, 385 and 391.
+    ''' Stage divider set n uses 337-341 + 7 x (n - 1); the set-2 last off-bottom box is TB402dividerbottom6.
+    ''' </summary>
+    Private Sub DraftTubeAndStageDivider_leave(sender As Object, e As EventArgs) Handles TB411dtidtop1.Leave, TB412dtidtop2.Leave, TB413dtidtop3.Leave, TB414dtidtop4.Leave,
+            TB421dtidbottom1.Leave, TB422dtidbottom2.Leave, TB423dtidbottom3.Leave, TB424dtidbottom4.Leave,
+            TB431dtoffbottom1.Leave, TB432dtoffbottom2.Leave, TB433dtoffbottom3.Leave, TB434dtoffbottom4.Leave,
+            TB441dtheight1.Leave, TB442dtheight2.Leave, TB443dtheight3.Leave, TB444dtheight4.Leave,
+            TB451dtthickness1.Leave, TB452dtthickness2.Leave, TB453dtthickness3.Leave, TB454dtthickness4.Leave,
+            TB480statoroffbottom.Leave, TB481statorheight.Leave, TB281dividerthickness1.Leave, TB282dividerthickness2.Leave,
+            TB283dividerthickness3.Leave, TB284dividerthickness4.Leave, TB291dividerid1.Leave, TB292dividerid2.Leave,
+            TB293dividerid3.Leave, TB294dividerid4.Leave, TB301dividerod1.Leave, TB302dividerod2.Leave,
+            TB303dividerod3.Leave, TB304dividerod4.Leave, TB401dividerbottom1.Leave, TB402dividerbottom2.Leave,
+            TB403dividerbottom3.Leave, TB404dividerbottom4.Leave, TB405dividerbottom5.Leave, TB402dividerbottom6.Leave,
+            TB407dividerbottom7.Leave, TB408dividerbottom8.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TB411dtidtop1" : row = 364
+            Case "TB412dtidtop2" : row = 379
+            Case "TB413dtidtop3" : row = 385
+            Case "TB414dtidtop4" : row = 391
+            Case "TB421dtidbottom1" : row = 365
+            Case "TB422dtidbottom2" : row = 380
+            Case "TB423dtidbottom3" : row = 386
+            Case "TB424dtidbottom4" : row = 392
+            Case "TB431dtoffbottom1" : row = 366
+            Case "TB432dtoffbottom2" : row = 381
+            Case "TB433dtoffbottom3" : row = 387
+            Case "TB434dtoffbottom4" : row = 393
+            Case "TB441dtheight1" : row = 367
+            Case "TB442dtheight2" : row = 382
+            Case "TB443dtheight3" : row = 388
+            Case "TB444dtheight4" : row = 394
+            Case "TB451dtthickness1" : row = 368
+            Case "TB452dtthickness2" : row = 383
+            Case "TB453dtthickness3" : row = 389
+            Case "TB454dtthickness4" : row = 395
+            Case "TB480statoroffbottom" : row = 376
+            Case "TB481statorheight" : row = 377
+            Case "TB281dividerthickness1" : row = 337
+            Case "TB282dividerthickness2" : row = 344
+            Case "TB283dividerthickness3" : row = 351
+            Case "TB284dividerthickness4" : row = 358
+            Case "TB291dividerid1" : row = 338
+            Case "TB292dividerid2" : row = 345
+            Case "TB293dividerid3" : row = 352
+            Case "TB294dividerid4" : row = 359
+            Case "TB301dividerod1" : row = 339
+            Case "TB302dividerod2" : row = 346
+            Case "TB303dividerod3" : row = 353
+            Case "TB304dividerod4" : row = 360
+            Case "TB401dividerbottom1" : row = 340
+            Case "TB402dividerbottom2" : row = 347
+            Case "TB403dividerbottom3" : row = 354
+            Case "TB404dividerbottom4" : row = 361
+            Case "TB405dividerbottom5" : row = 341
+            Case "TB402dividerbottom6" : row = 348
+            Case "TB407dividerbottom7" : row = 355
+            Case "TB408dividerbottom8" : row = 362
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerDouble(sender, row)
+            CalculateAndLVupdate(DsgnActive)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Number of stage dividers, set n at 336 + 7 x (n - 1).
+    ''' </summary>
+    Private Sub TBnrdividers_leave(sender As Object, e As EventArgs) Handles TB271nrdividers1.Leave, TB272nrdividers2.Leave, TB273nrdividers3.Leave, TB274nrdividers4.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TB271nrdividers1" : row = 336
+            Case "TB272nrdividers2" : row = 343
+            Case "TB273nrdividers3" : row = 350
+            Case "TB274nrdividers4" : row = 357
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerInteger(sender, row)
+            CalculateAndLVupdate(DsgnActive)
+        End If
+    End Sub
+
     Private Sub CB251spargerset1_Clicked(sender As Object, e As EventArgs) Handles Ck251spargerset1.Click
         ' Sparger sets are fifteen apart: set n is at 478 + 15 × (n − 1), so set 3 is at 508.
         AllData(478, DsgnActive) = AppMain.Ck251spargerset1.Checked.ToString

@@ -589,6 +589,22 @@ Partial Public Class AppMainWF
         FillFormsFromAllData(DsgnActive)
     End Sub
 
+    Private Sub TBaddition_gotfocus(sender As Object, e As EventArgs) Handles TB470additiondensity.GotFocus, TB471additionviscosity.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' The specified addition density (211) and viscosity (212) refresh the blend times as RB043specify does.
+    ''' </summary>
+    Private Sub TBaddition_leave(sender As Object, e As EventArgs) Handles TB470additiondensity.Leave, TB471additionviscosity.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerDouble(sender, If(sender Is TB470additiondensity, 211, 212))
+            CalcBlendTime(DsgnActive)
+            FillFormsFromAllData(DsgnActive)
+        End If
+    End Sub
+
 
     Private Sub RB088bdauto_click(sender As Object, e As EventArgs) Handles RbBafflesAutomatic.Click
         CloseBaffleStylePanels(False)

@@ -108,6 +108,36 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.Text
     End Sub
 
+    Private Sub DTlabelentry_gotfocus(sender As Object, e As EventArgs) Handles DTlabelentry.GotFocus, DtLabelEntry2.GotFocus, DTcommententry.GotFocus, DtCommentEntry2.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' The tag (649) and comment (650) each have a box under the design list and one on the
+    ''' application tab; the other box and the list row are brought up to date.
+    ''' </summary>
+    Private Sub DTlabelentry_leave(sender As Object, e As EventArgs) Handles DTlabelentry.Leave, DtLabelEntry2.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerString(sender, 649)
+            DTlabelentry.Text = sender.Text
+            DtLabelEntry2.Text = sender.Text
+            UpdateOneRowInLvData(DsgnActive)
+            If AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub DTcommententry_leave(sender As Object, e As EventArgs) Handles DTcommententry.Leave, DtCommentEntry2.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerString(sender, 650)
+            DTcommententry.Text = sender.Text
+            DtCommentEntry2.Text = sender.Text
+            UpdateOneRowInLvData(DsgnActive)
+            If AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+        End If
+    End Sub
+
 #End Region
 #Region "Menu Items"
 

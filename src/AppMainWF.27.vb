@@ -66,6 +66,11 @@ Partial Public Class AppMainWF
         CloseAllPreviewPanels()
         AppMain.TabControlProcess.SelectedTab = TabHeat2
     End Sub
+    Private Sub TgMechanical_Click(sender As Object, e As EventArgs) Handles TgMechanical.Click
+        TabControlProcess.Focus()
+        CloseAllPreviewPanels()
+        AppMain.TabControlProcess.SelectedTab = TabMechanical
+    End Sub
     Private Sub TgGasDispersionBtn_Click(sender As Object, e As EventArgs) Handles TgGasDispersionBtn.Click
         CloseAllPreviewPanels()
         AppMain.TabControlProcess.SelectedTab = TabGasFlow
@@ -271,6 +276,15 @@ Partial Public Class AppMainWF
         If Trim(newinputtekst) <> Trim(oldinputtekst) Then
             UndoMakeCopy()
             AllData(1225, DsgnActive) = Trim(sender.text)
+            If CStr(AppMain.TabControlRight.SelectedTab.Name) = "TabReportList" Then WriteReportFile(DsgnActive)
+        End If
+    End Sub
+    Private Sub TbDriveNote3_Leave(sender As Object, e As EventArgs) Handles TbDriveNote3.Leave, TbDriveNote4.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            UndoMakeCopy()
+            ' The note of drive i is row 1223 + i.
+            AllData(1223 + NumberInName(sender), DsgnActive) = Trim(sender.text)
             If CStr(AppMain.TabControlRight.SelectedTab.Name) = "TabReportList" Then WriteReportFile(DsgnActive)
         End If
     End Sub

@@ -420,7 +420,7 @@ Partial Public Class AppMainWF
 
     End Sub
 
-    Private Sub TB043amount04_gotfocus(sender As System.Object, e As System.EventArgs) Handles TB043amount04.GotFocus
+    Private Sub TB043amount04_gotfocus(sender As System.Object, e As System.EventArgs) Handles TB043amount04.GotFocus, TB044amount05.GotFocus, TB045amount06.GotFocus, TB046amount07.GotFocus, TB047amount08.GotFocus, TB048amount09.GotFocus
         oldinputtekst = sender.Text
     End Sub
 
@@ -435,6 +435,61 @@ Partial Public Class AppMainWF
             CalculateAndLVupdateNoDrawing(DsgnActive)   'do not draw, because this is done in the RecalcAndDrawIfVisible wich makes the spreadsheet reload
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Amounts 06 to 09 are stored in 114 to 117, and the percent passing sieve 1 to 10 in 1599 to
+    ''' 1608, 10 slots after its aperture size.
+    ''' </summary>
+    Private Sub AmountsAndPctPassed_leave(sender As System.Object, e As System.EventArgs) Handles TB045amount06.Leave, TB046amount07.Leave, TB047amount08.Leave, TB048amount09.Leave,
+            TbSievePctPassed1.Leave, TbSievePctPassed2.Leave, TbSievePctPassed3.Leave, TbSievePctPassed4.Leave, TbSievePctPassed5.Leave,
+            TbSievePctPassed6.Leave, TbSievePctPassed7.Leave, TbSievePctPassed8.Leave, TbSievePctPassed9.Leave, TbSievePctPassed10.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            If sender.Name.StartsWith("TbSievePctPassed") Then InvoerDouble(sender, 1598 + NumberInName(sender)) Else InvoerDouble(sender, 108 + NumberInName(sender))
+            ParticleSizeDisplay()
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Characteristic diameters D10 to D90 are stored in 1579 to 1587, sieve sizes 1 to 10 in 1589
+    ''' to 1598.
+    ''' </summary>
+    Private Sub CharDAndSieveSizes_leave(sender As System.Object, e As System.EventArgs) Handles CbD10Value.Leave, CbD20Value.Leave, CbD30Value.Leave, CbD40Value.Leave, CbD50Value.Leave,
+            CbD60Value.Leave, CbD70Value.Leave, CbD80Value.Leave, CbD90Value.Leave,
+            CbSieveD1.Leave, CbSieveD2.Leave, CbSieveD3.Leave, CbSieveD4.Leave, CbSieveD5.Leave,
+            CbSieveD6.Leave, CbSieveD7.Leave, CbSieveD8.Leave, CbSieveD9.Leave, CbSieveD10.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+        If sender.Name.StartsWith("CbSieveD") Then ProcessParticleSizeInput(sender, 1588 + NumberInName(sender)) Else ProcessParticleSizeInput(sender, 1578 + Val(Mid(sender.Name, 4, 1)))
+    End Sub
+
+    Private Sub ParticleSizeBoxes_gotfocus(sender As System.Object, e As System.EventArgs) Handles CbD10Value.GotFocus, CbD20Value.GotFocus, CbD30Value.GotFocus, CbD40Value.GotFocus, CbD50Value.GotFocus,
+            CbD60Value.GotFocus, CbD70Value.GotFocus, CbD80Value.GotFocus, CbD90Value.GotFocus,
+            CbSieveD1.GotFocus, CbSieveD2.GotFocus, CbSieveD3.GotFocus, CbSieveD4.GotFocus, CbSieveD5.GotFocus,
+            CbSieveD6.GotFocus, CbSieveD7.GotFocus, CbSieveD8.GotFocus, CbSieveD9.GotFocus, CbSieveD10.GotFocus,
+            TbSievePctPassed1.GotFocus, TbSievePctPassed2.GotFocus, TbSievePctPassed3.GotFocus, TbSievePctPassed4.GotFocus, TbSievePctPassed5.GotFocus,
+            TbSievePctPassed6.GotFocus, TbSievePctPassed7.GotFocus, TbSievePctPassed8.GotFocus, TbSievePctPassed9.GotFocus, TbSievePctPassed10.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    Private Sub CkD10_Click(sender As System.Object, e As System.EventArgs) Handles CkD10.Click, CkD20.Click, CkD30.Click, CkD40.Click, CkD50.Click, CkD60.Click, CkD70.Click, CkD80.Click, CkD90.Click
+        ' D10 to D90 are switched on in 1568 to 1576, 11 slots before their diameters.
+        InvoerBoolean(sender, 1567 + Val(Mid(sender.Name, 4, 1)))
+        VisibilityParticleFormCheckBoxes()
+        ParticleSizeDisplay()
+        CalculateAndLVupdateNoDrawing(DsgnActive)
+    End Sub
+
+    Private Sub RbParticleSizeMethod_Click(sender As System.Object, e As System.EventArgs) Handles RbSieve.Click, RbSizeRanges.Click, RbCharacteristicD.Click
+        UndoMakeCopy()
+        ' Row 1609 holds the method: "SA" sieve analysis, "SR" size ranges, "CD" characteristic diameters.
+        If sender Is AppMain.RbSieve Then AllData(1609, DsgnActive) = "SA"
+        If sender Is AppMain.RbSizeRanges Then AllData(1609, DsgnActive) = "SR"
+        If sender Is AppMain.RbCharacteristicD Then AllData(1609, DsgnActive) = "CD"
+        ParticleSizeDisplay()
+        CalculateAndLVupdateNoDrawing(DsgnActive)
     End Sub
 
 #End Region

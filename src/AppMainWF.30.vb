@@ -15,6 +15,16 @@ Partial Public Class AppMainWF
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A click on an impeller option button sets that type; the button is already checked.
+    ''' </summary>
+    Private Sub ImpRb_Click(sender As Object, e As EventArgs) _
+        Handles ImpRb01.Click, ImpRb02.Click, ImpRb03.Click, ImpRb04.Click, ImpRb05.Click, ImpRb06.Click, ImpRb07.Click, ImpRb08.Click, ImpRb09.Click,
+                ImpRb10.Click, ImpRb11.Click, ImpRb12.Click, ImpRb13.Click, ImpRb14.Click, ImpRb15.Click, ImpRb16.Click, ImpRb17.Click, ImpRb18.Click,
+                ImpRb19.Click, ImpRb20.Click, ImpRb21.Click, ImpRb22.Click, ImpRb23.Click, ImpRb24.Click, ImpRb25.Click, ImpRb26.Click
+        SetImpTypeFromGraphicalSelection(sender, e)
+    End Sub
+
     ' Graphical overview selection logic (radio-button mirror)
     Private Sub ImpBox01_Click(sender As Object, e As EventArgs) _
         Handles ImpBox01.Click

@@ -547,6 +547,39 @@ Partial Public Class AppMainWF
         End If
     End Sub
 
+    ''' <summary>
+    ''' The other drive-data boxes, as CbMdMotorSpeed0_Leave. Each field has four rows, one per
+    ''' drive; column 0 (single-drive layout) and column 1 both write drive 1's row.
+    ''' </summary>
+    Private Sub CbMdDriveData_Leave(sender As Object, e As EventArgs) Handles CbMdMotorSpeed1.Leave, CbMdMotorSpeed2.Leave, CbMdMotorSpeed3.Leave, CbMdMotorSpeed4.Leave,
+            TbMdSpeedRange0.Leave, TbMdSpeedRange1.Leave, TbMdSpeedRange2.Leave, TbMdSpeedRange3.Leave, TbMdSpeedRange4.Leave,
+            CbMdVoltageHz0.Leave, CbMdVoltageHz1.Leave, CbMdVoltageHz2.Leave, CbMdVoltageHz3.Leave, CbMdVoltageHz4.Leave,
+            CbMdMotorCover0.Leave, CbMdMotorCover1.Leave, CbMdMotorCover2.Leave, CbMdMotorCover3.Leave, CbMdMotorCover4.Leave,
+            CbMdGearboxStyle0.Leave, CbMdGearboxStyle1.Leave, CbMdGearboxStyle2.Leave, CbMdGearboxStyle3.Leave, CbMdGearboxStyle4.Leave,
+            CbMdPaintSystem0.Leave, CbMdPaintSystem1.Leave, CbMdPaintSystem2.Leave, CbMdPaintSystem3.Leave, CbMdPaintSystem4.Leave,
+            CbMdColor0.Leave, CbMdColor1.Leave, CbMdColor2.Leave, CbMdColor3.Leave, CbMdColor4.Leave,
+            CbMdLubrication0.Leave, CbMdLubrication1.Leave, CbMdLubrication2.Leave, CbMdLubrication3.Leave, CbMdLubrication4.Leave,
+            CbFlangeRating1.Leave, CbFlangeRating2.Leave, CbFlangeRating3.Leave, CbFlangeRating4.Leave
+        Dim i As Integer = Math.Max(0, NumberInName(sender) - 1)
+        Dim id As Integer
+        Select Case sender.Name.TrimEnd("01234".ToCharArray)
+            Case "CbMdMotorSpeed" : id = 1637 + i
+            Case "TbMdSpeedRange" : id = 1641 + i
+            Case "CbMdVoltageHz" : id = 1645 + i
+            Case "CbMdMotorCover" : id = 1649 + i
+            Case "CbMdGearboxStyle" : id = 1653 + i
+            Case "CbMdPaintSystem" : id = 1657 + i
+            Case "CbMdColor" : id = 1661 + i
+            Case "CbMdLubrication" : id = 1665 + i
+            Case "CbFlangeRating" : id = 1669 + i
+        End Select
+        If Not sender.text = AllData(id, DsgnActive) Then
+            Call UndoMakeCopy()
+            AllData(id, DsgnActive) = sender.text.trim
+            If AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then Call WriteReportFile(DsgnActive)
+        End If
+    End Sub
+
 
 #End Region   'Motor Speed input Leave_tb12pb
 

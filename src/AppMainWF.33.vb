@@ -38,6 +38,28 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.Text
     End Sub
 
+    ''' <summary>
+    ''' As TbAddNote4_leave. Note 1 is stored in 1548, note 2 in 1549 and note 3 in 1546.
+    ''' </summary>
+    Private Sub CbAddNote1_leave(sender As Object, e As EventArgs) Handles CbAddNote1.Leave, CbAddNote2.Leave, TbAddNote3.Leave
+        newinputtekst = sender.Text
+        If Not Trim(newinputtekst) = Trim(oldinputtekst) Then
+            AllData(If(sender Is CbAddNote1, 1548, If(sender Is CbAddNote2, 1549, 1546)), DsgnActive) = Trim(sender.text)
+            If AppMainCODE.AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The additional-information flags are stored in 1536 to 1545, in the order of this list.
+    ''' </summary>
+    Private Sub CkAddInfo_Clicked(sender As Object, e As EventArgs) _
+        Handles CkAddImpAtLiqLevel.Click, CkAddSettledSolids.Click, CkAddMixWhileDraining.Click, CkAddSolidsImpact.Click, CkAddBoiling.Click,
+                CkAddLargeVolumeSolids.Click, CkAddSurfaceVortex.Click, CkAddFoaming.Click, CkWaterTreatment.Click, CkAddChlorine.Click
+        InvoerBoolean(sender, 1536 + Array.IndexOf({CkAddImpAtLiqLevel, CkAddSettledSolids, CkAddMixWhileDraining, CkAddSolidsImpact, CkAddBoiling,
+                                                    CkAddLargeVolumeSolids, CkAddSurfaceVortex, CkAddFoaming, CkWaterTreatment, CkAddChlorine}, sender))
+        CalculateAndLVupdateNoDrawing(DsgnActive)
+    End Sub
+
 
     '============================= Mechanical Handlers in-designer-series =============================
     Private Sub TbMdWettedPartsNote_Leave(sender As Object, e As EventArgs) Handles TbMdWettedPartsNote.Leave
@@ -67,6 +89,69 @@ Partial Public Class AppMainWF
         AllData(1675, DsgnActive) = sender.checked
         VisibilityMechanicalForm()
         If AppMainCODE.AppMain.TabControlRight.SelectedTab.Name = "TabReportList" Then WriteReportFile(DsgnActive)
+    End Sub
+
+    Private Sub CkDetailedMechanical_Clicked(sender As Object, e As EventArgs) Handles CkDetailedMechanical.Click
+        InvoerBoolean(sender, 1494)
+        VisibilityMechanicalForm()
+        VisibilityDriveForm()
+        CalculateAndLVupdate(DsgnActive)
+    End Sub
+
+    ''' <summary>
+    ''' Either weight button stores whether the impeller weights are user specified.
+    ''' </summary>
+    Private Sub RbWeightSpecify_clicked(sender As Object, e As EventArgs) Handles RbWeightSpecify.Click, RbWeightCalculate.Click
+        AllData(1495, DsgnActive) = RbWeightSpecify.Checked
+        VisibilityMechanicalForm()
+        CalculateAndLVupdate(DsgnActive)
+    End Sub
+
+    Private Sub ImpellerWeightThicknessWettedParts_gotfocus(sender As Object, e As EventArgs) Handles TbImpWeight1.GotFocus, TbImpWeight2.GotFocus, TbImpWeight3.GotFocus, TbImpWeight4.GotFocus,
+            TbImpWeight5.GotFocus, TbImpWeight6.GotFocus, TbImpWeight7.GotFocus, TbImpWeight8.GotFocus,
+            TbThick1.GotFocus, TbThick2.GotFocus, TbThick3.GotFocus, TbThick4.GotFocus,
+            TbThick5.GotFocus, TbThick6.GotFocus, TbThick7.GotFocus, TbThick8.GotFocus,
+            TbWPdensity.GotFocus, TbWPelasticity.GotFocus, TbWPYield.GotFocus, TbWPtensile.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' Impeller weights 1-8 (1486-1493, kept only while RbWeightSpecify is on), blade thickness
+    ''' 1-8 and the wetted-parts material properties (1482-1485).
+    ''' </summary>
+    Private Sub ImpellerWeightThicknessWettedParts_leave(sender As Object, e As EventArgs) Handles TbImpWeight1.Leave, TbImpWeight2.Leave, TbImpWeight3.Leave, TbImpWeight4.Leave,
+            TbImpWeight5.Leave, TbImpWeight6.Leave, TbImpWeight7.Leave, TbImpWeight8.Leave,
+            TbThick1.Leave, TbThick2.Leave, TbThick3.Leave, TbThick4.Leave,
+            TbThick5.Leave, TbThick6.Leave, TbThick7.Leave, TbThick8.Leave,
+            TbWPdensity.Leave, TbWPelasticity.Leave, TbWPYield.Leave, TbWPtensile.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TbImpWeight1" : row = 1486
+            Case "TbImpWeight2" : row = 1487
+            Case "TbImpWeight3" : row = 1488
+            Case "TbImpWeight4" : row = 1489
+            Case "TbImpWeight5" : row = 1490
+            Case "TbImpWeight6" : row = 1491
+            Case "TbImpWeight7" : row = 1492
+            Case "TbImpWeight8" : row = 1493
+            Case "TbThick1" : row = 222
+            Case "TbThick2" : row = 240
+            Case "TbThick3" : row = 258
+            Case "TbThick4" : row = 276
+            Case "TbThick5" : row = 665
+            Case "TbThick6" : row = 683
+            Case "TbThick7" : row = 701
+            Case "TbThick8" : row = 719
+            Case "TbWPdensity" : row = 1482
+            Case "TbWPelasticity" : row = 1483
+            Case "TbWPYield" : row = 1484
+            Case "TbWPtensile" : row = 1485
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerDouble(sender, row)
+            CalculateAndLVupdate(DsgnActive)
+        End If
     End Sub
 
     Private Sub TsDrawSolids_Click(sender As Object, e As EventArgs) Handles TsDrawSolids.Click
@@ -203,7 +288,7 @@ Partial Public Class AppMainWF
         End If
     End Sub
 
-    Private Sub LvDesignList_GotFocus(sender As Object, e As EventArgs) Handles LVdesignlist.GotFocus
+    Private Sub LvDesignList_GotFocus(sender As Object, e As EventArgs) Handles LVdesignlist.GotFocus, LVdesignlist.Click
         ' Nothing is closed during start-up or after a failed launch.
         If Starting Or Not SuccessfulLaunch Then Exit Sub
         Select Case TabControlProcess.SelectedTab.Name
@@ -433,8 +518,48 @@ Partial Public Class AppMainWF
         End If
     End Sub
 
-    Private Sub LbThrmOutflowTWall_gotfocus(sender As Object, e As EventArgs) Handles LbThrmOutflowTWall.GotFocus
+    Private Sub LbThrmOutflowTWall_gotfocus(sender As Object, e As EventArgs) Handles LbThrmOutflowTWall.GotFocus, LbThrmOutflowTBottom.GotFocus, LbThrmOutflowTCoils.GotFocus
         oldinputtekst = sender.Text
+    End Sub
+
+    Private Sub TbThrmFlowAndStreams_gotfocus(sender As Object, e As EventArgs) Handles TbThrmTotalFlowWall.GotFocus, TbThrmTotalFlowBottom.GotFocus, TbThrmTotalFlowCoils.GotFocus, TbThrmNrStreamsWall.GotFocus,
+            TbThrmNrStreamsBottom.GotFocus, TbThrmNrStreamsCoils.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    ''' <summary>
+    ''' Same pattern as the inlet temperatures: total heat-transfer-fluid flows 1694-1696 and the
+    ''' bottom and coil outflow temperatures 1692-1693.
+    ''' </summary>
+    Private Sub TbThrmTotalFlowAndOutflowT_leave(sender As Object, e As EventArgs) Handles TbThrmTotalFlowWall.Leave, TbThrmTotalFlowBottom.Leave, TbThrmTotalFlowCoils.Leave, LbThrmOutflowTBottom.Leave,
+            LbThrmOutflowTCoils.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TbThrmTotalFlowWall" : row = 1694
+            Case "TbThrmTotalFlowBottom" : row = 1695
+            Case "TbThrmTotalFlowCoils" : row = 1696
+            Case "LbThrmOutflowTBottom" : row = 1692
+            Case "LbThrmOutflowTCoils" : row = 1693
+        End Select
+        newinputtekst = sender.Text
+        If Not Trim(newinputtekst) = Trim(oldinputtekst) Then
+            InvoerDouble(sender, row)
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub TbThrmNrStreams_leave(sender As Object, e As EventArgs) Handles TbThrmNrStreamsWall.Leave, TbThrmNrStreamsBottom.Leave, TbThrmNrStreamsCoils.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TbThrmNrStreamsWall" : row = 1697
+            Case "TbThrmNrStreamsBottom" : row = 1698
+            Case "TbThrmNrStreamsCoils" : row = 1699
+        End Select
+        newinputtekst = sender.Text
+        If Not Trim(newinputtekst) = Trim(oldinputtekst) Then
+            InvoerInteger(sender, row)
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
     End Sub
 
 End Class

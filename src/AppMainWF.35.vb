@@ -34,6 +34,28 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.text
 
     End Sub
+    Private Sub ThermalCalibration_Leave(sender As Object, e As EventArgs) Handles TbThrmEffectivenessWalls.Leave, TbThrmEffectivenessBottom.Leave, TbThrmEffectivenessCoils.Leave,
+            TbFilmHtcCalibrationWalls.Leave, TbFilmHtcCalibrationBottom.Leave, TbFilmHtcCalibrationCoils.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TbThrmEffectivenessWalls" : row = 1703
+            Case "TbThrmEffectivenessBottom" : row = 1704
+            Case "TbThrmEffectivenessCoils" : row = 1705
+            Case "TbFilmHtcCalibrationWalls" : row = 1862
+            Case "TbFilmHtcCalibrationBottom" : row = 1863
+            Case "TbFilmHtcCalibrationCoils" : row = 1864
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) = Trim(oldinputtekst) Then Exit Sub
+        ' The heat-transfer-rate (1703-1705) and film-coefficient (1862-1864) factors are limited to 0.0 to 10.0.
+        InvoerDoubleLimit(sender, row, 0.0, 10.0)
+        CalculateAndLVupdateNoDrawing(DsgnActive)
+    End Sub
+    Private Sub ThermalCalibration_GotFocus(sender As Object, e As EventArgs) Handles TbThrmEffectivenessWalls.GotFocus, TbThrmEffectivenessBottom.GotFocus, TbThrmEffectivenessCoils.GotFocus,
+            TbFilmHtcCalibrationWalls.GotFocus, TbFilmHtcCalibrationBottom.GotFocus, TbFilmHtcCalibrationCoils.GotFocus
+        oldinputtekst = sender.text
+    End Sub
+
     Private Sub CkCustomFilmHTCadjustment_Clicked(sender As Object, e As EventArgs) Handles CkCustomFilmHTCadjustment.Click
 
         AllData(1892, DsgnActive) = sender.checked
@@ -113,7 +135,7 @@ Partial Public Class AppMainWF
 
 #Region "Drive Shaft Size from Shaft Drive UserControl"
 
-    Private Sub BtnDrive_Click(sender As Object, e As EventArgs) Handles BtnDrive.Click 'Drive Design drive
+    Private Sub BtnDrive_Click(sender As Object, e As EventArgs) Handles BtnDrive.Click, Button1Drive.Click 'Drive Design drive
         ' Layout is suspended so the two tab changes in a row are laid out only once.
         AppMain.TabControlProcess.SuspendLayout()
         ' Selecting a different tab first means setting TabDrive2 always changes the selection, so
@@ -524,6 +546,14 @@ Partial Public Class AppMainWF
 
         VisibilityDriveForm()
 
+    End Sub
+
+    Private Sub CkAutoAdjustShaftLength_Click(sender As Object, e As EventArgs) Handles CkAutoAdjustShaftLength1.Click, CkAutoAdjustShaftLength2.Click, CkAutoAdjustShaftLength3.Click, CkAutoAdjustShaftLength4.Click
+        UndoMakeCopy()
+        ' Shaft i's flag is row 1415 + 9 (i - 1); VisibilityDriveForm then locks or frees its length box.
+        AllData(1406 + 9 * NumberInName(sender), DsgnActive) = sender.checked
+        CalculateAndLVupdate(DsgnActive)
+        VisibilityDriveForm()
     End Sub
 #End Region
 

@@ -109,10 +109,29 @@ Partial Public Class AppMainWF
         VisibilityThermalForm()
         AppMain.TabControlProcess.SelectedTab = TabThermal
     End Sub
+    Private Sub MechanicalMenuItem_Click(sender As Object, e As EventArgs) Handles MechanicalMenuItem.Click
+        VisibilityMechanicalForm()
+        AppMain.TabControlProcess.SelectedTab = TabMechanical
+    End Sub
+    ''' <summary>
+    ''' The toolbar buttons and Edit menu items do what Ctrl+Z and Ctrl+Y do in Appmain_keydown.
+    ''' </summary>
+    Private Sub TGUndo_Click(sender As Object, e As EventArgs) Handles TGUndo.Click, TsMenuUndo.Click
+        If AppMain.TGUndo.Enabled Then
+            InterfaceUndoRedo.UndoNow()
+            DesignList.CalculateAndLVupdate(DsgnActive)
+        End If
+    End Sub
+    Private Sub TGRedo_Click(sender As Object, e As EventArgs) Handles TGRedo.Click, TsMenuRedo.Click
+        If AppMain.TGRedo.Enabled Then
+            InterfaceUndoRedo.RedoNow()
+            DesignList.CalculateAndLVupdate(DsgnActive)
+        End If
+    End Sub
     ''' <summary>
     ''' Power results are rebuilt before their page is shown, so the page never shows stale totals.
     ''' </summary>
-    Private Sub PowerDrawToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PowerDrawToolStripMenuItem.Click
+    Private Sub PowerDrawToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PowerDrawToolStripMenuItem.Click, BtnMechanical.Click, Button12.Click
         DisplayTotalPowerDrawResults()
         AppMain.TabControlRight.SelectedTab = TabPowerLoads
     End Sub

@@ -59,6 +59,100 @@ Partial Public Class AppMainWF
         oldinputtekst = sender.Text
     End Sub
 
+    Private Sub HeatTransferSystem_gotfocus(sender As Object, e As EventArgs) Handles CbWallJacketType.GotFocus, CbBottomJacketType.GotFocus, CbInternalsType.GotFocus, CbWallConductivityk.GotFocus,
+            CbBottomConductivityk.GotFocus, CbTubeConductivityk.GotFocus, CbWallFoulingRes.GotFocus, CbBottomFoulingRes.GotFocus,
+            CbTubeFoulingRes.GotFocus, CbWallHTresistance.GotFocus, CbBottomHTresistance.GotFocus, TB249wallareajacketed.GotFocus,
+            TB254bottomjacketed.GotFocus, TB259tubediameter.GotFocus, TB260tubewallthickness.GotFocus, TB261tubeshorizontal.GotFocus,
+            TB262idinnerloop.GotFocus, TB263idouterloop.GotFocus, TB264tubesvertical.GotFocus, TB265tubeslowest.GotFocus,
+            TB266tubeshighest.GotFocus
+        oldinputtekst = sender.Text
+    End Sub
+
+    Private Sub JacketAndInternalsType_leave(sender As Object, e As EventArgs) Handles CbWallJacketType.Leave, CbBottomJacketType.Leave, CbInternalsType.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "CbWallJacketType" : row = 1706
+            Case "CbBottomJacketType" : row = 1707
+            Case "CbInternalsType" : row = 1708
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            ' The refill captions the jacket width as pipe diameter when the description contains "PIPE".
+            InvoerString(sender, row)
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The conductivity and fouling items read "value (label)"; as for CB024heatconductivity the
+    ''' label is dropped before parsing, and a value of zero or below restores the earlier text.
+    ''' </summary>
+    Private Sub ConductivityAndFoulingRes_leave(sender As Object, e As EventArgs) Handles CbWallConductivityk.Leave, CbBottomConductivityk.Leave, CbTubeConductivityk.Leave,
+            CbWallFoulingRes.Leave, CbBottomFoulingRes.Leave, CbTubeFoulingRes.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "CbWallConductivityk" : row = 180
+            Case "CbBottomConductivityk" : row = 186
+            Case "CbTubeConductivityk" : row = 198
+            Case "CbWallFoulingRes" : row = 1709
+            Case "CbBottomFoulingRes" : row = 1710
+            Case "CbTubeFoulingRes" : row = 1711
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            newinputtekst = Split(newinputtekst, "(")(0)
+            If ConvertDbl(newinputtekst) <= 0 Then
+                sender.text = oldinputtekst
+            Else
+                InvoerDouble(sender, row)
+                CalcHeatTransfer(DsgnActive)
+                CalculateAndLVupdateNoDrawing(DsgnActive)
+            End If
+        End If
+    End Sub
+
+    Private Sub JacketHTresistance_leave(sender As Object, e As EventArgs) Handles CbWallHTresistance.Leave, CbBottomHTresistance.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            ' The wall (181) and bottom (187) resistances are limited to 0 to 1, as the tube side.
+            newinputtekst = Split(newinputtekst, "(")(0)
+            InvoerDoubleLimit(sender, If(sender Is CbWallHTresistance, 181, 187), 0, 1)
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub AreaJacketed_leave(sender As Object, e As EventArgs) Handles TB249wallareajacketed.Leave, TB254bottomjacketed.Leave
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            ' Percent of the wall (178) or bottom (184) area that is jacketed.
+            InvoerDoubleSetLimit(sender, If(sender Is TB249wallareajacketed, 178, 184), 0, 100)
+            CalcHeatTransfer(DsgnActive)
+            CalculateAndLVupdateNoDrawing(DsgnActive)
+        End If
+    End Sub
+
+    Private Sub HTinternals_leave(sender As Object, e As EventArgs) Handles TB259tubediameter.Leave, TB260tubewallthickness.Leave, TB261tubeshorizontal.Leave, TB262idinnerloop.Leave,
+            TB263idouterloop.Leave, TB264tubesvertical.Leave, TB265tubeslowest.Leave, TB266tubeshighest.Leave
+        Dim row As Integer
+        Select Case sender.Name
+            Case "TB259tubediameter" : row = 189
+            Case "TB260tubewallthickness" : row = 190
+            Case "TB261tubeshorizontal" : row = 191
+            Case "TB262idinnerloop" : row = 192
+            Case "TB263idouterloop" : row = 193
+            Case "TB264tubesvertical" : row = 194
+            Case "TB265tubeslowest" : row = 195
+            Case "TB266tubeshighest" : row = 196
+        End Select
+        newinputtekst = sender.Text
+        If Trim(newinputtekst) <> Trim(oldinputtekst) Then
+            InvoerDouble(sender, row)
+            CalcHeatTransfer(DsgnActive)
+            ' The full update redraws the coils in the sketch.
+            CalculateAndLVupdate(DsgnActive)
+        End If
+    End Sub
+
     Private Sub CbCalcTubeHTresistance_LostFocus(sender As Object, e As EventArgs) Handles CbCalcTubeHTresistance.Leave
         AppMain.CbTubeHTResistance.Enabled = True
         ' "Calculate" gives the resistance box the disabled colours, but it stays enabled.
