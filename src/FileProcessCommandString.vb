@@ -52,7 +52,7 @@ Module FileProcessCommandString
             ' not necessary, but continuing
         End Try
 
-        ' This requires at least one character before the 7-character ".fenvino".
+        ' This requires a path at least as long as the 8-character ".fenvino".
         If (PathFilename.Length < 8) Then
             ProcessError = True
         End If
@@ -89,7 +89,7 @@ Module FileProcessCommandString
             FileManagement.KMFileOpen(False, PathFilename)
 
             ' Create output filenames
-            PathFilename = PathFilename.Substring(0, PathFilename.Length - 7)
+            PathFilename = PathFilename.Substring(0, PathFilename.Length - 8)
             CSVfilename = PathFilename & "_KM_DesignList.HTML"
             SaveDesignListFile(CSVfilename)
 
@@ -270,7 +270,7 @@ Module FileProcessCommandString
         ' in csv file, names of fenvino files are given
         ' from those fenvino files, make one fenvino file
         ' open that single file
-        ' so in kaemixes results are saved in design 7 and higher
+        ' so in kaemixes results are saved in design 6 and higher
 
         Dim PathFilename As String
         Dim ProcessError As Boolean
@@ -307,8 +307,8 @@ Module FileProcessCommandString
         OneLine = ""
         Dim reader As New System.IO.StreamReader(PathFilename)
 
-        ' The combined set always starts at design 6, with one design in place before the first
-        ' file is opened.
+        ' The combined set always starts at design 6: the first file opened replaces the design
+        ' in place there, and the later files are appended.
         NrFilesOpened = 0
         DsgnActive = 6
         DsgnLast = 6
@@ -325,7 +325,7 @@ Module FileProcessCommandString
                 Else
                     ' Paths that do not exist are skipped without notice and are not counted.
                     If System.IO.File.Exists(OneLine) Then
-                        FileManagement.KMFileOpen(True, OneLine)
+                        FileManagement.KMFileOpen(NrFilesOpened > 0, OneLine)
                         ' After each file, the last design is made active before the next file is
                         ' opened.
                         DesignListManagement.ChangeActiveDesign(DsgnLast, False)
