@@ -1389,6 +1389,7 @@ Module AppMainCODE
         AppMain.TabControlProcess.TabPages.Remove(AppMain.TabHeat2)
         AppMain.TabControlProcess.TabPages.Remove(AppMain.TabThermal)
         AppMain.TabControlProcess.TabPages.Remove(AppMain.TabParticleSize)
+        AppMain.ToolStripMenuItem7.Visible = False
         AppMain.CB348particlediacalc.Visible = False
         AppMain.LbParticleDspec.Visible = False
         AppMain.TlpSolidSuspension.RowStyles(3).Height = 2.0F
@@ -1937,6 +1938,7 @@ Module AppMainCODE
         AppMain.Cursor = Cursors.WaitCursor
         ' The undo file is written before any column moves.
         InterfaceUndoRedo.UndoWriteFile()
+        BackupProjectInfo()
         For slot = 1 To 4
             ' Rows 1563 to 1566 hold the four comparison-table selections as "Design n" text. They
             ' are turned into column numbers here and followed through every swap.
@@ -1982,6 +1984,7 @@ Module AppMainCODE
             End If
             position = position + 1
         Next
+        RestoreProjectInfo()
         ' After sorting, the first design becomes active.
         DsgnActive = DsgnStart
         For row = DsgnStart To DsgnLast
@@ -2012,6 +2015,7 @@ Module AppMainCODE
         Dim compDesigns(4) As Integer
         AppMain.Cursor = Cursors.WaitCursor
         InterfaceUndoRedo.UndoWriteFile()
+        BackupProjectInfo()
         For slot = 1 To 4
             compDesigns(slot) = CodeTabCompare.CompTableDesignNr(AllData(1562 + slot, DsgnActive))
         Next
@@ -2052,6 +2056,7 @@ Module AppMainCODE
             End If
             position = position + 1
         Next
+        RestoreProjectInfo()
         DsgnActive = DsgnStart
         For row = DsgnStart To DsgnLast
             For slot = 1 To 4

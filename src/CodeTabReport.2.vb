@@ -64,10 +64,9 @@ Partial Module CodeTabReport
         ' The chosen path is recorded before writing starts, so it is set even when the write
         ' later fails.
         PathHTMLreportSendToName = ReportFileName
-        ' The image name is the report name with ".HTML" swapped for ".png", so both files sit in
+        ' The image name is the report name with its extension swapped for ".png", so both files sit in
         ' one folder. That lets the img tag further down refer to the image by file name alone.
-        ' This relies on the report path containing an upper-case ".HTML".
-        ReportImageFile = ReportFileName.Replace(".HTML", ".png")
+        ReportImageFile = Path.ChangeExtension(ReportFileName, ".png")
 
         ' VolUnit is only the unit caption for particle diameters in the solids sections. The
         ' micron and mm options take precedence over the metric or imperial setting.
