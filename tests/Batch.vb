@@ -8,6 +8,7 @@ Public Module Batch
         info.WorkingDirectory = Path.GetDirectoryName(file)
         info.EnvironmentVariables("USERPROFILE") = Path.Combine(ProgramFixture.Home, "batch")
         Directory.CreateDirectory(info.EnvironmentVariables("USERPROFILE"))
+        info.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(ProgramFixture.Home, "batch", "config")
         Using p As Process = Process.Start(info)
             If Not p.WaitForExit(180000) Then p.Kill()
             Return p.ExitCode

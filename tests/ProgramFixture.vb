@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Starts the program behind the expiry check: the steps of AppMainCODE.Main except the two licence
 ''' calls (CheckLicenseAcceptance, CheckLicenseKey) and the final ShowDialog. The data folder is a
-''' new temporary folder, so no user file is read or written.
+''' new temporary folder, so no user file or setting is read or written.
 ''' </summary>
 Public Class ProgramFixture
     Private Shared Started As Boolean
@@ -16,6 +16,8 @@ Public Class ProgramFixture
         Started = True
         Directory.CreateDirectory(Home)
         Environment.SetEnvironmentVariable("USERPROFILE", Home)
+        ' Mono's application-data folder (the program's marker files and sessions) lies there too.
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Home, "config"))
         Environment.CurrentDirectory = Home
         RunMainBehindTheCheck()
     End Sub
