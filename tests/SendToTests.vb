@@ -11,12 +11,21 @@ Public Class SendToTests
         Environment.SetEnvironmentVariable("FENVINO_STUB_LOG", Log)
     End Sub
 
-    ''' <summary>Clicks a Send menu item the edition shows; returns what the cmd.exe stand-in reported.</summary>
-    Private Function Send(item As ToolStripMenuItem) As String
+    ''' <summary>
+    ''' Clicks a Send menu item the edition shows, checks that the stand-in was asked once to open an
+    ''' existing file with the program, and returns that file's path.
+    ''' </summary>
+    Private Function Send(item As ToolStripMenuItem, program As String) As String
         Assert.True(item.Available)
         File.Delete(Log)
         Ui.Click(item)
-        Return File.ReadAllText(Log).TrimEnd()
+        Dim sent = File.ReadAllText(Log).TrimEnd()
+        Dim sentFile = sent.Split(""""c)(1)
+        Assert.Equal($"cmd.exe stand-in: open ""{sentFile}"" with {program}", sent)
+        Assert.True(File.Exists(sentFile))
+        ' Removed, so that a later send that writes nothing cannot pass on this file.
+        File.Delete(sentFile)
+        Return sentFile
     End Function
 
     <Theory>
@@ -24,24 +33,18 @@ Public Class SendToTests
     <InlineData("SendReportWord2", "winword")>
     <InlineData("SendReportBrowser2", "msedge")>
     Public Sub ReportGoesToItsProgram(item As String, program As String)
-        Dim sent = Send(CallByName(AppMain, item, CallType.Get))
-        Assert.Equal($"cmd.exe stand-in: open ""{PathHTMLreportSendToName}"" with {program}", sent)
-        Assert.Contains("_", Path.GetFileName(PathHTMLreportSendToName))
-        Assert.True(File.Exists(PathHTMLreportSendToName))
+        ' The sent report is a time-tagged copy beside the temporary report, not the viewer's file.
+        Assert.StartsWith(PathFileTemporaryHTMLreport.Replace(".HTML", "_"), Send(AppMain.SendToolStripMenuItem.DropDownItems(item), program))
     End Sub
 
     <Fact>
     Public Sub DrawingGoesToPaint()
-        Dim sent = Send(AppMain.SendPaint2)
-        Assert.Equal($"cmd.exe stand-in: open ""{PathFileTemporaryDrawing}"" with mspaint.exe", sent)
-        Assert.True(File.Exists(PathFileTemporaryDrawing))
+        Assert.Equal(PathFileTemporaryDrawing, Send(AppMain.SendPaint2, "mspaint.exe"))
     End Sub
 
     <Fact>
     Public Sub DesignListGoesToExcel()
         File.Delete(PathFileTemporaryDesignListHTML)
-        Dim sent = Send(AppMain.SendDLExcel2)
-        Assert.Equal($"cmd.exe stand-in: open ""{PathFileTemporaryDesignListHTML}"" with excel", sent)
-        Assert.True(File.Exists(PathFileTemporaryDesignListHTML))
+        Assert.Equal(PathFileTemporaryDesignListHTML, Send(AppMain.SendDLExcel2, "excel"))
     End Sub
 End Class
