@@ -343,45 +343,24 @@ Partial Public Class AppMainWF
     ''' With PreviewEquipment the sparger style pictures open for this set; GrbSpargerStyles.Tag
     ''' tells the pictures which set they serve. Otherwise the pictures are closed.
     ''' </summary>
-    Private Sub CB31sparger1_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger1.GotFocus
+    Private Sub CB31sparger1_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger1.GotFocus, CB31sparger2.GotFocus, CB31sparger3.GotFocus, CB31sparger4.GotFocus
         oldinputtekst = sender.Text
         If PreviewEquipment Then
-            GrbSpargerStyles.Tag = 1
+            GrbSpargerStyles.Tag = NumberInName(sender)
             SetSpargerStylePanels()
             CheckSpargerStyleRadioButtons(sender.Text)
         Else
             CloseSpargerStylePanels(False)
         End If
     End Sub
-    Private Sub CB31sparger2_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger2.GotFocus
-        oldinputtekst = sender.Text
-        If PreviewEquipment Then
-            GrbSpargerStyles.Tag = 2
-            SetSpargerStylePanels()
-            CheckSpargerStyleRadioButtons(sender.Text)
-        Else
-            CloseSpargerStylePanels(False)
-        End If
+    Private Sub CB31sparger2_gotfocus(sender As Object, e As EventArgs)
+        CB31sparger1_gotfocus(sender, e)
     End Sub
-    Private Sub CB31sparger3_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger3.GotFocus
-        oldinputtekst = sender.Text
-        If PreviewEquipment Then
-            GrbSpargerStyles.Tag = 3
-            SetSpargerStylePanels()
-            CheckSpargerStyleRadioButtons(sender.Text)
-        Else
-            CloseSpargerStylePanels(False)
-        End If
+    Private Sub CB31sparger3_gotfocus(sender As Object, e As EventArgs)
+        CB31sparger1_gotfocus(sender, e)
     End Sub
-    Private Sub CB31sparger4_gotfocus(sender As Object, e As EventArgs) Handles CB31sparger4.GotFocus
-        oldinputtekst = sender.Text
-        If PreviewEquipment Then
-            GrbSpargerStyles.Tag = 4
-            SetSpargerStylePanels()
-            CheckSpargerStyleRadioButtons(sender.Text)
-        Else
-            CloseSpargerStylePanels(False)
-        End If
+    Private Sub CB31sparger4_gotfocus(sender As Object, e As EventArgs)
+        CB31sparger1_gotfocus(sender, e)
     End Sub
 
     ''' <summary>
