@@ -79,8 +79,9 @@ Partial Public Class AppMainWF
         End If
 
         ' The list is recalculated without redrawing the tank, because only speed units and
-        ' captions changed.
+        ' captions changed. Every row is refilled, since each shows its speed in the new unit.
         CalculateAndLVupdateNoDrawing(DsgnActive)
+        FillLVdesignList()
     End Sub
 
 

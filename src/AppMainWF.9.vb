@@ -538,6 +538,7 @@ Partial Public Class AppMainWF
                     SetAllCaptionsToCorrectUnits(MetricUnits)       'If change in units
                     'Just update the relevant displayed results (listview)
                     CalculateAndLVupdate(DsgnActive)                'Some jobs are done better after CalculateAndLVupdate()
+                    FillLVdesignList()                              'Every row in the restored units, not only the active one
                 End If
             End If
         End If

@@ -324,6 +324,6 @@ Module CalcDesignNewAgitator
         End If
 
         DesignNewImpellerSystem(impellerSystem, DsgnActive, locMscaleInput, locCalcMphaseRequired, True)
-        PanelQuickAgitatorDesign.Hide()
+        PanelQuickAgitatorDesign.Close()
     End Sub
 End Module

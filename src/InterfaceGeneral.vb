@@ -83,7 +83,8 @@ Module InterfaceGeneral
 
     Public Sub ObjectWarning(ObjectAlias As Object, OBjectClear As Boolean, ObjectEmptyString As Boolean)
 
-        ObjectAlias.suspendlayout()
+        ' A tool strip box (the toolbar speed) has no layout to suspend.
+        If TypeOf ObjectAlias Is Control Then ObjectAlias.suspendlayout()
 
         ObjectAlias.enabled = True
         ' The text colour is left as it was.
@@ -95,7 +96,7 @@ Module InterfaceGeneral
             ObjectAlias.text = ""
         End If
 
-        ObjectAlias.resumelayout()
+        If TypeOf ObjectAlias Is Control Then ObjectAlias.resumelayout()
 
     End Sub
 

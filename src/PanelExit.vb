@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Confirmation dialog for leaving the program. Both exit buttons end the process, while the
-''' go-back button only hides the dialog.
+''' go-back button only closes the dialog.
 ''' </summary>
 Public Class PanelExit
 
@@ -165,6 +165,15 @@ Public Class PanelExit
             Else
                 If File.Exists(PathDrawPumpDirectionOff) Then
                     File.Delete(PathDrawPumpDirectionOff)
+                End If
+            End If
+            If AppMain.TsDrawColors.Checked = False Then
+                If Not File.Exists(PathDontDrawColors) Then
+                    File.Create(PathDontDrawColors).Dispose()
+                End If
+            Else
+                If File.Exists(PathDontDrawColors) Then
+                    File.Delete(PathDontDrawColors)
                 End If
             End If
             If AppMain.TsIncludeDrawing.Checked = False Then
@@ -375,11 +384,12 @@ Public Class PanelExit
     End Sub
 
     ''' <summary>
-    ''' Hides the dialog instead of closing it, so the same instance can be shown again.
+    ''' Closing a dialog shown with ShowDialog ends its modal loop, so the main window takes input
+    ''' again, and only hides it, so the same instance can be shown again.
     ''' </summary>
     Private Sub NoGoBackButton_Click(sender As Object, e As EventArgs) _
     Handles NoGoBackButton.Click
-        Hide()
+        Close()
     End Sub
 
     Private Sub BtnSaveAndExit_Click(sender As Object, e As EventArgs) _

@@ -14,8 +14,8 @@ Public Class PanelLicensing
     End Sub
 
     Private Sub BtnYesAccept_Click(sender As Object, e As EventArgs) Handles BtnYesAccept.Click
-        ' Hides even when creating the marker fails.
-        Me.Hide()
+        ' Closes even when creating the marker fails.
+        Me.Close()
         Try
             If Not IO.File.Exists(AppMainCODE.PathLicenseAccepted) Then
                 IO.File.Create(AppMainCODE.PathLicenseAccepted)

@@ -16,6 +16,14 @@ Public Module JobSteps
         Return True
     End Function
 
+    ''' <summary>After a modal panel has ended: the main window takes input again, and the item opens the panel once more.</summary>
+    Public Function OpensAgainAndFreesTheWindow(item As ToolStripItem) As Boolean
+        Dim enabled As Boolean = AppMain.Enabled, again As Boolean = False
+        OnDialog(Sub(d) again = True)
+        Ui.Click(item)
+        Return enabled And again And AppMain.Enabled
+    End Function
+
     ''' <summary>Does what a user does in the next modal window once it shows; closes it should that fail.</summary>
     Public Sub OnDialog(act As Action(Of Form))
         Dim t As New Windows.Forms.Timer With {.Interval = 200}
@@ -103,6 +111,7 @@ Public Class DesignJobTests
         Assert.Equal("HF-N", ImpShortNameAD(0, 6))
         Assert.Equal("PBT", ImpShortNameAD(0, 7))
         Assert.InRange(MScaleAD(7), 5.95, 7)
+        Assert.True(OpensAgainAndFreesTheWindow(AppMain.TsQuickAgitatorDesign))
     End Sub
 
     ''' <summary>Job 60: each Create menu item the edition shows inserts a design with its impeller system.</summary>

@@ -75,6 +75,9 @@ Public Class DesignListJobTests
         Designs(2)
         Ui.Enter(AppMain.TsDrive1Speed, "150")
         Assert.Equal({150.0, 2.5}, {ConvertDbl(AllData(403, 6)), ConvertDbl(AllData(404, 6))})
+        Ui.Enter(AppMain.TsDrive1Speed, "-5")
+        Assert.Equal({150.0, 2.5}, {ConvertDbl(AllData(403, 6)), ConvertDbl(AllData(404, 6))})
+        Assert.Equal({"150", SyvivelTBwarningColor.Name}, {AppMain.TsDrive1Speed.Text, AppMain.TsDrive1Speed.BackColor.Name})
     End Sub
 
     <Fact>

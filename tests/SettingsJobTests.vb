@@ -77,6 +77,23 @@ Public Class SettingsJobTests
         Assert.Equal(before, Probe(what))
     End Sub
 
+    ''' <summary>Jobs 82 and 6: a unit change shows every row of the design list in the new unit, not only the active one.</summary>
+    <Fact>
+    Public Sub EveryRowOfTheDesignListTakesTheUnits()
+        Designs(2, 3)
+        Ui.Click(AppMain.TsSpeedDLinRPM)
+        Dim speeds = AppMain.LVdesignlist.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(9).Text).ToArray()
+        Ui.Click(AppMain.TsSpeedDLinRPM)
+        Assert.Equal(speeds(1), speeds(0))
+        Assert.NotEqual(speeds(1), AppMain.LVdesignlist.Items(1).SubItems(9).Text)
+        Ui.Click(AppMain.TsUSunits)
+        Ui.Click(AppMain.TsFileOpenExamples)
+        Dim t = AppMain.LVdesignlist.Items.Cast(Of ListViewItem).Select(Function(r) ConvertDbl(r.SubItems(3).Text)).ToArray()
+        Ui.Click(AppMain.TsMetric)
+        Assert.Equal(VesselT(0, 7) / 0.0254, t(1), 0)
+        Assert.Equal(VesselT(0, 8) / 0.0254, t(2), 0)
+    End Sub
+
     ''' <summary>Job 85: a new design turns the way the default rotation says.</summary>
     <Fact>
     Public Sub NewDesignTakesTheDefaultRotation()
@@ -108,6 +125,17 @@ Public Class SettingsJobTests
         Ui.Click(AppMain.TsDrawRulers)
         Assert.NotEqual(before, after)
         Assert.Equal(before, again)
+    End Sub
+
+    ''' <summary>Jobs 84 and 98: Exit keeps With Colors off for the next start (in a child process, as Exit ends it), and on again.</summary>
+    <Fact>
+    Public Sub ExitKeepsDrawingWithColors()
+        Dim marker As String = Path.Combine(ProgramFixture.Home, "batch", "config", "FenviNo", "~dontdrawcolors")
+        Batch.Run("-exit", "TsDrawColors")
+        Dim off As Boolean = File.Exists(marker)
+        Batch.Run("-exit", "TsDrawColors")
+        Assert.True(off)
+        Assert.False(File.Exists(marker))
     End Sub
 
     Private Shared Function Pixels() As String
@@ -189,14 +217,27 @@ Public Class SettingsJobTests
         Assert.Equal("FenviNo™ Student 2026C", shown)
     End Sub
 
-    ''' <summary>Job 94: Help › License Agreement shows the agreement; the window is closed without answering.</summary>
+    ''' <summary>Job 94: Help › License Agreement shows the agreement; Accept ends it and the window takes input again.</summary>
     <Fact>
     Public Sub LicenseAgreementIsShown()
         Dim shown As String = ""
-        OnDialog(Sub(d) shown = CType(d, PanelLicensing).LicenseText.Text)
+        OnDialog(Sub(d)
+                     shown = CType(d, PanelLicensing).LicenseText.Text
+                     CType(d, PanelLicensing).BtnYesAccept.PerformClick()
+                 End Sub)
         Ui.Click(AppMain.TgLicensing)
         Assert.StartsWith("DISCLAIMER OF WARRANTY", shown)
         Assert.Contains("Commercial use is not allowed.", shown)
+        Assert.True(OpensAgainAndFreesTheWindow(AppMain.TgLicensing))
+    End Sub
+
+    ''' <summary>Job 98: closing the window asks first; "No, go back" keeps the program, and the window takes input again.</summary>
+    <Fact>
+    Public Sub ExitBoxGoBackKeepsTheProgram()
+        OnDialog(Sub(d) CType(d, PanelExit).NoGoBackButton.PerformClick())
+        AppMain.Close()
+        Windows.Forms.Application.DoEvents()
+        Assert.True(OpensAgainAndFreesTheWindow(AppMain.ExitToolStripMenuItem1))
     End Sub
 
     ''' <summary>Job 93: the website and video items hand their address to the browser (through the cmd.exe stand-in).</summary>
