@@ -1096,13 +1096,13 @@ Module AppMainCODE
         ' With a NorleZa licence the temporary report, list, drawing and CSV files use Agitation
         ' names; all other cases use FenviNo names.
         If CodePanelLicenseCheck.LicensedToNorleZa() Then
-            PathFileTemporaryHTMLreport = Path.Combine(PathFolderAppDataFenviNo, "HTML\AgitationReport.HTML")
-            PathFileTemporaryDesignListHTML = Path.Combine(PathFolderAppDataFenviNo, "HTML\AgitationDesignList.HTML")
+            PathFileTemporaryHTMLreport = Path.Combine(PathFolderAppDataFenviNo, "HTML", "AgitationReport.HTML")
+            PathFileTemporaryDesignListHTML = Path.Combine(PathFolderAppDataFenviNo, "HTML", "AgitationDesignList.HTML")
             PathFileTemporaryDrawing = Path.Combine(PathFolderAppDataFenviNo, "AgitationDrawing.png")
             PathFileTemporaryCSVfile = Path.Combine(PathFolderAppDataFenviNo, "AgitationReportCSVfile.csv")
         Else
-            PathFileTemporaryHTMLreport = Path.Combine(PathFolderAppDataFenviNo, "HTML\FenviNoReport.HTML")
-            PathFileTemporaryDesignListHTML = Path.Combine(PathFolderAppDataFenviNo, "HTML\FenviNoDesignList.HTML")
+            PathFileTemporaryHTMLreport = Path.Combine(PathFolderAppDataFenviNo, "HTML", "FenviNoReport.HTML")
+            PathFileTemporaryDesignListHTML = Path.Combine(PathFolderAppDataFenviNo, "HTML", "FenviNoDesignList.HTML")
             PathFileTemporaryDrawing = Path.Combine(PathFolderAppDataFenviNo, "FenviNoDrawing.png")
             PathFileTemporaryCSVfile = Path.Combine(PathFolderAppDataFenviNo, "FenviNoCSVfile.csv")
         End If
@@ -1117,7 +1117,7 @@ Module AppMainCODE
         PathFileTempHTMLdatasheet(0) = PathFileTemporaryHTMLreport.Replace("Report", "DataSheet")
         PathFileExportPDFfile = Path.Combine(PathFolderAppDataFenviNo, "FenviNoReport.pdf")
         PathVerificationFiles = Path.Combine(My.Application.Info.DirectoryPath, "VerificationFiles")
-        PathComparisonReportFile = Path.Combine(PathFolderAppDataFenviNo, "HTML\ComparisonTable.HTML")
+        PathComparisonReportFile = Path.Combine(PathFolderAppDataFenviNo, "HTML", "ComparisonTable.HTML")
         folder = Path.Combine(My.Application.Info.DirectoryPath, "Documentation")
         PathOverview = Path.Combine(folder, "S0-FenviNo-Student-Overview.pdf")
         PathInstallationGuide = Path.Combine(folder, "S1-FenviNo-Student-Installation.pdf")

@@ -127,7 +127,6 @@ Module FileManagement
         AppMain.SaveFileDialogFenviNo.FileName = OpenFileNameBase
         If AppMain.SaveFileDialogFenviNo.ShowDialog() <> DialogResult.Cancel Then 'Sluit af bij Cancel   
             OpenFileNameBase = AppMain.SaveFileDialogFenviNo.FileName
-            AllData(0, 6) = OpenFileNameBase
             FileWriteActiveDesign(OpenFileNameBase)
         End If
         AppMain.LVdesignlist.EnsureVisible(Math.Max(0, CInt(Math.Min(DsgnActive - 6, AppMain.LVdesignlist.Items.Count - 1))))
@@ -471,6 +470,8 @@ Module FileManagement
         If FileName.ToUpper.Contains(".CSV") Then
             UpdateDrawingOnLvDesignListChange = False
             If insertfile Then
+                ' ChangeActiveDesign does nothing while Starting, and the CSV goes into the new design.
+                Starting = False
                 ChangeActiveDesign(DsgnLast, True)
                 If DsgnLast < 134 Then
                     LVinsertDesign(0)
@@ -480,6 +481,7 @@ Module FileManagement
             Else
                 DsgnActive = 6
                 DsgnLast = 6
+                ActiveFileName = "" ' a CSV is no project file: Save asks for a name
             End If
 
             CSVFileRead(FileName, DsgnActive)

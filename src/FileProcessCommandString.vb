@@ -335,9 +335,7 @@ Module FileProcessCommandString
             End If
         End While
         ChangeActiveDesign(6, False)
-        ' For n opened files the designs run from 6 to 6 + n - 1: 3 files give 8, and 0 files keep
-        ' 6.
-        DsgnLast = Math.Max(6, 6 + (NrFilesOpened) - 1)
+        ' DsgnLast is the count KMFileOpen left: a file may hold several designs.
         reader.Close()
         reader.Dispose()
 

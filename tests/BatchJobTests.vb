@@ -48,14 +48,15 @@ Public Class BatchJobTests
         If switch.EndsWith("all") Then Assert.Equal({"2"}, Diameters(Path.Combine(Dir, "tank_KM.fenvino")))
     End Sub
 
-    ''' <summary>Job 102: the listed designs, in list order; blank lines, missing files and # lines add none.</summary>
+    ''' <summary>Job 102: the listed designs, in list order, every design of a file and a CSV at any place; blank lines, missing files and # lines add none.</summary>
     <Fact>
     Public Sub CombineListJoinsTheListedDesignsInOrder()
         Dim list As String = Path.Combine(Dir, "list.txt")
         File.WriteAllLines(Path.Combine(Dir, "a.csv"), {"Index,Unit,Value", "51,mm,1100"})
-        File.WriteAllLines(list, {Path.Combine(Dir, "a.csv"), "", Path.Combine(Dir, "missing.fenvino"), "#SETTINGSDRAWRULERSOFF", DesignFile("b.fenvino", "1.2"), DesignFile("c.fenvino", "1.3")})
+        File.WriteAllLines(Path.Combine(Dir, "d.csv"), {"Index,Unit,Value", "51,mm,1400"})
+        File.WriteAllLines(list, {Path.Combine(Dir, "a.csv"), "", Path.Combine(Dir, "missing.fenvino"), "#SETTINGSDRAWRULERSOFF", DesignFile("b.fenvino", "1.2"), Jobs.ProjectFile(2, 3), Path.Combine(Dir, "d.csv"), DesignFile("c.fenvino", "1.3")})
         Assert.Equal(0, Batch.Run("-combinelist", list))
-        Assert.Equal({"1.1", "1.2", "1.3"}, Diameters(list & ".fenvino"))
+        Assert.Equal({"1.1", "1.2", "2", "3", "1.4", "1.3"}, Diameters(list & ".fenvino"))
     End Sub
 
     ''' <summary>Job 103: the combined designs and every design's drawing, report and CSV, then .DONE.</summary>

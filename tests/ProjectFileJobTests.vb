@@ -98,18 +98,25 @@ Public Class ProjectFileJobTests
         Ui.Click(AppMain.InsertExistingProjectToolStripMenuItem)
         Assert.Equal("5,2,3", Diameters())
         Assert.True(FileNotSaved)
+        Dim csv = NewFile(".csv")
+        File.WriteAllText(csv, "Index, Unit, Value" & vbCrLf & "51,m,4" & vbCrLf)
+        ClickRow(1)
+        Answer(csv)
+        Ui.Click(AppMain.InsertExistingProjectToolStripMenuItem)
+        Assert.Equal("5,2,3,4", Diameters())
     End Sub
 
     <Fact>
     Public Sub OpenCsvConvertsUnits()
         Dim f = NewFile(".csv")
         File.WriteAllText(f, "Index, Unit, Value" & vbCrLf & "51,inch,100" & vbCrLf & "65,F,68" & vbCrLf)
-        Designs(5)
+        KMFileOpen(False, ProjectFile(2, 3))
         Answer(f)
         Ui.Click(AppMain.OpenProjectToolStripMenuItem)
         Assert.Equal(2.54, VesselT(0, 6), 6)
         Assert.Equal(20, ConvertDbl(AllData(65, 6)), 6)
         Assert.Equal(6, DsgnLast)
+        Assert.Equal("", ActiveFileName) ' Save asks for a name instead of writing over the project opened before
     End Sub
 
     <Fact>
@@ -166,8 +173,15 @@ Public Class ProjectFileJobTests
 
     <Fact>
     Public Sub SaveActiveDesignOnlyWritesOneDesign()
-        Designs(2, 3)
+        Dim p = ProjectFile(2, 3)
+        KMFileOpen(False, p)
+        ClickRow(1)
         Dim f = NewFile(".fenvino")
+        Answer(f)
+        Ui.Click(AppMain.SaveActiveDesignMenuItem)
+        Assert.Equal({p, p}, {ActiveFileName, AllData(0, 6)}) ' the open project keeps its name
+        ClickRow(2)
+        f = NewFile(".fenvino")
         Answer(f)
         Ui.Click(AppMain.SaveActiveDesignMenuItem)
         Assert.Equal({"V0.01", "6"}, {File.ReadLines(f)(1), File.ReadLines(f)(10)})

@@ -33,8 +33,10 @@ Public Class SendToTests
     <InlineData("SendReportWord2", "winword")>
     <InlineData("SendReportBrowser2", "msedge")>
     Public Sub ReportGoesToItsProgram(item As String, program As String)
-        ' The sent report is a time-tagged copy beside the temporary report, not the viewer's file.
-        Assert.StartsWith(PathFileTemporaryHTMLreport.Replace(".HTML", "_"), Send(AppMain.SendToolStripMenuItem.DropDownItems(item), program))
+        ' The sent report is a time-tagged copy beside the temporary report, not the viewer's file, with its drawing beside it.
+        Dim sent As String = Send(AppMain.SendToolStripMenuItem.DropDownItems(item), program)
+        Assert.StartsWith(PathFileTemporaryHTMLreport.Replace(".HTML", "_"), sent)
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(sent), Path.GetFileNameWithoutExtension(sent) & ".png")))
     End Sub
 
     <Fact>
