@@ -136,14 +136,18 @@ Public Class ProjectFileJobTests
         Assert.Equal("", ActiveFileName)
     End Sub
 
+    ''' <summary>The dialog opens in the shipped verification folder (the file is typed by name alone) and the folder used before is kept.</summary>
     <Fact>
-    Public Sub OpenVerificationFilesOpensAndRestoresTheFolder()
-        Dim f = ProjectFile(2, 3)
+    Public Sub OpenVerificationFilesOpensTheShippedDesignAndRestoresTheFolder()
         Dim folder = PathToTheOpenFolder
         Designs(5)
-        Answer(f)
+        Assert.True(File.Exists(Path.Combine(PathVerificationFiles, "V01-Rushton-Turbine-Power.fenvino")))
+        Answer("V01-Rushton-Turbine-Power.fenvino")
         Ui.Click(AppMain.OpenVerificationFilesMenu)
-        Assert.Equal("2,3", Diameters())
+        Assert.Equal({"1", "Rushton"}, {Diameters(), ImpellerTypeAD(0, 6)})
+        ' By hand: baffled and turbulent (Re = 1000 x 3 x 0.3333^2 / 0.001 = 3.3E5), so Po = 5.5 and P = Po rho N^3 D^5.
+        Assert.Equal(5.5, ImpPo(0, 6), 6)
+        Assert.Equal(5.5 * 1000 * 3 ^ 3 * 0.3333 ^ 5 / 1000, ConvertDbl(AllData(551, 6)), 6)
         Assert.Equal(folder, PathToTheOpenFolder)
     End Sub
 

@@ -240,6 +240,20 @@ Public Class SettingsJobTests
         Assert.True(OpensAgainAndFreesTheWindow(AppMain.ExitToolStripMenuItem1))
     End Sub
 
+    ''' <summary>Job 91: each Help guide item is offered and hands the shell a guide that ships beside the program (a PDF naming that guide).</summary>
+    <Theory>
+    <InlineData("FenviNoOverviewMenu", 0, "Overview")>
+    <InlineData("FenviNoInstallationMenu", 1, "Installation Guide")>
+    <InlineData("FenviNoUserGuideMenu", 2, "User Guide")>
+    <InlineData("FenviNoVerificationGuideMenu", 3, "Verification Guide")>
+    Public Sub HelpGuideShipsBesideTheProgram(item As String, k As Integer, title As String)
+        Dim guide As String = {PathOverview, PathInstallationGuide, PathUserGuide, PathVerificationGuide}(k)
+        Assert.True(Shown(Ctl(item)))
+        Assert.StartsWith("%PDF", File.ReadAllText(guide))
+        Assert.Contains("FenviNo Student - " & title, File.ReadAllText(guide))
+        Ui.Click(Ctl(item))
+    End Sub
+
     ''' <summary>Job 93: the website and video items hand their address to the browser (through the cmd.exe stand-in).</summary>
     <Theory>
     <InlineData("TsWebsite", "https://www.vendor.example")>
