@@ -485,7 +485,6 @@ Module FileManagement
             End If
 
             CSVFileRead(FileName, DsgnActive)
-            AllData(0, 6) = FileName 'Activefilename wordt later uit allData(0,6) gehaald
             CalculateAndLVupdateNoDrawing(DsgnActive)
             Starting = False
             InputValuesAreBeingSetProgrammatically = False

@@ -104,6 +104,7 @@ Public Class ProjectFileJobTests
         Answer(csv)
         Ui.Click(AppMain.InsertExistingProjectToolStripMenuItem)
         Assert.Equal("5,2,3,4", Diameters())
+        Assert.Equal("", AllData(0, 6)) ' the project keeps its (empty) name
     End Sub
 
     <Fact>
@@ -116,7 +117,7 @@ Public Class ProjectFileJobTests
         Assert.Equal(2.54, VesselT(0, 6), 6)
         Assert.Equal(20, ConvertDbl(AllData(65, 6)), 6)
         Assert.Equal(6, DsgnLast)
-        Assert.Equal("", ActiveFileName) ' Save asks for a name instead of writing over the project opened before
+        Assert.Equal({"", ""}, {ActiveFileName, AllData(0, 6)}) ' Save asks for a name, now and after the session is restored
     End Sub
 
     <Fact>
