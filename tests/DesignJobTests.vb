@@ -2,11 +2,6 @@ Imports System.Linq
 
 ''' <summary>Steps shared by the job tests of groups F to L.</summary>
 Public Module JobSteps
-    ''' <summary>A menu item, button or control of the main window by name.</summary>
-    Public Function Ctl(name As String) As Object
-        Return GetType(AppMainWF).GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(AppMain)
-    End Function
-
     ''' <summary>True when the item and every menu above it are offered.</summary>
     Public Function Shown(it As ToolStripItem) As Boolean
         While it IsNot Nothing

@@ -16,6 +16,11 @@ Public Module Ui
         Raise(ctl, "Leave")
     End Sub
 
+    ''' <summary>A menu item, button or control of the main window by name.</summary>
+    Public Function Ctl(name As String) As Object
+        Return GetType(AppMainWF).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(AppMain)
+    End Function
+
     Public Sub Click(item As Object)
         item.PerformClick()
         Windows.Forms.Application.DoEvents()

@@ -10,7 +10,7 @@ Module BatchHost
         Dim args As String() = Environment.GetCommandLineArgs()
         If args.Length < 2 OrElse args(1) <> "-exit" Then Return
         For Each item In args.Skip(2)
-            Ui.Click(GetType(AppMainWF).GetProperty(item, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(AppMain))
+            Ui.Click(Ui.Ctl(item))
         Next
         Ui.Raise(FenviNo.My.MyProject.Forms.PanelExit.YesExitButton, "Click")
     End Sub
