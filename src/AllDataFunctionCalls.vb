@@ -4274,7 +4274,7 @@ Module AllDataFunctionCalls
     End Function
     'ad
     Public Function ShaftHydSF(ByVal DI As Integer) As Double
-        ShaftHydSF = AllData(732, DI)
+        ShaftHydSF = ConvertDbl(AllData(732, DI))
     End Function
     'ad
     Public Function DimImpType(ByVal i As Integer, ByVal DI As Integer) As String    'Impeller 1 type
