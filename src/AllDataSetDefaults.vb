@@ -615,11 +615,9 @@ Module AllDataSetDefaults
         AllData(552, DI) = ""
         AllData(553, DI) = ""
         AllData(554, DI) = ""
-        ' CStr formats with the current culture, unlike the quoted literals around it. Where the
-        ' decimal separator is a comma, this row holds "3,84" while every other number in the
-        ' record uses a dot. Writing "3.84" as a literal would make this row the same in every
-        ' culture.
-        AllData(555, DI) = CStr(3.84)
+        ' This row is a quoted literal like those around it, so it holds "3.84" with a dot in
+        ' every culture, the same as every other number in the record.
+        AllData(555, DI) = "3.84"
         AllData(556, DI) = ""
         AllData(557, DI) = ""
         AllData(558, DI) = ""
