@@ -495,7 +495,7 @@ Module AllDataToForms
 
         'RESULTS TAB
 
-        If AppMain.RBimpellers14.Checked Then
+        If ConvertBool(AllData(654, DJ)) = False Then
             AppMain.TbImpellerNote1.Text = AllData(285, DsgnActive)
             AppMain.TbImpellerNote2.Text = AllData(286, DsgnActive)
             AppMain.TbImpellerNote3.Text = AllData(287, DsgnActive)
