@@ -385,7 +385,7 @@ Module AppMainCODE
     Public AppProductName As String
     Public PcSystemUICulture As String
     ''' <summary>
-    ''' Decimal separator of the Windows UI culture, captured in Main before the thread culture
+    ''' Decimal separator of the Windows regional format, captured in Main before the thread culture
     ''' becomes en-US.
     ''' </summary>
     Public PcDecimalSeparator As String
@@ -393,9 +393,9 @@ Module AppMainCODE
     <STAThread()>
     Public Sub Main()
         Starting = True
-        ' Read from the UI culture before the switch below, because afterwards it would always be
-        ' the en-US period.
-        PcDecimalSeparator = System.Globalization.CultureInfo.CurrentUICulture.NumberFormat.NumberDecimalSeparator
+        ' Read from the regional format before the switch below, because afterwards it would
+        ' always be the en-US period.
+        PcDecimalSeparator = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         PcSystemUICulture = System.Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName
         ' Both thread cultures are fixed to en-US so that parsing and formatting use a period as
         ' decimal separator whatever the Windows setting. The OS separator and language are read

@@ -6,7 +6,7 @@
 Public Module BehindTheCheck
     Public Sub StartUp()
         Starting = True
-        PcDecimalSeparator = Globalization.CultureInfo.CurrentUICulture.NumberFormat.NumberDecimalSeparator
+        PcDecimalSeparator = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         PcSystemUICulture = Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-US")
