@@ -279,7 +279,7 @@ Partial Public Class AppMainWF
         AllData(1629, DsgnActive) = False
         ' A level at or within 0.00001 of the maximum is snapped to the maximum exactly.
         If LevelOperating(DsgnActive) >= MaxLiquidLevel(DsgnActive) - 0.00001 Then
-            AllData(69, DsgnActive) = Math.Min(LevelOperating(DsgnActive), MaxLiquidLevel(DsgnActive))
+            AllData(69, DsgnActive) = MaxLiquidLevel(DsgnActive)
         End If
         AllData(72, DsgnActive) = LiquidVolume(DsgnActive)
         AppMain.TB020level.Text = DecSepUI(StringFromDouble(AllData(69, DsgnActive), 69))
