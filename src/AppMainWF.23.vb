@@ -7,7 +7,7 @@ Partial Public Class AppMainWF
         ' Taken before AllData changes, so the copy holds the state from before the click.
         InterfaceUndoRedo.UndoMakeCopy()
 
-        AllData(375, DsgnActive) = AppMain.CK054drafttubeset4.Checked.ToString
+        AllData(375, DsgnActive) = AppMain.CK057dtstator.Checked.ToString
         VisibilityDraftTubeForm()
 
         If DrawingVisible() Then DrawTankSketch(DsgnActive, 0)
