@@ -170,6 +170,7 @@ Partial Public Class AppMainWF
         g = CreateGraphics()
         DPIx = g.DpiX
         DPIy = g.DpiY
+        g.Dispose()
 
         TabControlProcess.Focus()
         CodePreviewImpellers.CloseAllPreviewPanels()
@@ -366,6 +367,7 @@ Partial Public Class AppMainWF
         g.CopyFromScreen(xPosWindowPos, yPosWindowPos, 0, 0, screenShot.Size)
 
         Clipboard.SetImage(screenShot)
+        g.Dispose()
 
         AppMain.TabControlRight.ResumeLayout(True)
         AppMain.Cursor = Cursors.Default
