@@ -430,12 +430,13 @@ Partial Public Class AppMainWF
                 File.Delete(PathFileTemporaryDrawing)
             End If
             ' Image.Save with only a path keeps the image's own format and does not go by the file
-            ' extension. If BackgroundImage is Nothing, this throws and the Catch below quietly
-            ' leaves the handler.
+            ' extension. If BackgroundImage is Nothing, this throws and the Catch below shows the
+            ' error and leaves the handler.
             AppMain.TankSketch.BackgroundImage.Save(PathFileTemporaryDrawing)
             Shell(LibreProcessWriter, AppWinStyle.Hide, True, 2000)
         Catch ex As Exception
             AppMain.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
             Exit Sub
         End Try
         AppMain.Cursor = Cursors.Default
@@ -467,6 +468,7 @@ Partial Public Class AppMainWF
             Shell(LibreProcessWriter, AppWinStyle.Hide, True, 2000)
         Catch ex As Exception
             AppMain.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
             Exit Sub
         End Try
         AppMain.Cursor = Cursors.Default
