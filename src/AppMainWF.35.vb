@@ -166,6 +166,7 @@ Partial Public Class AppMainWF
 
         For d As Integer = 6 To DsgnLast
             SetAutoShaftAllDrives(d, True, True)
+            CalculateAll(d)
         Next
 
         CalculateAndLVupdate(-1)
@@ -187,6 +188,7 @@ Partial Public Class AppMainWF
 
         For d As Integer = 6 To DsgnLast
             SetAutoShaftAllDrives(d, True, False)
+            CalculateAll(d)
         Next
 
         CalculateAndLVupdate(-1)
@@ -216,10 +218,12 @@ Partial Public Class AppMainWF
                 If drivestyle(i, d) = "Side Entering" Then Continue For
                 SetDriveStyle(i, d, "Top Entering")
             Next
+            CalculateAll(d)
         Next
 
-        ' Only DsgnActive is recalculated after the loop. The other designs get no CalculateAll
-        ' call here.
+        ' Each design is recalculated inside the loop, and the design list is refilled once
+        ' afterwards.
+        FillLVdesignList()
         CalculateAndLVupdate(DsgnActive)
 
     End Sub
@@ -244,8 +248,10 @@ Partial Public Class AppMainWF
                 If drivestyle(i, d) = "Side Entering" Then Continue For
                 SetDriveStyle(i, d, "Bottom Entering")
             Next
+            CalculateAll(d)
         Next
 
+        FillLVdesignList()
         CalculateAndLVupdate(DsgnActive)
 
     End Sub
