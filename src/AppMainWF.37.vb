@@ -194,9 +194,9 @@ Partial Public Class AppMainWF
         If AppMain.TabControlProcess.SelectedTab.Name <> "TabDrive2" Then Exit Sub ' Exit Sub if wrong tab, so programmatic changes in another tab don't change things here.
         If Not TabDrive2.ContainsFocus Then Exit Sub
         Try
-            ' This stores the selected item, not the text. If nothing is selected, Nothing is
-            ' stored, and the Contains call below then throws. The catch ends the handler, so the
-            ' flag keeps its old value and focus does not move.
+            ' This stores the selected item, not the text. If nothing is selected, the handler
+            ' ends before any store, so the method and flag keep their old values.
+            If sender.selecteditem Is Nothing Then Exit Sub
             AllData(1910, DsgnActive) = sender.selecteditem
             ' The match is a case-sensitive substring test on the item text. Any item containing
             ' "Auto" anywhere sets the flag, and an item spelled "auto" does not.
@@ -278,8 +278,9 @@ Partial Public Class AppMainWF
         If AppMain.TabControlProcess.SelectedTab.Name <> "TabDrive2" Then Exit Sub ' Exit Sub if wrong tab, so programmatic changes in another tab don't change things here.
         If Not TabDrive2.ContainsFocus Then Exit Sub
         Try
-            ' This stores the selected item. Nothing is stored if no item is selected, and the
-            ' Contains test below then throws into the empty catch, leaving row 429 unchanged.
+            ' This stores the selected item. If nothing is selected, the handler ends before any
+            ' store, leaving rows 1911 and 429 unchanged.
+            If sender.selecteditem Is Nothing Then Exit Sub
             AllData(1911, DsgnActive) = sender.selecteditem
             ' The match is a case-sensitive substring test for "Auto".
             If sender.selecteditem.Contains("Auto") Then 'Change the value of Bshaft to suit, or not.
@@ -357,8 +358,9 @@ Partial Public Class AppMainWF
         If AppMain.TabControlProcess.SelectedTab.Name <> "TabDrive2" Then Exit Sub ' Exit Sub if wrong tab, so programmatic changes in another tab don't change things here.
         If Not TabDrive2.ContainsFocus Then Exit Sub
         Try
-            ' This stores the selected item. Nothing is stored if no item is selected, and the
-            ' Contains test below then throws into the empty catch, leaving row 449 unchanged.
+            ' This stores the selected item. If nothing is selected, the handler ends before any
+            ' store, leaving rows 1912 and 449 unchanged.
+            If sender.selecteditem Is Nothing Then Exit Sub
             AllData(1912, DsgnActive) = sender.selecteditem
             ' The match is a case-sensitive substring test for "Auto".
             If sender.selecteditem.Contains("Auto") Then 'Change the value of Bshaft to suit, or not.
