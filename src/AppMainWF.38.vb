@@ -24,15 +24,13 @@ Partial Public Class AppMainWF
         ' CbShaftDesignMethod4
         Try
             ' The chosen text is stored as a string in row 1913 of AllData, in the column
-            ' DsgnActive selects. This write happens before the Auto test, so it takes effect even
-            ' when the test below throws. sender is declared As Object, so SelectedItem is
-            ' resolved by late binding at run time.
+            ' DsgnActive selects. If no item is selected, the handler ends before any store, so
+            ' rows 1913 and 469 keep their values and focus does not move. sender is declared As
+            ' Object, so SelectedItem is resolved by late binding at run time.
+            If sender.selecteditem Is Nothing Then Exit Sub
             AllData(1913, DsgnActive) = CStr(sender.selecteditem)
             ' Contains is an ordinal, case-sensitive substring test. An item such as "Automatic"
-            ' sets the flag, but "auto" or "AUTO" does not. If no item is selected, the CStr above
-            ' yields Nothing and this call throws. The empty Catch then swallows it, so row 469
-            ' keeps its previous value and focus does not move on, while row 1913 has already been
-            ' overwritten.
+            ' sets the flag, but "auto" or "AUTO" does not.
             If sender.selecteditem.Contains("Auto") Then
                 ' Row 469 holds the flag as text, so readers of AllData get "True" or "False", not
                 ' a Boolean.
