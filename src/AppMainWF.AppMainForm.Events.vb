@@ -298,15 +298,15 @@ Partial Public Class AppMainWF
         If newinputtekst <> oldinputtekst Then
             ' Line breaks become the "[NL]" token, with the CR LF pair replaced first so "a" CR LF
             ' "b" gives "a[NL]b" rather than "a[NL][NL]b". Lone CR and then lone LF are handled
-            ' after it. A step only runs when its first break is past position 0, so text that
-            ' starts with that break keeps all of them.
-            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) > 0 Then
+            ' after it. A step runs whenever its break occurs anywhere in the text, including at
+            ' position 0.
+            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) >= 0 Then
                 newinputtekst = newinputtekst.Replace(ControlChars.NewLine, "[NL]")
             End If
-            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) > 0 Then
+            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbCr, "[NL]")
             End If
-            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) > 0 Then
+            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbLf, "[NL]")
             End If
             ' The converted text is left in newinputtekst just before this call, which stores it
@@ -318,13 +318,13 @@ Partial Public Class AppMainWF
         Else
             ' Unchanged text still goes through the same conversion and is stored again, but the
             ' report is not rewritten.
-            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) > 0 Then
+            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) >= 0 Then
                 newinputtekst = newinputtekst.Replace(ControlChars.NewLine, "[NL]")
             End If
-            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) > 0 Then
+            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbCr, "[NL]")
             End If
-            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) > 0 Then
+            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbLf, "[NL]")
             End If
             Call InvoerString(sender, 22)
@@ -345,13 +345,13 @@ Partial Public Class AppMainWF
         newinputtekst = sender.Text
         If newinputtekst <> oldinputtekst Then
             ' The same conversion as the project description, stored under index 27.
-            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) > 0 Then
+            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) >= 0 Then
                 newinputtekst = newinputtekst.Replace(ControlChars.NewLine, "[NL]")
             End If
-            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) > 0 Then
+            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbCr, "[NL]")
             End If
-            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) > 0 Then
+            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbLf, "[NL]")
             End If
             Call InvoerString(sender, 27)
@@ -360,13 +360,13 @@ Partial Public Class AppMainWF
             End If
         Else
             ' Unchanged notes are converted and stored again without rewriting the report.
-            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) > 0 Then
+            If newinputtekst.Contains(ControlChars.NewLine) And newinputtekst.IndexOf(ControlChars.NewLine) >= 0 Then
                 newinputtekst = newinputtekst.Replace(ControlChars.NewLine, "[NL]")
             End If
-            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) > 0 Then
+            If newinputtekst.Contains(vbCr) And newinputtekst.IndexOf(vbCr) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbCr, "[NL]")
             End If
-            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) > 0 Then
+            If newinputtekst.Contains(vbLf) And newinputtekst.IndexOf(vbLf) >= 0 Then
                 newinputtekst = newinputtekst.Replace(vbLf, "[NL]")
             End If
             Call InvoerString(sender, 27)
