@@ -31,6 +31,7 @@ Partial Public Class AppMainWF
         End If
     End Sub
     Private Sub TB253wallhtfluidtemp_gotfocus(sender As Object, e As EventArgs) Handles TB253wallhtfluidtemp.GotFocus
+        oldinputtekst = sender.Text
     End Sub
 
     Private Sub TB258bottomhtfluidtemp_leave(sender As Object, e As EventArgs) Handles TB258bottomhtfluidtemp.Leave
