@@ -1042,7 +1042,7 @@ Public Module CalcAll
         MainN = -1 'onbekend
         PowerMain = 0
         For iset = 0 To 7
-            If ImpSet(iset, DI) AndAlso ImpPower(iset, DI) >= PowerMain Then
+            If ImpSet(iset, DI) AndAlso ImpPower(iset, DI) * ImpCount(iset, DI) >= PowerMain Then
                 PowerMain = ImpPower(iset, DI) * ImpCount(iset, DI)
                 MainN = iset
             End If
@@ -1216,7 +1216,7 @@ Public Module CalcAll
 
         Nrotor = ImpRey(i, DI)
         If ImpTurbPoUserSpecifiedValue(i, DI) > 0 Then
-            Pot1r = ImpTurbPoUserSpecifiedValue(i, DI) * CustomAdjustPowerNrValue(i, DI)
+            Pot1r = ImpTurbPoUserSpecifiedValue(i, DI)
         Else
             Pot1r = ImpBasePo(i, DI)
         End If
