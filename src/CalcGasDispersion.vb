@@ -46,7 +46,7 @@ Module CalcGasDispersion
         ' compression power.
         MaxSpargerPressureDrop = Math.Max(0.0, BottomPressure(DI) - OperatingPressure(DI))
 
-        Dim Pow2092 As Double = 0.001 * CompressionPower(GasFlowKgs(DI), MaxSpargerPressureDrop / 101325.0, GasCpCvRatio(DI), 293.15)
+        Dim Pow2092 As Double = 0.001 * CompressionPower(GasFlowKgs(DI), (101325.0 + MaxSpargerPressureDrop) / 101325.0, GasCpCvRatio(DI), 293.15)
         AllData(2092, DI) = CStr(Pow2092)
         AllData(2093, DI) = CStr(Pow2092 + PowerTotalGassed(DI))
         AllData(2094, DI) = CStr(Pow2092 + PowerTotalUngassed(DI))
