@@ -344,7 +344,7 @@ Module CalcGasOxygenTransfer
         'This subroutine just clears previous values in the OTR results cells
         'i.e. if the next OTR calculation doesn't calculate anything, then we want it to be empty, not outdated
 
-        For i = 1129 To 1173
+        For i = 1129 To 1188
             AllData(i, DI) = ""
         Next
 
