@@ -493,7 +493,7 @@ Module CalcGasPgPu
         A = 0.825 : B = 0.175 : C = 55 : D = 0.7227
         ' At Flg 0 each cosine branch gives A + B = 1, so every curve in this function starts at
         ' Pg/Pu 1 when there is no gas.
-        If Flg < 0.047 Then FrB = A + B * Cos(C * Flg) Else FrB = D - 1.3 * Flg
+        If Flg < 0.055 Then FrB = A + B * Cos(C * Flg) Else FrB = D - 1.3 * Flg
         'instellingen voor couple20,007
         A = 0.92 : B = 0.08 : C = 60 : D = 0.9004
         ' D makes the straight line meet the cosine at Flg 0.049, where both give 0.842.
