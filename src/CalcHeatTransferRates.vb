@@ -211,7 +211,7 @@ Module CalcHeatTransferRates
         Else
             Dim Flow As Double = ThrmTotalFlowWallJacket(DI)
             Dim FlowArea As Double
-            If ThrmDescriptionWallJacket(DsgnActive).ToUpper.Contains("PIPE") Then 'jacket pipe
+            If ThrmDescriptionWallJacket(DI).ToUpper.Contains("PIPE") Then 'jacket pipe
                 ' Half the area of a circle of diameter w, 0.125·π·w², for each stream.
                 FlowArea = 0.125 * Math.PI * WallJacketWidthAD(DI) * WallJacketWidthAD(DI) * ThrmNrStreamsWallJacket(DI)
             Else : 'jacketed wall region
@@ -230,7 +230,7 @@ Module CalcHeatTransferRates
         Else
             Dim Flow As Double = ThrmTotalFlowBottomJacket(DI)
             Dim FlowArea As Double
-            If ThrmDescriptionBottomJacket(DsgnActive).ToUpper.Contains("PIPE") Then 'bottom jacket pipe
+            If ThrmDescriptionBottomJacket(DI).ToUpper.Contains("PIPE") Then 'bottom jacket pipe
                 FlowArea = 0.125 * Math.PI * BottomJacketWidthAD(DI) * BottomJacketWidthAD(DI) * ThrmNrStreamsBottomJacket(DI)
             Else 'jacketed bottom
                 Dim VesselID As Double = VesselT(0, DI)
@@ -1039,8 +1039,8 @@ Module CalcHeatTransferRates
         Else : 'all other styles of vessels
             ' Wall area in proportion to liquid height above the bottom over straight-side height.
             ' Example: 12 m² over 3 m with 1.5 m of liquid gives 6 m².
-            HeatWallAreaSubmerged = ConvertDbl(CStr(HeatWallArea(DI) * Math.Max(0.0#, LevelOperating(DI) -
-                BottomDepth(DI)) / StraightSideTotalHeight(DI)))
+            HeatWallAreaSubmerged = ConvertDbl(CStr(HeatWallArea(DI) * Math.Min(1.0#, Math.Max(0.0#, LevelOperating(DI) -
+                BottomDepth(DI)) / StraightSideTotalHeight(DI))))
         End If
     End Function
     Function HeatWallAreaEffective(ByVal DI As Integer) As Double
