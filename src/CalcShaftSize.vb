@@ -110,7 +110,7 @@ Module CalcShaftSize
                 ' floor (at least MinDshaftForVessel at 0.5 m effective diameter or more, at least
                 ' 0.01 m between 0.25 and 0.5 m, and 4 % of the effective diameter below 0.25 m,
                 ' e.g. 0.2 m gives 0.008 m); then 5 % of the largest impeller.
-                ShaftMinDim = Math.Min(AllowableShaftD, Math.Max(MechDim, ShaftMinDim))
+                ShaftMinDim = Math.Min(AllowableShaftD, MechDim)
                 If VesselEffectiveDiameter(DI) >= 0.5 Then
                     ShaftMinDim = Math.Max(ShaftMinDim, MinDshaftForVessel(DI))
                 End If
@@ -205,8 +205,8 @@ Module CalcShaftSize
         ' A viscous-impeller drive becomes a top-entering shaft to the bottom, at least 3 % of the
         ' effective vessel diameter thick; a 2 m vessel gives 0.06 m.
         For i1 = 0 To 7
+            i = ImpConnectedDrive(i1, DI)
             If OKtoCalcImpeller(i1, DI) And CalcImpPoAsViscousImpeller(i1, DI) Then
-                i = ImpConnectedDrive(i1, DI)
                 If ShaftDesignAuto(i, DI) Then
                     ShaftL = 0.03R * VesselEffectiveDiameter(DI)
                     Select Case i
@@ -228,7 +228,7 @@ Module CalcShaftSize
                             AllData(470, DI) = Math.Max(ShaftL, ShaftDiameter(i, DI))
                     End Select
                 End If
-            Else
+            ElseIf ImpSet(i1, DI) Then
                 If ShaftDesignAuto(i, DI) Then
                     If ShaftDiameter(i, DI) < 0.025 * SmallestD(DI) Then
                         AllData(410 + 20 * i, DI) = 0.025 * SmallestD(DI)
