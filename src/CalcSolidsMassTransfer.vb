@@ -71,7 +71,7 @@ Module CalcSolidsMassTransfer
             ce = Math.Min(1, Math.Max(0, SolidWeight(DI) / (SdSolubility(DI) * MixtureDensity(DI) * VolumeOperating(DI))))
             ce = 0.891 + 5.44 * ce ^ 2
 
-            AllData(1212, DI) = ce * TurbIntensity * (ParticleD(DI) * ParticleD(DI) / SdDiffusivity(DI)) * SolidDensity(DI) / (SdSolubility(DI) * Density(0, DI))
+            AllData(1212, DI) = ce * TurbIntensity * (ParticleD(DI) * ParticleD(DI) / SdDiffusivity(DI)) * RhoS / (SdSolubility(DI) * Density(0, DI))
         Else
             AllData(1212, DI) = "" 'SSMTRg
         End If
