@@ -609,6 +609,8 @@ Module CalcSolidsSuspension
                 Return 100 * InterpolateLinear(N_Njs, 0.7414, 0.3005, 0.7652, 0.2003)
             Case Is < 0.8127
                 Return 100 * InterpolateLinear(N_Njs, 0.7652, 0.2003, 0.8127, 0.1002)
+            Case Is < 0.8364
+                Return 100 * InterpolateLinear(N_Njs, 0.8127, 0.1002, 0.8364, 0.0485)
             Case Is < 0.8602
                 Return 100 * InterpolateLinear(N_Njs, 0.8364, 0.0485, 0.8602, 0.0291)
             Case Is < 0.8865
@@ -1780,7 +1782,7 @@ Module CalcSolidsSuspension
                 If InStr(InTekst, "1/16") > 0 Then Dwaarde = 0.0015875
                 If InStr(InTekst, "1/8") > 0 Then Dwaarde = 0.003175
                 If InStr(InTekst, "1/4") > 0 Then Dwaarde = 0.00635
-                If InStr(InTekst, "1/2") > 0 Then Dwaarde = 0.0127
+                If InStr(InTekst, "1/2") > 0 AndAlso InStr(InTekst, "1/256") = 0 Then Dwaarde = 0.0127
                 If Not MetricUnits Then Dwaarde /= 0.0254
                 Return Format(Dwaarde, "0.0##E+00")
             End If
