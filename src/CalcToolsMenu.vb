@@ -172,6 +172,8 @@ Module CalcToolsMenu
         ' Target load in tenths of a percent, compared with the rounded load at the end of each
         ' pass. Example: 80% gives 800, met by 8.0 on a 10 kW drive.
         TargetPowerUsePerc = CInt(DriveMaxLoad(DriveNr, DI) * 10)
+        ' A zero rating or maximum load would give a zero scale factor.
+        If MaxDiameter <= 0 Or TargetPowerUsePerc <= 0 Then Exit Sub
 
         For IterationNr = 1 To 30
             ' Power scales with the fifth power of diameter, so diameters are scaled by the fifth
@@ -257,7 +259,7 @@ Module CalcToolsMenu
         Dim IterationNr As Integer
         Dim TargetPowerUsePerc As Integer
 
-        LimitLiquidLevel(DsgnActive)
+        LimitLiquidLevel(DI)
 
         MaxRotSpeed = DriveKW(DriveNr, DI) * DriveMaxLoad(DriveNr, DI) / 100
         PowerUsePerc = DrivePowerUsage(DriveNr, DI)
