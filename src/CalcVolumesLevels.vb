@@ -411,7 +411,7 @@ Module CalcVolumesLevels
         Dim StraightSideVolume As Double
 
         ' Left Head
-        If LeftHeadType = "Flat" Then
+        If LeftHeadDepth <= 0 Or LeftHeadType = "Flat" Then
             LeftHeadVolume = 0.0
         ElseIf LeftHeadType = "ASME" Then
             LeftHeadVolume = 0.080999 * VesselDiameter ^ 3
@@ -430,7 +430,7 @@ Module CalcVolumesLevels
         End If
 
         ' Right head
-        If RightHeadType = "Flat" Then
+        If RightHeadDepth <= 0 Or RightHeadType = "Flat" Then
             RightHeadVolume = 0.0
         ElseIf RightHeadType = "ASME" Then
             RightHeadVolume = 0.080999 * VesselDiameter ^ 3
@@ -775,7 +775,7 @@ Module CalcVolumesLevels
             AllData(AD.GassedOperatingLevel, DI) = CalcAll.GassedOperatingLevel(DI)
             If DI = DsgnActive Then
                 AppMain.TB041volume.Text = OperatingVolumeString(DI)
-                AppMain.TB020level.Text = StringFromDouble(AllData(AD.liquidlevel, DI), AD.liquidlevel)
+                AppMain.TB020level.Text = DecSepUI(StringFromDouble(AllData(AD.liquidlevel, DI), AD.liquidlevel))
             End If
         End If
 
@@ -1650,7 +1650,7 @@ Module CalcVolumesLevels
                 Else
                     GassedLiquidGassedLvlThreeLevelVessel = BottomDepth(DI) + StraightSide(2, DI) + StraightSide(1, DI) + StraightSide(0, DI)
                 End If
-                Return BottomDepth(DI) + StraightSide(2, DI) + StraightSide(1, DI) + StraightSide(0, DI)
+                Return GassedLiquidGassedLvlThreeLevelVessel
         End Select
 
     End Function
