@@ -289,10 +289,8 @@ Module CalcWarningMessages
             Warningmessages(0) = False
             FatalCalcError = True
         End If
-        'liquid density check
+        'liquid density check: its message is already set at the top
         If Density(0, DI) < 70 Or Density(0, DI) > 14000 Then
-            Warningmessages(B) = "Invalid liquid density."
-            B = B + 1
             Warningmessages(0) = False
             FatalCalcError = True
         End If
