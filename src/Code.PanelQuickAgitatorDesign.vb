@@ -191,7 +191,7 @@ Module CodePanelQuickAgitatorDesign
             Else
                 PanelQuickAgitatorDesign.PbQuickA8.Visible = False
                 PanelQuickAgitatorDesign.RbQuickA8.Visible = False
-                PanelQuickAgitatorDesign.PbQuickA6.BackgroundImage = Sprites_Arrows.PbEmpty.BackgroundImage
+                PanelQuickAgitatorDesign.PbQuickA8.BackgroundImage = Sprites_Arrows.PbEmpty.BackgroundImage
             End If
 
             DesignListManagement.AllDataCopyDesign(DsgnActive, 2)
