@@ -380,14 +380,14 @@ Module CodePreviewBottomHeads
         End Select
     End Function
     ''' <summary>
-    ''' Picture box counterpart of RbTopHeadAlias. Here only "Open" is matched as the open
-    ''' style.
+    ''' Picture box counterpart of RbTopHeadAlias. "Open" and "None (Open)" both match as the
+    ''' open style.
     ''' </summary>
     Public Function PbTopHeadAlias(ByVal SelectedTopHeadName As String, ByVal StyleVessel As String) As Object
         Select Case StyleVessel
             Case "Cylindrical", "Cylindrical - Multilevel", "Cylindrical - Conical"
                 Select Case SelectedTopHeadName
-                    Case "Open" : Return AppMain.PbTH00_Open
+                    Case "Open", "None (Open)" : Return AppMain.PbTH00_Open
                     Case "Flat" : Return AppMain.PbTH01_Flat
                     Case "ASME" : Return AppMain.PbTH02_ASME
                     Case "Conical" : Return AppMain.PbTH03_Conical
@@ -407,7 +407,7 @@ Module CodePreviewBottomHeads
                 End Select
             Case "Rectangular"
                 Select Case SelectedTopHeadName
-                    Case "Open" : Return AppMain.PbRtop_00Open
+                    Case "Open", "None (Open)" : Return AppMain.PbRtop_00Open
                     Case "Flat" : Return AppMain.PbRtop_01Flat
                     Case Else : Return AppMain.PbRtop_01Flat
                 End Select
