@@ -407,9 +407,9 @@ Module CodeTabBaffles
         AllData(bafflestr + 11 * 2, DI) = "FALSE"
         AllData(bafflestr + 11 * 3, DI) = "FALSE" 'Disallows the automatic baffle insertion of four (4) baffles.
         AllData(bafflestr + 1, DI) = "Flat - Extended"
-        AllData(bafflestr + 11, DI) = "None"
-        AllData(bafflestr + 11 * 2, DI) = "None"
-        AllData(bafflestr + 11 * 3, DI) = "None"
+        AllData(bafflestr + 1 + 11, DI) = "None"
+        AllData(bafflestr + 1 + 11 * 2, DI) = "None"
+        AllData(bafflestr + 1 + 11 * 3, DI) = "None"
         AllData(bafflestr + 6, DI) = ""     'Don't return a value for distance of the baffle from the top.
         AllData(bafflestr + 7, DI) = ""     'Don't return a value for distance of the baffle from the bottom.
         ' Only set 1 is given dimensions: 4 baffles, width T/12, thickness T/400 with a 0.001
@@ -702,12 +702,12 @@ Module CodeTabBaffles
                                     End If
                                 End If
                         End Select
+                        If BaffleStyle(i, DI) = "Flat - Extended" Then
+                            AllData(i * 11 + 297, DI) = ""  'Don't return a value for distance of the baffle from the top.
+                            AllData(i * 11 + 298, DI) = ""  'Don't return a value for distance of the baffle from the bottom.
+                        End If
                     End If
                 Next
-                If BaffleStyle(i, DI) = "Flat - Extended" Then
-                    AllData(i * 11 + 297, DI) = ""  'Don't return a value for distance of the baffle from the top.
-                    AllData(i * 11 + 298, DI) = ""  'Don't return a value for distance of the baffle from the bottom.
-                End If
             Else 'Automatic baffle design
                 'Rectangular or horizontal vessels: no baffles
                 If VesselStyle(DI) = "Rectangular" Or VesselStyle(DI) = "Cylindrical - Horizontal" Then
@@ -718,9 +718,9 @@ Module CodeTabBaffles
                     AllData(bafflestr + 11 * 2, DI) = "FALSE"
                     AllData(bafflestr + 11 * 3, DI) = "FALSE" 'Disallows the automatic baffle insertion of four (4) baffles.
                     AllData(bafflestr + 1, DI) = "None"
-                    AllData(bafflestr + 11, DI) = "None"
-                    AllData(bafflestr + 11 * 2, DI) = "None"
-                    AllData(bafflestr + 11 * 3, DI) = "None"
+                    AllData(bafflestr + 1 + 11, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 2, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 3, DI) = "None"
                     Exit Sub
                 End If
                 'All drive Side Entering? No baffles
@@ -736,9 +736,9 @@ Module CodeTabBaffles
                     AllData(bafflestr + 11 * 2, DI) = "FALSE"
                     AllData(bafflestr + 11 * 3, DI) = "FALSE" 'Disallows the automatic baffle insertion of four (4) baffles.
                     AllData(bafflestr + 1, DI) = "None"
-                    AllData(bafflestr + 11, DI) = "None"
-                    AllData(bafflestr + 11 * 2, DI) = "None"
-                    AllData(bafflestr + 11 * 3, DI) = "None"
+                    AllData(bafflestr + 1 + 11, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 2, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 3, DI) = "None"
                     Exit Sub
                 End If
                 'Any large viscous impellers? No baffles
@@ -762,9 +762,9 @@ Module CodeTabBaffles
                     AllData(bafflestr + 11 * 2, DI) = "FALSE"
                     AllData(bafflestr + 11 * 3, DI) = "FALSE" 'Disallows the automatic baffle insertion of four (4) baffles.
                     AllData(bafflestr + 1, DI) = "None"
-                    AllData(bafflestr + 11, DI) = "None"
-                    AllData(bafflestr + 11 * 2, DI) = "None"
-                    AllData(bafflestr + 11 * 3, DI) = "None"
+                    AllData(bafflestr + 1 + 11, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 2, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 3, DI) = "None"
                     Exit Sub
                 End If
                 'Any non-turbulent impellers?
@@ -782,9 +782,9 @@ Module CodeTabBaffles
                     AllData(bafflestr + 11 * 2, DI) = "FALSE"
                     AllData(bafflestr + 11 * 3, DI) = "FALSE" 'Disallows the automatic baffle insertion of four (4) baffles.
                     AllData(bafflestr + 1, DI) = "None"
-                    AllData(bafflestr + 11, DI) = "None"
-                    AllData(bafflestr + 11 * 2, DI) = "None"
-                    AllData(bafflestr + 11 * 3, DI) = "None"
+                    AllData(bafflestr + 1 + 11, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 2, DI) = "None"
+                    AllData(bafflestr + 1 + 11 * 3, DI) = "None"
                     Exit Sub
                 End If
                 'Any Redominant impellers (<300)
