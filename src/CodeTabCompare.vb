@@ -1146,16 +1146,17 @@ Module CodeTabCompare
         Dim KFT As Integer = CompTableDesignNr(AllData(1566, DsgnActive))
 
         AnErrorHappened = False
+        Dim FileW As System.IO.StreamWriter = Nothing
         Try
 
             ' Add a time stamp to the file name when the file is sent to another program.
-            Dim TimeString As String = Date.Now.ToString("yyMMdd-hhmmss")
+            Dim TimeString As String = Date.Now.ToString("yyMMdd-HHmmss")
             ' Replace is case-sensitive, so only an upper-case ".HTML" gets the stamp. The sketch
             ' names below are derived the same way. Inside this Try block, TimeString is the local
             ' stamp and hides the TimeString function used when filling the table.
             If SendFile = True Then FileWriteName = FileWriteName.Replace(".HTML", "_" & TimeString & ".HTML")
 
-            Dim FileW As New System.IO.StreamWriter(FileWriteName)
+            FileW = New System.IO.StreamWriter(FileWriteName)
 
             ' Deze sub aan het begin van de Sub claimen is voldoende voor zowel Compare als Print Test
             UpdateCompTable()
@@ -1165,7 +1166,7 @@ Module CodeTabCompare
             FileW.WriteLine("<!DOCTYPE html>")
             FileW.WriteLine("<html>")
             FileW.WriteLine("<head><style> #main {margin: auto; } </style>")
-            FileW.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"">")
+            FileW.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
             FileW.WriteLine("<meta name=""description"" content=" & CMKstr & "FenviNo Comparison Report" & CMKstr & ">")
             FileW.WriteLine("</head>")
             FileW.WriteLine("<body id=""main"" text=" & CMKstr & "#000000" & CMKstr & " bgcolor=" & CMKstr & "#FFFFFF" & CMKstr & " link=" & CMKstr & "#0000FF" & CMKstr & " vlink=" & CMKstr & "#551A8B" & CMKstr & " alink=" & CMKstr & "#FF0000" & CMKstr & " valign=" & CMKstr & "top" & CMKstr & " style=" & CMKstr & "font-family:'Arial'" & CMKstr & ">")
@@ -1386,7 +1387,7 @@ Module CodeTabCompare
                             FileW.WriteLine(RowTekst(BoldHtml(Rezult(k, 0)), BoldHtml(DecSep(CalcMPhase2025Method.MultiphaseNrStarsStringHTML(Kream))), BoldHtml(DecSep(CalcMPhase2025Method.MultiphaseNrStarsStringHTML(KW))), BoldHtml(DecSep(CalcMPhase2025Method.MultiphaseNrStarsStringHTML(KSD))), BoldHtml(DecSep(CalcMPhase2025Method.MultiphaseNrStarsStringHTML(KFT)))))
                         ' This bold list applies only to the report and differs from the grid's
                         ' list in UpdateCompTable.
-                        Case "Main Impeller", "Blending M-Scale", "Main Drive (kW)", "Main Drive (HP)", "Turbulent ε (m²/s³)", "M-Phase"
+                        Case "Main Impeller", "Blending M-Scale", "Main Drive (kW)", "Main Drive (HP)", "Turbulent <ε> (m²/s³)", "M-Phase"
                             FileW.WriteLine(RowTekst(BoldHtml(Rezult(k, 0)), BoldHtml(DecSep(Rezult(k, 1))), BoldHtml(DecSep(Rezult(k, 2))), BoldHtml(DecSep(Rezult(k, 3))), BoldHtml(DecSep(Rezult(k, 4)))))
 
                         Case Else
@@ -1407,6 +1408,8 @@ Module CodeTabCompare
 
         Catch ex As Exception
             AnErrorHappened = True
+        Finally
+            If FileW IsNot Nothing Then FileW.Dispose()
         End Try
 
     End Sub
@@ -1473,7 +1476,9 @@ Module CodeTabCompare
                 If System.IO.File.Exists(AppMain.SaveFileDialogFenviNo.FileName) = True Then System.IO.File.Delete(AppMain.SaveFileDialogFenviNo.FileName)
                 SaveComparisonReport(FileWriteName, AnErrorHappened, False)
             Catch ex As Exception
+                AnErrorHappened = True
             End Try
+            If AnErrorHappened Then MessageBox.Show("The comparison table could not be saved.", "Save FenviNo Comparison Table", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
