@@ -153,6 +153,8 @@ Partial Module CodeTabDrawing
             End If
         Next
 
+        BS.Dispose()
+
         If BottomDepth(DI) > 0 Then
             For counti = 0 To 3
                 ' For a three-level vessel, only baffle set 2 gets an extended outline.
@@ -308,6 +310,7 @@ Partial Module CodeTabDrawing
                                         TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                         TankSketchBMP.FillPolygon(ShadowBrush, CurvePointsPx)
+                                        ShadowBrush.Dispose()
 
                                     Else
 
@@ -323,6 +326,7 @@ Partial Module CodeTabDrawing
                                         TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                         TankSketchBMP.DrawLines(SketchPen, CurvePointsPx)
+                                        SketchPen.Dispose()
 
                                     End If
 
@@ -333,6 +337,7 @@ Partial Module CodeTabDrawing
                                     TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                     TankSketchBMP.FillPolygon(ShadowBrush, CurvePointsPx)
+                                    ShadowBrush.Dispose()
 
                                     Dim SketchPen As Pen = New Pen(System.Drawing.Color.Black, 1)
 
@@ -343,6 +348,7 @@ Partial Module CodeTabDrawing
                                     TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                     TankSketchBMP.DrawLines(SketchPen, CurvePointsPx)
+                                    SketchPen.Dispose()
 
                                 End If
 
@@ -415,6 +421,7 @@ Partial Module CodeTabDrawing
                                     TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                     TankSketchBMP.FillPolygon(ShadowBrush, CurvePointsPx2)
+                                    ShadowBrush.Dispose()
 
                                     Dim SketchPen As Pen = New Pen(System.Drawing.Color.Black, 1)
 
@@ -425,6 +432,7 @@ Partial Module CodeTabDrawing
                                     TankSketchBMP.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighSpeed
 
                                     TankSketchBMP.DrawLines(SketchPen, CurvePointsPx2)
+                                    SketchPen.Dispose()
 
                                 End If
 
