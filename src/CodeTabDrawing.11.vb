@@ -336,13 +336,14 @@ Partial Module CodeTabDrawing
         Dim ZI As Integer
         ' Stretches the curve's ends out to ±ImpD / 2 when it does not already reach them.
         If (ParallelToBottomXY(0, 0) > Xa) Or (ParallelToBottomXY(0, CurveNrPoints) < Xe) Then
+            Dim Dfactor As Double = Math.Abs(Xe - Xa) / Math.Abs(ParallelToBottomXY(0, CurveNrPoints) - ParallelToBottomXY(0, 0))
+            Dim X0 As Double = ParallelToBottomXY(0, 0)
             ParallelToBottomXY(0, 0) = Xa
             ParallelToBottomXY(0, CurveNrPoints) = Xe
-            Dim Dfactor As Double = Math.Abs(Xe - Xa) / Math.Abs(ParallelToBottomXY(0, CurveNrPoints) - ParallelToBottomXY(0, 0))
             For ZI = 1 To CurveNrPoints - 1
                 ' The ZI * 1e-8 term adds an amount that grows with ZI, so interior points that
                 ' would share an X value become distinct and rising.
-                ParallelToBottomXY(0, ZI) = Xa + Dfactor * Math.Abs(ParallelToBottomXY(0, ZI) - Xa) + ZI * 1.0E-08
+                ParallelToBottomXY(0, ZI) = Xa + Dfactor * Math.Abs(ParallelToBottomXY(0, ZI) - X0) + ZI * 1.0E-08
             Next ZI
         End If
 
@@ -419,13 +420,13 @@ Partial Module CodeTabDrawing
             Case "Conical"
                 Dim VBp As Double = AllDataFunctionCalls.VesselBeam(DI) / 2
                 If AllDataFunctionCalls.ThreeLevelVessel(DI) Then
-                    VBp = AllDataFunctionCalls.VesselT(1, 0) / 2
+                    VBp = AllDataFunctionCalls.VesselT(1, DI) / 2
                 End If
                 AngleBottom = Math.Atan(AllDataFunctionCalls.BottomDepth(DI) / VBp)
                 DeltaHpos = Clearance2 / Math.Cos(AngleBottom)
                 For ZI = 0 To CurveNrPoints
                     ParallelToBottomXY(0, ZI) = BottomXY(0, ZI)
-                    ParallelToBottomXY(1, ZI) = BottomXY(1, ZI) + Clearance2
+                    ParallelToBottomXY(1, ZI) = BottomXY(1, ZI) + DeltaHpos
                 Next ZI
 
             Case Else
