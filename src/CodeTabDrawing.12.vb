@@ -88,7 +88,7 @@ Partial Module CodeTabDrawing
                 vesselbeamoraftbeam = VesselBeam(DI) / 2.0
 
                 If ThreeLevelVessel(DI) Then
-                    vesselbeamoraftbeam = VesselT(1, 0) / 2.0
+                    vesselbeamoraftbeam = VesselT(1, DI) / 2.0
                 End If
 
                 ' the angle that bottom curve makes with horizontal, top right corner as reference
@@ -98,7 +98,7 @@ Partial Module CodeTabDrawing
 
                 For PointNr = 0 To CurveNrPoints
                     ParallelToBottomXY(0, PointNr) = BottomXY(0, PointNr)
-                    ParallelToBottomXY(1, PointNr) = BottomXY(1, PointNr) + Intablebottomheight
+                    ParallelToBottomXY(1, PointNr) = BottomXY(1, PointNr) + AngleMinusPI2_
                 Next
                 LimitParallelCurveToAnchorInside(i, DI)
                 Exit Sub
