@@ -18,8 +18,8 @@ Partial Module CodeTabDrawing
         If AllDataFunctionCalls.HorizontalVessel(DI) = True Then GoTo FinishedHere1
         iiV = 0
         VesselRadiusEff = AllDataFunctionCalls.VesselBeam(DI) / 2
-        ' Three-level vessels take the radius from VesselT(1, 0) instead of the beam.
-        If AllDataFunctionCalls.ThreeLevelVessel(DI) = True Then VesselRadiusEff = AllDataFunctionCalls.VesselT(1, 0) / 2
+        ' Three-level vessels take the radius from VesselT(1, DI) instead of the beam.
+        If AllDataFunctionCalls.ThreeLevelVessel(DI) = True Then VesselRadiusEff = AllDataFunctionCalls.VesselT(1, DI) / 2
         Dim DrawAsHalfEllipseTop As Boolean = False
         Dim Filler As Brush = New SolidBrush(cAnchorFill)
         Dim FillerDark As Brush = New SolidBrush(cAnchorFillDark)
@@ -1491,6 +1491,10 @@ ChooseContinue1:
 ChooseEndContinue1:
 CheckNextImpeller1:
         Next n 'next impeller
+        Filler.Dispose()
+        FillerDark.Dispose()
+        FillerBrush.Dispose()
+        DrawingPen.Dispose()
 FinishedHere1:
     End Sub
 
