@@ -44,6 +44,8 @@ Partial Module CodeTabDrawing
             TankSketchBMP.FillRectangle(blade, rect)
             TankSketchBMP.DrawLine(TopBarPen, TbX1, TbY1, TbX2, TbY1)    'bottom line
             TankSketchBMP.DrawLine(TopBarPen, TbX1, TbY2, TbX2, TbY2)    'top line
+            TopBarPen.Dispose()
+            blade.Dispose()
         End If
     End Sub
 
@@ -444,7 +446,7 @@ Partial Module CodeTabDrawing
         Dim q As Double = (BottomXY(0, m) - BottomXY(0, 0) - W1 / MtoP) / (BottomXY(0, m) - BottomXY(0, 0))
         BottomXY(0, 0) = BottomXY(0, 0) + W1 / MtoP
         For j = 1 To m
-            BottomXY(0, j) = BottomXY(0, 0) + q * (BottomXY(0, j) - BottomXY(0, 0))
+            BottomXY(0, j) = BottomXY(0, 0) + q * (BottomXY(0, j) - BottomXY(0, 0) + W1 / MtoP)
         Next
         ' For the head the numerator equals the denominator, so q is 1 and only point 0 moves
         ' outward by one pixel.
