@@ -120,7 +120,7 @@ Partial Module CodeTabDrawing
             ParallelToBottomXY(0, i) = xint0 + i * 0.00001
         Next i
         For i = CurveNrPoints To xx1 + 1 Step -1
-            ParallelToBottomXY(0, i) = xint1 - i * 0.00001
+            ParallelToBottomXY(0, i) = xint1 - (CurveNrPoints - i) * 0.00001
         Next i
 
         laenge = Math.Abs(ParallelToBottomXY(0, xx0) - ParallelToBottomXY(0, xx1))
@@ -220,7 +220,7 @@ Partial Module CodeTabDrawing
 
             Case "Conical"
                 dx = VesselBeam(DI) / 2
-                If ThreeLevelVessel(DI) Then dx = VesselT(1, 0) / 2
+                If ThreeLevelVessel(DI) Then dx = VesselT(1, DI) / 2
                 uy = Math.Atan(BottomDepth(DI) / dx)
                 laenge = DistOffset / Math.Cos(uy)
                 For i = 0 To CurveNrPoints
@@ -314,7 +314,12 @@ Partial Module CodeTabDrawing
                             Exit For
                         End If
                     Next i
-
+                    If k < CurveNrPoints Then
+                        For i = k + 1 To CurveNrPoints
+                            ParallelToBottomXY(0, i) = xsave + Math.Abs(ParallelToBottomXY(0, i) - xsave)
+                            ParallelToBottomXY(1, i) = ysave + Math.Abs(ParallelToBottomXY(1, i) - ysave)
+                        Next i
+                    End If
                 End If
 
         End Select
@@ -367,7 +372,7 @@ Partial Module CodeTabDrawing
 
             DrawEllipsePar = False
         End If
-        Select Case TopHeadStyle(DI)
+        Select Case DTemp
             Case "Flat", "None (Open)" 'first, do for conic and flat heads
                 ' Points are spread evenly over the head width, starting one step in from the left
                 ' end, and all share the height Distance below the first head point.
@@ -583,6 +588,7 @@ Partial Module CodeTabDrawing
             x2 = x1
             LineInM(x1, y1, x2, y2, PenOutline, WhereTo)
         End If
+        PenOutline.Dispose()
 
     End Sub
     Public Sub DrawTheVesselOutline(DI As Integer, PenVessel As Pen, WhereTo As Integer)
