@@ -476,7 +476,7 @@ Partial Module CodeTabDrawing
                 For i = pix - 1 To 0 Step -1
                     If i < 1 Then PenOver.Width = 1
                     PenOver.Color = ShadedPenColor(i + 1)
-                    DrawCurveParallelToHead(i / MtoP, -VesselDrawBeamBottom(DI) / 2 + 1 / MtoP, VesselDrawBeamBottom(DI) / 2 - 1 / MtoP, DI, PenOver, WhereTo)
+                    DrawCurveParallelToHead(i / MtoP, -VesselDrawBeamTopHead(DI) / 2 + 1 / MtoP, VesselDrawBeamTopHead(DI) / 2 - 1 / MtoP, DI, PenOver, WhereTo)
                 Next
                 PenOver.Width = 1
                 PenOver.Color = cBlack
@@ -498,6 +498,8 @@ Partial Module CodeTabDrawing
         TankSketchBMP.SmoothingMode = Drawing2D.SmoothingMode.None
         PenVessel.Color = cTsVessel
         PenVessel.Width = PenVesselWidth
+        Brush1.Dispose()
+        PenOver.Dispose()
 
     End Sub
 
