@@ -267,6 +267,7 @@ Partial Module CodeTabDrawing
                     y2 = y2 + ImpClear + 2 / MtoP + w / 2
                     ' Only the part under the impeller (|x| < ImpD/2) is drawn.
                     If Math.Abs(x2) < r / 2 And Math.Abs(x1) < r / 2 Then
+                        mi = Math.Min(200, Math.Max(32, 224 - 192 * Math.Abs(2 * x1 / ImpD(ImpNr, DI))))  ' gray level for straight line  
                         TheButtomPenDark.Color = Color.FromArgb(mi, mi, mi)
                         LineInM(x1, y1, x2, y2, TheButtomPenDark, 0)
                         ' Shade darkens from the hub to the tips: 224 − 192·|2x/D|, clamped to
@@ -326,6 +327,7 @@ Partial Module CodeTabDrawing
                     End If
                 Next
         End Select
+        TheButtomPenDark.Dispose()
     End Sub
 
     Public Sub ConvertPointFromMtoPx(ByRef x As Double, ByRef y As Double)
