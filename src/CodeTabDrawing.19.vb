@@ -95,6 +95,7 @@ Partial Module CodeTabDrawing
 
         ' The canvas graphics are disposed only after the crop has read bmp.
         overallGraphics.Dispose()
+        bmp.Dispose()
     End Function
 
     Private Function CroppedIntermediateFractionImage(ByRef bmp As Drawing.Bitmap, ByVal TopFractionToCrop As Double) As Drawing.Bitmap
