@@ -46,7 +46,7 @@ Partial Module CodeTabDrawing
                     Select Case method
                         Case "SBT", "VBT", "PAD", "SBTOP", "CBT", "MD6", "MS4"
                             funcValue = AllDataFunctionCalls.ImpWD(ImpNr, DI) / 2
-                        Case "PBT", "PBTOP", "PSHR", "PSTB", "MPB"
+                        Case "PBT", "PBTOP", "PSHR", "PSTB", "MP4"
                             ' Pitched blades project their half-width through the blade angle,
                             ' which is taken in degrees and converted to radians. For example, 45°
                             ' with WD 0.2 gives sin(45°) × 0.1 ≈ 0.0707. A 0° angle gives 0.
