@@ -233,6 +233,7 @@ Partial Module CodeTabDrawing
                     End If
                 Next
         End Select
+        m.Dispose()
         Bm = TempBm
     End Sub
 
@@ -262,6 +263,7 @@ Partial Module CodeTabDrawing
         leftTopBottomRight(4).Y = y - 5
 
         TankSketchBMP.FillPolygon(TheBrush, leftTopBottomRight)
+        TheBrush.Dispose()
 
     End Sub
     ''' <summary>
@@ -291,6 +293,7 @@ Partial Module CodeTabDrawing
         TankSketchBMP.FillPolygon(TheBrush, leftTopBottomRight)
 
         TankSketchBMP.FillPolygon(TheBrush, leftTopBottomRight)
+        TheBrush.Dispose()
     End Sub
 
     Sub SetPixelToColor(x As Double, y As Double, TheColor As Color)
@@ -305,6 +308,7 @@ Partial Module CodeTabDrawing
         Points(1).X = x
         Points(1).Y = y + 1
         TankSketchBMP.DrawLines(pen, Points)
+        pen.Dispose()
 
     End Sub
 
@@ -318,6 +322,7 @@ Partial Module CodeTabDrawing
         Points(1).X = x
         Points(1).Y = y + 1
         TankSketchBMP.DrawLines(pen, Points)
+        pen.Dispose()
 
     End Sub
 
