@@ -384,9 +384,9 @@ Partial Module CodeTabDrawing
 
             ElseIf BottomStyle(DI) = "Conical" Then
 
-                If ImpellerHelixToDraw(P, DI) = True And ImpellerAnchorToDraw(P, DI) = True Then
+                For P = 0 To 7
 
-                    For P = 0 To 7
+                    If ImpellerHelixToDraw(P, DI) = True And ImpellerAnchorToDraw(P, DI) = True Then
 
                         DJ = ImpD(P, DI) - 2 / MtoP
                         If InStr(ImpellerTypeAD(P, DI), "Helical") > 0 Then
@@ -438,9 +438,9 @@ Partial Module CodeTabDrawing
 
                         End If
 
-                    Next
+                    End If
 
-                End If
+                Next
 
             End If
         End If
