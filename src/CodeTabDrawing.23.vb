@@ -21,7 +21,9 @@ Partial Module CodeTabDrawing
             Dim xrulerstart As Integer = CInt(Math.Max(2, Xleft - TickOffset - 10))
             Dim xrulerends As Integer = CInt(Xright + 0.6 * RightMargin)
             Dim xSideBottom As Integer = CInt(Ybottom + 2)
+            If PenRuler IsNot Nothing Then PenRuler.Dispose()
             PenRuler = New Pen(cBlack, 1)
+            If BrushRuler IsNot Nothing Then BrushRuler.Dispose()
             BrushRuler = New SolidBrush(cWhite)
             Dim Instruction As Point
             Dim text1 As String
@@ -29,6 +31,7 @@ Partial Module CodeTabDrawing
             ' The display scale picks the font size and the ruler bar height. At 100 % this gives
             ' 9 pt and 15 px. Scales of 50 % or less use the same values as 100 %.
             Dim iDispScale As Integer = CInt(100 * DispScale)
+            If RulerFont IsNot Nothing Then RulerFont.Dispose()
             If iDispScale > 135 Then
                 RulerFont = New Font("Arial", 9.75F)
                 ySideSteps = 17
@@ -48,6 +51,7 @@ Partial Module CodeTabDrawing
                 RulerFont = New Font("Arial", 9.0F)
                 ySideSteps = 15
             End If
+            If RulerFontBrush IsNot Nothing Then RulerFontBrush.Dispose()
             RulerFontBrush = New SolidBrush(Color.Black)
             Instruction = New Point(0, 0)
             text1 = ""
@@ -141,7 +145,7 @@ Partial Module CodeTabDrawing
             TankSketchBMP.FillRectangle(BrushRuler, xrulerstart, TextSizeY, Math.Max(1, (MainScaleSteps - 2) * MtoPstep1), RulerHeight)
 
             For i = 0 To HalfSteps
-                MeanLeftX += startX
+                MeanLeftX += MtoPstep1
                 MeanRightX -= startX
                 startX = MtoPstep1
 
@@ -286,8 +290,8 @@ Partial Module CodeTabDrawing
         ' Ybottom.
         iVesselWall = iLeftMostVesselWallPixel(CInt(Ybottom - y0 * MtoP), PixelMargin)
 
-        ' A wall column of 0 or less gives 0 m, which is the vessel centre.
-        If iVesselWall > 0 Then
+        ' A wall column of 0 or less, or no wall found, gives 0 m, which is the vessel centre.
+        If iVesselWall > 0 AndAlso iVesselWall <> PixelMargin Then
             x0 = CDbl((iVesselWall - Xcenter) / MtoP)
         Else
             x0 = 0.0
