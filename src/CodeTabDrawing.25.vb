@@ -149,7 +149,7 @@ Partial Module CodeTabDrawing
                 ElseIf SideEntB And SideEntL Then
                     plint = yCtrM + (OffCtrBelow * ImpD(i, DI))
                     plint2 = yCtrM - (OffCtrBelow * ImpD(i, DI))
-                    xplint = DrvOffCtr - (2.0 / MtoP)
+                    xplint = DrvOffCtr + (2.0 / MtoP)
                     xplint2 = DrvOffCtr + (2.0 / MtoP)
                 Else
                     ' UP arrows start the gap above the impeller top. PRO-DO-MIX lowers them by 6%
@@ -271,7 +271,7 @@ Partial Module CodeTabDrawing
                     If SideEntB Then PumpArrowAngle = 270.0
                     DrawArrow(PumpArrowAngle, xplint, plint, PumpArrowLengthM, impAngle, DI, PbToDraw)
                 End If
-                If -PumpArrowLengthM + xplint2 > -0.5 * VesselEffectiveDiameter(DI) And plint2 > 0.5 * BtmDepth And plint < Math.Max(LevelOperating(DI), GassedOperatingLevel(DI)) Then
+                If -PumpArrowLengthM + xplint2 > -0.5 * VesselEffectiveDiameter(DI) And plint2 > 0.5 * BtmDepth And plint2 < Math.Max(LevelOperating(DI), GassedOperatingLevel(DI)) Then
                     PumpArrowAngle = 180.0
                     If SideEntB Then PumpArrowAngle = 90.0
                     DrawArrow(PumpArrowAngle, xplint2, plint2, PumpArrowLengthM, impAngle, DI, PbToDraw)
