@@ -405,7 +405,7 @@ Partial Module CodeTabDrawing
                 SelectImpellerSprite(i, DI)
                 AdjustImpellerSprite(iDraw, DI)
 
-                If DriveStyle(ImpConnectedDrive(IntCompList(1, i), DI), DI) = "Side Entering" And SideEnteringOK(i, DI) Then
+                If DriveStyle(ImpConnectedDrive(IntCompList(1, i), DI), DI) = "Side Entering" And SideEnteringOK(CInt(IntCompList(1, i)), DI) Then
 
                     'coordinates and diameter of impeller BUFFER Sprite
                     ComponentWidth = CDbl(IntCompList(3, i)) * ConvertDbl(CStr(KM_Buffer.PbBuffer.BackgroundImage.Height)) / ConvertDbl(CStr(KM_Buffer.PbBuffer.BackgroundImage.Width))
@@ -488,6 +488,7 @@ Partial Module CodeTabDrawing
 
                     MySpriteRectangleRotated = New Rectangle(CInt(CenOff), CInt(CenterY), CInt(ComponentWidth), CInt(ComponentHeight))
                     TankSketchBMP.DrawImage(MySpriteRotated, MySpriteRectangleRotated)
+                    If MySpriteRotated IsNot KM_Buffer.PbBuffer.BackgroundImage Then MySpriteRotated.Dispose()
 
 
                 ElseIf DriveStyle(ImpConnectedDrive(CInt(IntCompList(1, i)), DI), DI) = "Horizontal Shaft" And SideEnteringOK(CInt(IntCompList(1, i)), DI) Then
@@ -527,6 +528,7 @@ Partial Module CodeTabDrawing
 
                     MySpriteRectangleRotated = New Rectangle(CInt(CenOff), CInt(CenterY), CInt(ComponentWidth), CInt(ComponentHeight))
                     TankSketchBMP.DrawImage(MySpriteRotated, MySpriteRectangleRotated)
+                    If MySpriteRotated IsNot KM_Buffer.PbBuffer.BackgroundImage Then MySpriteRotated.Dispose()
 
                     HorizOnShaftCount += 1
 
