@@ -130,7 +130,7 @@ Partial Module CodeTabDrawing
                         ' rows.
                         Dim EveryY As Integer = Math.Max(2, 2 * BMP.Height / WPx)
                         For X = 0 To Math.Max(0, BMP.Width - 1)
-                            For Y = 0 To Math.Max(0, Math.Min(EveryY, BMP.Height))
+                            For Y = 0 To Math.Max(0, Math.Min(EveryY, BMP.Height - 1))
                                 ' Only pixels with green below 250 are darkened, so the near-white
                                 ' background at the edges stays as it is.
                                 If BMP.GetPixel(X, Y).G < 250 Then BMP.SetPixel(X, Y, cBlack)
