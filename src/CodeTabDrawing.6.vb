@@ -21,8 +21,8 @@ Partial Module CodeTabDrawing
         If VesselStyle(DI) = "Cylindrical" Then 'Don't bother in rectangles
 
             'Pen to draw things out with
-            Dim MyBrush As New SolidBrush(cTsHelicalFill)
-            Dim MyPen As New Pen(cVeryDarkGray, 1.0F)
+            Using MyBrush As New SolidBrush(cTsHelicalFill)
+            Using MyPen As New Pen(cVeryDarkGray, 1.0F)
             Dim bRect As New Rectangle(10, 10, 10, 10)   'Ellipse bounding rectangle
             Dim bRectBF As New Rectangle(10, 10, 10, 10) 'Ellipse bounding rectangle
 
@@ -153,6 +153,7 @@ Partial Module CodeTabDrawing
                         ' the section reads as a helix.
                         i = -i      'Swap for LHS RHS
                     Next r  'Horizontal plane
+                    TubesOnVertical -= 1        'Put back
 
                 End If 'Helical coils
 
@@ -347,6 +348,9 @@ Partial Module CodeTabDrawing
                 End If
 
             End If 'HeatInternals
+
+            End Using
+            End Using
 
         End If 'Cylindrical
 
