@@ -12,6 +12,7 @@ Partial Module CodeTabDrawing
 
         ' No dividers are drawn in horizontal cylindrical vessels.
         If StageDividers(DI) = False Or VesselStyle(DI) = "Cylindrical - Horizontal" Then
+            PenDivider.Dispose()
             Exit Sub
         End If
         Dim jStage As Integer
@@ -44,6 +45,7 @@ Partial Module CodeTabDrawing
                 Next I
             End If
         Next jStage
+        PenDivider.Dispose()
 
     End Sub
 
@@ -83,6 +85,7 @@ Partial Module CodeTabDrawing
                 End If
             Next jDraftTube
         End If
+        PenDraftTube.Dispose()
 
     End Sub
 
@@ -281,7 +284,7 @@ Partial Module CodeTabDrawing
         If AdditionalLevelIndicator1(DI) > 0 And AdditionalLevelIndicator1(DI) <= VesselHeight(DI) Then
             ThePen.Color = cGray
             ThePen.DashStyle = Drawing2D.DashStyle.Dot
-            yp1 = Math.Min(AdditionalLevelIndicator1(DI), VesselHeight(DI) + 2 / MtoP)  'the yp2 may not be higher that .....m1P
+            yp1 = Math.Min(AdditionalLevelIndicator1(DI), VesselHeight(DI) - 2 / MtoP)  'the yp2 may not be higher that .....m1P
             yp2 = yp1
             xp1 = xLeftMostVesselWallPixel(yp1, ctrl)  'in pixel
             xp2 = xRightMostVesselWallPixel(yp1, ctrl)  'in pixel
@@ -291,7 +294,7 @@ Partial Module CodeTabDrawing
         If AdditionalLevelIndicator2(DI) > 0 And AdditionalLevelIndicator2(DI) <= VesselHeight(DI) Then
             ThePen.Color = cGray
             ThePen.DashStyle = Drawing2D.DashStyle.Dot
-            yp1 = Math.Min(AdditionalLevelIndicator2(DI), VesselHeight(DI) + 2 / MtoP)  'the yp2 may not be higher that .....m1P
+            yp1 = Math.Min(AdditionalLevelIndicator2(DI), VesselHeight(DI) - 2 / MtoP)  'the yp2 may not be higher that .....m1P
             yp2 = yp1
             xp1 = xLeftMostVesselWallPixel(yp1, ctrl)  'in pixel
             xp2 = xRightMostVesselWallPixel(yp1, ctrl)  'in pixel
@@ -377,6 +380,7 @@ Partial Module CodeTabDrawing
         penWhite.Color = cBlack         'black
         Fy = (jFlPix + 0) / MtoP
         LineInM(DrawRad, Fy, -DrawRad, Fy, penWhite, WhereTo)
+        penWhite.Dispose()
 
     End Sub
 
@@ -445,6 +449,7 @@ Partial Module CodeTabDrawing
         startPic.TranslateTransform(-xMin, -yMin)
         startPic.RotateTransform(Angle)
         startPic.DrawImage(ImgIN, New PointF(0, 0))
+        startPic.Dispose()
 
         RotatedBitmap = myImage
 
@@ -488,7 +493,7 @@ Partial Module CodeTabDrawing
         ElseIf VesselStyle(DI).Contains("Horizontal") And HorizontalVesselOK(i, DI) = False Then
             'If impeller does not fit in the vessel don't draw
             OKtoDraw = False
-        ElseIf DriveStyle(ImpConnectedDrive(CInt(IntCompList(1, i)), DI), DI) = "Side Entering" _
+        ElseIf DriveStyle(ImpConnectedDrive(i, DI), DI) = "Side Entering" _
                 And SideEnteringOK(i, DI) = False Then
             OKtoDraw = False
         ElseIf GeometryInputsAsViscousImpeller(i, DI) And ImpC1T(i, DI) >= ImpC2T(i, DI) Then 'For 'U-Blad' Impeller in vissous fluid istead of the radial one
@@ -585,6 +590,7 @@ Partial Module CodeTabDrawing
 
 
         Next jDriveTE
+        ShaftPen.Dispose()
 
     End Sub
 
