@@ -284,6 +284,7 @@ Partial Module CodeTabDrawing
                 End If
             Next
         End If
+        ThePenloc.Dispose()
     End Sub
 
     Public Sub DrawNozzle(DI As Integer, ThePen As Pen, WhereTo As Integer)
@@ -299,7 +300,7 @@ Partial Module CodeTabDrawing
         Dim NozzleF = 2.5
         Dim ThePenloc As Pen = New Pen(cWhite, 1)
 
-        If Not AppMain.TsDrawBearing.Checked Or True Or Not DetailedMechanicalDesign(DI) Then Exit Sub
+        If Not AppMain.TsDrawBearing.Checked Or True Or Not DetailedMechanicalDesign(DI) Then ThePenloc.Dispose() : Exit Sub
 
         KM_Buffer.PbBuffer.BackgroundImage = My.Forms.KM_Sprites_Vessels.PbNozzle.BackgroundImage
 
@@ -342,6 +343,7 @@ Partial Module CodeTabDrawing
             ThePenloc.Color = cBlack
             DrawCurveParallelToHead(-1 / MtoP, yNozzleStart, xNozzleStart, DI, ThePenloc, WhereTo)
         Next
+        ThePenloc.Dispose()
     End Sub
 
     ''' <summary>
