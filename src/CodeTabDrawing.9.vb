@@ -281,6 +281,10 @@ Partial Friend Module CodeTabDrawing
                     End If
                 End If
             Next
+            Veggie.Dispose()
+            Mineral.Dispose()
+            Metallic.Dispose()
+            Fabric.Dispose()
         End If
     End Sub
 End Module
