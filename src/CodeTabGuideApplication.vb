@@ -1190,12 +1190,12 @@ Module CodeTabGuideApplication
 
         Dim Application As String
         Dim ImpellerTypes As String
-        ' Rows are matched on the application name alone, not on the industry, and the loop stops
+        ' Rows are matched on the application name and the selected industry, and the loop stops
         ' at the first matching column. A name that occurs under two industries, such as "Clay
-        ' storage" at columns 15 and 42, always shows the texts of the lower column. If no column
+        ' storage" at columns 15 and 42, shows the texts of the selected industry's column. If no column
         ' matches, both text boxes and AllData rows 25 and 26 keep their previous values.
         For Ind = 1 To MaxApplications
-            If ApplicationTable(3, Ind) = ApplicationString Then
+            If ApplicationTable(3, Ind) = ApplicationString And ApplicationTable(2, Ind) = AppMain.CB001industry.SelectedItem Then
                 Application = ApplicationTable(12, Ind)
                 ImpellerTypes = ApplicationTable(0, Ind)
                 AppMain.TB007processdescription.Text = Application
