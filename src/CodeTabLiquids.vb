@@ -395,7 +395,7 @@ Module CodeTabLiquids
 
         ItemName = AppMain.CB012primaryliquid.Text.Trim()
         If ItemName <> "" Then
-            For Index = 0 To NrLiqNames2
+            For Index = 0 To NrLiqNames1
                 If LiquidNames(Index) = ItemName Then
                     liquid1Found = True
                     Exit For
@@ -421,7 +421,7 @@ Module CodeTabLiquids
 
         ItemName = AppMain.CB012primaryliquid.Text.Trim()
         If ItemName <> "" Then
-            For Index = 0 To NrLiqNames2
+            For Index = 0 To NrLiqNames1
                 If LiquidNames(Index) = ItemName Then
                     liquid1Found = True
                     Exit For
