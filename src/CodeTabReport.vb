@@ -29,7 +29,10 @@ Partial Module CodeTabReport
             Return
         End Try
         Try
+            Dim NrBefore As Integer = ReportFileNrBeingDisplayed
             WriteReportFile(DI)
+            ' WriteReportFile catches its own failures and only moves the file number on.
+            If ReportFileNrBeingDisplayed <> NrBefore Then Throw New System.IO.IOException("The report was not written.")
             AppMain.ReportErrorMessage.Visible = False
             AppMain.ReportView.Visible = True
         Catch ex As Exception
