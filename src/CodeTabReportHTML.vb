@@ -74,7 +74,7 @@ Partial Module CodeTabReport
         ' Blank every cell first. Each section below writes values only when its AllData flag is
         ' nonzero, so a skipped section shows empty cells rather than text left from an earlier
         ' call.
-        For i = 0 To 30
+        For i = 0 To 31
             For j = 0 To 3
                 HTRtable(i, j) = ""
             Next
@@ -200,7 +200,7 @@ Partial Module CodeTabReport
             HTRtable(15, 2) = DecSep(PFNnoZeroE3(unitfactor * ThrmResFilmInternalsGassed(DI)))
             HTRtable(16, 2) = HTRtable(16, 1)
             HTRtable(17, 2) = HTRtable(17, 1)
-            HTRtable(14, 2) = unitfactor * ThrmResFilmInternalsGassed(DI)
+            HTRtable(14, 2) = unitfactor * ThrmResTotalInternalsGassed(DI)
             HTRtable(13, 2) = DecSep(PFNnoZeroE3(1 / HTRtable(14, 2)))
             HTRtable(14, 2) = DecSep(PFNnoZeroE3(ConvertDbl(HTRtable(14, 2))))
             HTRtable(31, 2) = HTRtable(31, 1)
@@ -311,7 +311,7 @@ Partial Module CodeTabReport
             tmp = tmp.Replace("√", "&radic;")
             tmp = tmp.Replace("✔", "&#x2714;")
             tmp = tmp.Replace("✘", "&#x2718;")
-            tmp = tmp.Replace("∝", "&infin;")
+            tmp = tmp.Replace("∝", "&prop;")
             tmp = tmp.Replace("ᵤ", "<Sub>u</Sub>")
             tmp = tmp.Replace("₀", "<Sub>0</Sub>")
             tmp = tmp.Replace("₁", "<Sub>1</Sub>")
