@@ -29,7 +29,7 @@ Module CodeTabResults
 
         ' Labels from RowCount through MaxRstRows are cleared and hidden so that rows from a
         ' longer earlier result do not linger.
-        If RowCount < MaxRstRows Then ClearLabelAliases(RowCount, MaxRstRows)
+        If RowCount <= MaxRstRows Then ClearLabelAliases(RowCount, MaxRstRows)
         ' More than 14 shown rows need vertical scrolling, and the arrow picture boxes are shown
         ' only in that case.
         If RowCount > 13 Then
@@ -382,15 +382,22 @@ Module CodeTabResults
             ' FillRowsResultaatTable. Renaming one of these captions there silently drops its bold
             ' style.
             Case "Blending M-Scale", "Turbulent <ε> (m²/s³)", "Multiphase Flow", "Maximum ε (m²/s³)", "EDCF (m²/s⁴)", "M-Phase"
-                LbCap.Font = New Font("Segoe UI", SizeFont, FontStyle.Bold)
-                LbVal.Font = New Font("Segoe UI Semibold", SizeFont, FontStyle.Bold)
+                SetLabelFont(LbCap, "Segoe UI", SizeFont, FontStyle.Bold)
+                SetLabelFont(LbVal, "Segoe UI Semibold", SizeFont, FontStyle.Bold)
             Case Else
                 ' Labels are reused across calls, so the regular font is set explicitly to undo
                 ' bold from an earlier display.
-                LbCap.Font = New Font("Segoe UI", SizeFont, FontStyle.Regular)
-                LbVal.Font = New Font("Segoe UI", SizeFont, FontStyle.Regular)
+                SetLabelFont(LbCap, "Segoe UI", SizeFont, FontStyle.Regular)
+                SetLabelFont(LbVal, "Segoe UI", SizeFont, FontStyle.Regular)
         End Select
         RowCtr = RowCtr + 1
+    End Sub
+
+    Private Sub SetLabelFont(Lb As Label, FontName As String, SizeFont As Single, Style As FontStyle)
+        Dim OldFont As Font = Lb.Font
+        If OldFont.Name = FontName AndAlso OldFont.Size = SizeFont AndAlso OldFont.Style = Style Then Exit Sub
+        Lb.Font = New Font(FontName, SizeFont, Style)
+        If Lb.Parent IsNot Nothing AndAlso OldFont IsNot Lb.Parent.Font Then OldFont.Dispose()
     End Sub
 
     ''' <summary>
@@ -667,8 +674,8 @@ Module CodeTabResults
         If AppMain.LabelTotPvalG.Visible Then AppMain.LabelTotPvalG.BringToFront() : AppMain.LabelTotPvalG.Refresh()
         If AppMain.LabelPgPu2.Visible Then AppMain.LabelPgPu2.BringToFront() : AppMain.LabelPgPu2.Refresh()
         If AppMain.LbLoadGassedValue.Visible Then AppMain.LbLoadGassedValue.BringToFront() : AppMain.LbLoadGassedValue.Refresh()
-        If AppMain.LbCritSpeedValue.Visible Then AppMain.LbCritSpeedValue.BringToFront() : AppMain.LbLoadGassedValue.Refresh()
-        If AppMain.LbStressValue.Visible Then AppMain.LbStressValue.BringToFront() : AppMain.LbLoadGassedValue.Refresh()
+        If AppMain.LbCritSpeedValue.Visible Then AppMain.LbCritSpeedValue.BringToFront() : AppMain.LbCritSpeedValue.Refresh()
+        If AppMain.LbStressValue.Visible Then AppMain.LbStressValue.BringToFront() : AppMain.LbStressValue.Refresh()
     End Sub
 
     Public Sub SetTlpResultsPanelLeftColumnWidths(RwHt As Integer, fScale As Double)
