@@ -116,7 +116,9 @@ Module DesignList
             If DsgnLast - 6 > 7 Then
                 AppMain.LVdesignlist.EnsureVisible(Math.Max(0, Math.Min(DsgnActive - 6, AppMain.LVdesignlist.Items.Count - 1)))
             End If
+            AppMain.LVdesignlist.ResumeLayout(False)
         Catch
+            AppMain.LVdesignlist.ResumeLayout(False)
 
             If Not Starting Then
                 'Starting-> Still resume from SuspendLayout. If FillLVdesignlist is resumed before (as below) This is ok
