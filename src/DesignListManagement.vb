@@ -94,6 +94,7 @@ Friend Module DesignListManagement
             'reset additional column sort indicators
             AppMain.LVdesignlist.Columns(17).TextAlign = HorizontalAlignment.Left
             AppMain.LVdesignlist.Columns(18).TextAlign = HorizontalAlignment.Left
+            AppMain.LVdesignlist.ResumeLayout(False)
 
         End If
 
