@@ -4,7 +4,7 @@ Imports FenviNo.InterfaceStringFunctions
 
 Module FileManagement
 
-    Dim FileVersionRead As String
+    Dim FileVersionRead As String = ""
 
     Public Sub StatusBarFileName()      'Show Filename in Statusbar
         AppMain.ToolStripStatusLabel1.Text = ActiveFileName
@@ -24,17 +24,24 @@ Module FileManagement
         AppMain.SaveFileDialogFenviNo.FileName = Path.GetFileName(ActiveFileName)
         If AppMain.SaveFileDialogFenviNo.ShowDialog() <> DialogResult.Cancel Then 'Sluit af bij Cancel   
             Dim FileWriteName As String = AppMain.SaveFileDialogFenviNo.FileName
+            Dim OldFileNameInRow0 = AllData(0, 6)
             ' Row 0 of the first design holds the project file name and is saved with the data, so
             ' it is set before FileWrite.
             AllData(0, 6) = FileWriteName
             ClearUnusedProjectInfoFields()
-            FileWrite(FileWriteName)
-            ActiveFileName = FileWriteName
-            ActiveFileNameShort = Path.GetFileName(ActiveFileName)
-            SetNewOpenFolderPath(Path.GetDirectoryName(ActiveFileName))
-            StatusBarFileName()
-            ' Reached only when FileWrite returned without an exception.
-            FileNotSaved = False
+            Try
+                FileWrite(FileWriteName)
+                ActiveFileName = FileWriteName
+                ActiveFileNameShort = Path.GetFileName(ActiveFileName)
+                SetNewOpenFolderPath(Path.GetDirectoryName(ActiveFileName))
+                StatusBarFileName()
+                ' Reached only when FileWrite returned without an exception.
+                FileNotSaved = False
+            Catch ex As Exception
+                AllData(0, 6) = OldFileNameInRow0
+                MessageBox.Show("Error saving the file. Access to the file was denied.", "File Save Error",
+                MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         End If
         ' List rows start at design column 6, so column 10 is row 4. The index is clamped to no
         ' less than 0 and no more than the last row.
@@ -138,6 +145,7 @@ Module FileManagement
 
         Dim sw As System.IO.StreamWriter
         sw = New System.IO.StreamWriter(FileWriteName)
+        Try
 
         ' FileRead never checks the label lines and reads every value by position, so keep this
         ' sequence in step with FileRead.
@@ -173,8 +181,10 @@ Module FileManagement
 
         sw.WriteLine("DataEnd")
 
-        sw.Close()
-        sw.Dispose()
+        Finally
+            sw.Close()
+            sw.Dispose()
+        End Try
 
     End Sub 'FileWrite
 
@@ -245,6 +255,7 @@ Module FileManagement
         ' The header is read by position and its label lines are skipped unchecked, so the order
         ' written in FileWrite must not change. These values are parsed outside the Try below, so
         ' bad text throws to the caller.
+        Try
         MetricUnits = CBool(sr.ReadLine()) 'Units VALUE
         sr.ReadLine() ''DesignActive THIS PROBABLY MUCH CHANGE AS A RESULT OF CLICKS ON GRAPH SO CANNOT BE EASILY STORED RE LOSING CHANGES
         ' coloffset shifts every stored column when a file is inserted behind the existing
@@ -263,6 +274,11 @@ Module FileManagement
         ' fills the newer rows from default design 0.
         AllDataNrRowsReadFromFile = Endj
         sr.ReadLine() ''DataStart
+        Catch ex As Exception
+            sr.Close()
+            sr.Dispose()
+            Throw
+        End Try
 
         ' Designs are kept to columns 6 to 134, although cells are accepted up to column 135.
         DsgnLast = Math.Max(6, Math.Min(DsgnLast, 134))
@@ -318,14 +334,18 @@ Module FileManagement
             CalculateAll(DsgnActive)
 
             Try
-                ' A locked file or a failed delete goes to the Catch and leaves without a message.
+                ' A locked file or a failed delete goes to the Catch, which shows a message and leaves.
                 If File.Exists(AppMain.SaveFileDialogFenviNo.FileName) Then
                     File.Delete(AppMain.SaveFileDialogFenviNo.FileName)
                 End If
+                Dim NrBefore As Integer = ReportFileNrBeingDisplayed
                 WriteReportFile(DsgnActive, True, True, "") 'Run with reportonly
+                ' WriteReportFile catches its own failures and only moves the file number on.
+                If ReportFileNrBeingDisplayed <> NrBefore Then Throw New IOException("The report was not written.")
             Catch ex As Exception
                 PathFileTemporaryHTMLreport = TempPathForHtmlFileString 'restore temp path.
-
+                MessageBox.Show("Error saving the report file.", "File Save Error",
+                MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
 
@@ -361,7 +381,8 @@ Module FileManagement
                 End If
                 SaveDesignListFile(OpenFileNameBase)
             Catch ex As Exception
-
+                MessageBox.Show("Error saving the design list file.", "File Save Error",
+                MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
 
@@ -390,9 +411,11 @@ Module FileManagement
                 If File.Exists(OpenFileNameBase) Then
                     File.Delete(OpenFileNameBase)
                 End If
-                ' A missing background image or a failed save also ends in the silent Catch.
+                ' A missing background image or a failed save also ends in the Catch, which shows a message.
                 AppMain.TankSketch.BackgroundImage.Save(OpenFileNameBase)
             Catch ex As Exception
+                MessageBox.Show("Error saving the drawing file.", "File Save Error",
+                MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
         End If
@@ -581,7 +604,7 @@ Module FileManagement
             Next
 
             ''GASKETS werden fout beantwoord bij eerste lockbaar gemaakt 
-            If ConvertOldGasketData And (FileVersionRead.Contains("2024") Or FileVersionRead.Contains("2025")) Then 'populate gasket thickness only for versions 2024 and 2025
+            If ConvertOldGasketData AndAlso (FileVersionRead.Contains("2024") Or FileVersionRead.Contains("2025")) Then 'populate gasket thickness only for versions 2024 and 2025
                 For i = 6 To DsgnLast
                     If ConvertBool(AllData(1901, i)) Then
                         AllData(2046, i) = True
