@@ -43,6 +43,7 @@ Module FileReadCSVfile
         Dim UnitCF As Double
         '
         Dim sr As New StreamReader(FileReadName)
+        Try
         ' The header is compared after cleaning, so it must match one of the three texts below in
         ' that cleaned form.
         TextLine = InterfaceStringFunctions.CleanStringUpper(sr.ReadLine())
@@ -149,6 +150,9 @@ Module FileReadCSVfile
         'Close reading file
         sr.Close()
         sr.Dispose()
+        Finally
+            sr.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -245,15 +249,23 @@ Module FileReadCSVfile
     Public Sub FindCommaPositions(Tekst As String)
         '_________________________________________________________________________________________________________
         Dim Posities As New List(Of Integer)
-        Dim Position As Integer
+        Dim InQuotes As Boolean = False
 
-        'Find comma positions
-        Position = Tekst.IndexOf(",")
-        While Position <> -1
-            Posities.Add(Position)
-            Position = Tekst.IndexOf(",", Position + 1)
-        End While
-
+        'Find comma positions, skipping commas inside a field that starts with a quote
+        For Position As Integer = 0 To Tekst.Length - 1
+            If Tekst(Position) = """"c Then
+                If InQuotes OrElse Position = 0 OrElse Tekst(Position - 1) = ","c Then InQuotes = Not InQuotes
+            ElseIf Tekst(Position) = ","c AndAlso Not InQuotes Then
+                Posities.Add(Position)
+            End If
+        Next
+        ' A stray quote can hide the commas a layout needs; then every comma counts, as before.
+        If Posities.Count < NrCommas Then
+            Posities.Clear()
+            For Position As Integer = 0 To Tekst.Length - 1
+                If Tekst(Position) = ","c Then Posities.Add(Position)
+            Next
+        End If
         'Store comma positions
         Select Case NrCommas
             Case Is = 5
