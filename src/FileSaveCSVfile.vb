@@ -7,6 +7,8 @@ Module FileSaveCSVfile
         Dim FunctionName As String
         Dim Tekst As String
         Dim SrW As New StreamWriter(FileWritename)
+        Dim LatLong0() As String = {AllData(2024, DI), AllData(2028, DI)}
+        Try
 
         ' When not in metric units, these four conversion factors are forced to 1 while the report
         ' text is built, and set back to a fixed value after writing.
@@ -127,13 +129,17 @@ Module FileSaveCSVfile
             Next
         Next
 
+        Finally
         SrW.Close()
         SrW.Dispose()
+        AllData(2024, DI) = LatLong0(0)
+        AllData(2028, DI) = LatLong0(1)
 
         AllDataConversion(400, 0) = 1.34102208959503
         AllDataConversion(420, 0) = 1.34102208959503
         AllDataConversion(440, 0) = 1.34102208959503
         AllDataConversion(460, 0) = 1.34102208959503
+        End Try
     End Sub
 
     Public Sub KMFileSaveCSVfileAs()
@@ -152,7 +158,8 @@ Module FileSaveCSVfile
             .FileName = Path.GetFileName(FileName1)
             If .ShowDialog <> DialogResult.Cancel Then
                 FileName1 = .FileName
-                ' If the delete or the write fails, only ActiveFileName is restored.
+                ' If the delete or the write fails, a message is shown and only ActiveFileName is
+                ' restored.
                 Try
                     If File.Exists(.FileName) Then
                         File.Delete(.FileName)
@@ -160,6 +167,7 @@ Module FileSaveCSVfile
                     Call SaveCSVfile(FileName1, DsgnActive)
                 Catch ex2 As Exception
                     ' Something went wrong with the save, restore ActiveFileName and exit
+                    MsgBox("The CSV file could not be saved." & vbCrLf & ex2.Message, MsgBoxStyle.Exclamation, "Save CSV File")
                     ActiveFileName = FileName0
                     Exit Sub
                 End Try
