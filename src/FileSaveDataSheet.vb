@@ -27,14 +27,15 @@ Module FileSaveDataSheet
                 lStrFilePath = .FileName
                 If lStrFilePath.Trim <> "" Then
                     Try
-                        ' If the existing file cannot be deleted, the Catch exits and nothing is
-                        ' written.
+                        ' If the existing file cannot be deleted, the Catch shows a message and
+                        ' exits, and nothing is written.
                         If File.Exists(.FileName) Then
                             File.Delete(.FileName)
                         End If
                         SaveDataSheet(DI, lStrFilePath, False)
                     Catch ex As Exception
                         ' ActiveFileName is restored on both the failure and the normal path.
+                        MsgBox("The datasheet could not be saved: " & ex.Message, MsgBoxStyle.Exclamation)
                         AppMainCode.ActiveFileName = ShortFileName
                         Exit Sub
                     End Try
@@ -103,7 +104,7 @@ Module FileSaveDataSheet
             End Try
         Else
             Try
-                PngFileName = FileWriteName.Replace(".HTML", ".png")
+                PngFileName = Path.ChangeExtension(FileWriteName, ".png")
                 sw1 = New StreamWriter(FileWriteName)
             Catch ex As Exception
                 Reset()
@@ -126,7 +127,7 @@ Module FileSaveDataSheet
             sw1.WriteLine("<!DOCTYPE html>")
             sw1.WriteLine("<html>")
             sw1.WriteLine("<head><style> #main {margin: auto; } </style>")
-            sw1.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"">")
+            sw1.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
             sw1.WriteLine("<meta name=""description"" content=""FenviNo Datasheet"">")
             sw1.WriteLine("</head>")
             sw1.WriteLine("<body id=""main"" text=""#000000"" bgcolor=""#FFFFFF"" link=""#0000FF"" vlink=""#551A8B"" alink=""#FF0000"" valign=""top"" style=""font-family:'Arial'"">")
@@ -520,9 +521,15 @@ Module FileSaveDataSheet
 
         Catch ex As Exception
             ' On any write failure the slot counter moves on, wrapping at 99 or above, and Reset
-            ' closes files opened through FileOpen. The partly written page is left as it is.
+            ' closes files opened through FileOpen. The partly written page is left as it is, and
+            ' a message is shown.
             If AppMainCode.DataSheetFileNr >= 99 Then AppMainCode.DataSheetFileNr = 1 Else AppMainCode.DataSheetFileNr = AppMainCode.DataSheetFileNr + 1
+            Try
+                sw1.Dispose()
+            Catch
+            End Try
             Reset()
+            MsgBox("The datasheet could not be written completely: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     ''' <summary>
