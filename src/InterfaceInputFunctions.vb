@@ -124,7 +124,7 @@ Public Module InterfaceInputFunctions
         ' The floor is raised to absolute zero in the active unit system. A higher xmin supplied
         ' by the caller is kept.
         If AllDataConversion(ADR, 1) > 0 And metricunits = False Then
-            xmin = Math.Max(xmin, -459.64)
+            xmin = Math.Max(xmin, -459.67)
         End If
         If AllDataConversion(ADR, 1) > 0 And metricunits = True Then
             xmin = Math.Max(xmin, -273.15)
