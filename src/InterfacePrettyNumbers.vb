@@ -167,6 +167,10 @@ Module InterfacePrettyNumbers
         If seconds = 60 Then
             minutes += 1
             seconds = 0
+            If minutes = 60 Then
+                hours += 1
+                minutes = 0
+            End If
         End If
 
         Dim H As String = Format(hours, "00")
