@@ -38,6 +38,7 @@ Partial Module InterfaceScaleDisplay
         AppMain.TsZoom100.Checked = False
         AppMain.TsZoom125.Checked = False
         AppMain.TsZoom150.Checked = False
+        AppMain.TsZoom180.Checked = False
 
         'Determine Zoom Factor
         Select Case ZoomPct
