@@ -1,5 +1,7 @@
 Module InterfaceUndoRedo
 
+    Private RedoWriteFailed As Boolean
+
     Sub DisableUndoRedo()
         ' No real undo or redo possible. Disable buttons and menu entries
         ' --------------------------------------------------------------------
@@ -37,6 +39,7 @@ Module InterfaceUndoRedo
     Sub RedoWriteFile()
         '  Undo has been used to turn the previous file into the current file
 
+        RedoWriteFailed = False
         Try
             If IO.File.Exists(PathRedoFile) Then
                 IO.File.Delete(PathRedoFile)
@@ -44,6 +47,7 @@ Module InterfaceUndoRedo
             FileWrite(PathRedoFile)
         Catch ex As Exception
             ' No undo possible. Disable undo possibility
+            RedoWriteFailed = True
             DisableUndoRedo()
         End Try
         FileSystem.Reset() ' Reset files
@@ -121,6 +125,10 @@ Module InterfaceUndoRedo
         If UndoIsaDelete = False And UndoFromFile = True Then
             ' The current file must be saved as the redo file before FileRead replaces it.
             RedoWriteFile() ' Make the current file redofile
+            If RedoWriteFailed Then
+                FileSystem.Reset() ' Reset files
+                Exit Sub ' Current design is kept, undo and redo stay disabled
+            End If
             If IO.File.Exists(PathUndoFile) Then
                 ' Read the original file. current mode (ChangeData) is kept.
                 FileRead(PathUndoFile, 0)
