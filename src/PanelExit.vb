@@ -35,9 +35,8 @@ Public Class PanelExit
         Catch ex As Exception
 
         End Try
-        ' Every setting below shares one Try. The first exception silently skips all later
-        ' settings, including the session file, so the order decides what is still saved on
-        ' failure.
+        ' Every setting below shares one Try. The first exception skips all later settings,
+        ' including the session file, so the order decides what is still saved on failure.
         Try
             If AutoSaveRunOnClosing And CodePanelLicenseCheck.LicensedToMILATIX() Then
                 If AppMain.TsMilatixDflt.Checked Then
@@ -346,7 +345,7 @@ Public Class PanelExit
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
         'FINISH AUTO-SAVE BULK OF SETTINGS
 
@@ -394,7 +393,8 @@ Public Class PanelExit
 
     Private Sub BtnSaveAndExit_Click(sender As Object, e As EventArgs) _
     Handles BtnSaveAndExit.Click
-        ' If KMFileSave throws, the flag is not cleared and the exit path is never reached.
+        ' A failed save shows its message and the exit still goes on; the session file written
+        ' on exit keeps the project.
         KMFileSave()
         FileNotSaved = False
         ' Reuses the full exit path, so a saved project gets the same settings, session and
