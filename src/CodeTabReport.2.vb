@@ -37,9 +37,9 @@ Partial Module CodeTabReport
         Dim Tekst2, Tekst4 As Double
         Dim VolUnit As String
 
-        ' The tag is year, month, day, hour, minute, second, with hh as the 12-hour clock value.
+        ' The tag is year, month, day, hour, minute, second, with HH as the 24-hour clock value.
         ' It only feeds the sent-file name built below.
-        FileTimeTag = DateTime.Now.ToString("yyMMdd-hhmmss")
+        FileTimeTag = DateTime.Now.ToString("yyMMdd-HHmmss")
         ' VB's And does not short-circuit, so PrescribedFileName.Length is read on every call,
         ' even when SendFile is False; callers always pass a string. A prescribed name is taken
         ' only when sending and saving with a name of more than four characters. A shorter name
@@ -106,7 +106,7 @@ Partial Module CodeTabReport
             ReportOutput.WriteLine("<html>")
             ReportOutput.WriteLine("<head><style> #main {margin: auto; } </style>")
             ' This line provides the encoding for all browsers.
-            ReportOutput.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"">")
+            ReportOutput.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
             ' Provide a description for the select items in search engines.
             ReportOutput.WriteLine("<meta name=""description"" content=""FenviNo HTML Report"">")
             ReportOutput.WriteLine("</head>")

@@ -53,7 +53,7 @@ Module FileSaveDataSheet
         Dim PngFileName As String
         Dim WriteDrawing As Boolean = True
         Dim sw1 As StreamWriter
-        Dim TS As String = DateTime.Now.ToString("yyMMdd-hhmmss")
+        Dim TS As String = DateTime.Now.ToString("yyMMdd-HHmmss")
         Dim IND As Integer
         Dim IMP As Integer
         Dim S As String
