@@ -113,9 +113,10 @@ Public Class BatchJobTests
         Assert.Equal(metric, ConvertDbl(AllData(row, d)), 3)
     End Sub
 
-    ''' <summary>CSV layouts: the header picks the layout; a value may hold a decimal comma; an unknown header loads nothing.</summary>
+    ''' <summary>CSV layouts: the header picks the layout; a quoted category may hold a comma, a value a decimal comma; an unknown header loads nothing.</summary>
     <Theory>
     <InlineData("Category,Subcategory,Index,Variable,Unit,Value", "Vessel,Tank,51,Diameter,m,2.5", "2.5")>
+    <InlineData("Category,Subcategory,Index,Variable,Unit,Value", """Vessel, main tank"",Tank,51,Diameter,m,2.5", "2.5")>
     <InlineData("Index, Variable, Unit, Value", "51,Diameter,m,2,5", "2.5")>
     <InlineData("Index,Unit,Value", "51,m,2.5", "2.5")>
     <InlineData("Category,Sub-category,Index,Variable,Unit,Value", "Vessel,Tank,51,Diameter,m,2.5", "1.0")>

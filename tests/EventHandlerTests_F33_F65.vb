@@ -24,6 +24,7 @@ Public Class EventHandlerTests_F33_F65
     <InlineData("TB045amount06", "5", 114, "5", True)>                     ' F34
     <InlineData("CbD50Value", "100 mesh", 1583, "0.000149", True)>         ' F37
     <InlineData("CbSieveD10", "100 mesh", 1598, "0.000149", True)>         ' F38
+    <InlineData("CB051particledia", "1/256 mesh", 122, "9.922E-05", True)> ' 1/256 inch, not taken for 1/2 inch
     <InlineData("TbSievePctPassed10", "40", 1608, "40", True)>             ' F39
     <InlineData("CBDriveStyle2", "Bottom Entering", 417, "Bottom Entering", True)> ' F40
     <InlineData("TBDriveName3", "Main", 439, "Main", False)>               ' F41
@@ -78,9 +79,10 @@ Public Class EventHandlerTests_F33_F65
         Assert.Equal("0.05", AllData(1467, DsgnActive))
     End Sub
 
-    ''' <summary>Clicking a check box (F36, F48) or a size-method button (F35) stores its state.</summary>
+    ''' <summary>Clicking a check box (F36, F48, F85) or a size-method button (F35) stores its state.</summary>
     <Theory>
     <InlineData("CkD30", 1570, "True")>                      ' F36: default off
+    <InlineData("CK057dtstator", 375, "True")>               ' F85: the stator, default off
     <InlineData("CkAutoAdjustShaftLength2", 1424, "False")> ' F48: default on
     <InlineData("RbSieve", 1609, "SA")>                     ' F35: default "CD"
     Public Sub ClickIsStored(name As String, row As Integer, expected As String)

@@ -19,6 +19,18 @@ Public Class ImpellerCatalogueTests
         Assert.Equal("HF-N", ImpShortNameAD(0, DsgnActive))
         AssertCalculated("default design")
         Assert.True(ConvertDbl(AllData(911, DsgnActive)) > 0)
+        Assert.Equal("", AllData(490, DsgnActive)) ' the shaft sizing leaves sparger 1's off-centre row alone
+    End Sub
+
+    ''' <summary>A horizontal vessel with a dished head of no depth, as a design file may hold it.</summary>
+    <Fact>
+    Public Sub HorizontalVesselWithADishOfNoDepthCalculates()
+        ProgramFixture.Reset()
+        AllData(47, DsgnActive) = "Cylindrical - Horizontal"
+        AllData(55, DsgnActive) = "Dish"
+        AllData(56, DsgnActive) = "0"
+        CalculateAll(DsgnActive)
+        AssertCalculated("horizontal vessel, dish of depth 0")
     End Sub
 
     <Fact>

@@ -194,14 +194,16 @@ Public Class ProjectFileJobTests
         Assert.Equal("3", Diameters())
     End Sub
 
+    ''' <summary>Project info goes to the first design, notes to the active one; every line break, a leading one too, is stored as [NL].</summary>
     <Fact>
     Public Sub FileInfoIsStoredWithTheFirstDesign()
         Designs(2, 3)
         Ui.Click(AppMain.TsFileProperties)
         Assert.Same(AppMain.TabProject, AppMain.TabControlProcess.SelectedTab)
         Ui.Enter(AppMain.TB001projectname, "Plant 4")
-        Ui.Enter(AppMain.TB007projectdescription, "line 1" & vbCrLf & "line 2")
-        Assert.Equal({"Plant 4", "line 1[NL]line 2"}, {AllData(16, 6), AllData(22, 6)})
+        Ui.Enter(AppMain.TB007projectdescription, vbCrLf & "line 1" & vbCrLf & "line 2")
+        Ui.Enter(AppMain.TB009UserNotes, vbCrLf & "note")
+        Assert.Equal({"Plant 4", "[NL]line 1[NL]line 2", "[NL]note"}, {AllData(16, 6), AllData(22, 6), AllData(27, 7)})
     End Sub
 
     <Fact>

@@ -66,6 +66,12 @@ Public Class ResultCaptionsTests
         Ui.Click(AppMain.TsMetric)
     End Sub
 
+    ''' <summary>Seconds that round up to a full minute carry on into the hour.</summary>
+    <Fact>
+    Public Sub TimeJustUnderAnHourShowsAsOneHour()
+        Assert.Equal("01:00:00", TimeString(3599.6))
+    End Sub
+
     Private Shared Function ShownResultRows() As String()
         Dim rows As New List(Of String)
         For i = 0 To 35

@@ -50,6 +50,16 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal(resizes, ImpD(0, DsgnActive) <> d)
     End Sub
 
+    ''' <summary>Job 65: Resize leaves the impellers as they are on a drive allowed no load.</summary>
+    <Fact>
+    Public Sub ResizeWithNoMaximumLoadKeepsTheDiameter()
+        ProgramFixture.Reset()
+        Dim d As Double = ImpD(0, DsgnActive)
+        Ui.Enter(AppMain.TB508maximumload1, "0")
+        Ui.Click(AppMain.ResizeToolStripMenuItem)
+        Assert.Equal(d, ImpD(0, DsgnActive))
+    End Sub
+
     ''' <summary>Job 67: Resize Motors picks the smallest standard motor within the maximum load, for this design or all.</summary>
     <Fact>
     Public Sub ResizeMotorsPicksTheSmallestStandardMotor()
@@ -75,9 +85,14 @@ Public Class ToolsAndResultsJobTests
         Jobs.Designs(1, 1.2)
         Dim other As String = If(style.StartsWith("Top"), "Bottom Entering", "Top Entering")
         SetDriveStyle(0, 6, other)
+        CalculateAll(6)
         SetDriveStyle(0, 7, other)
         Ui.Click(Ctl(name))
         Assert.Equal({If(allDesigns, style, other), style}, {DriveStyle(0, 6), DriveStyle(0, 7)})
+        ' The other design was recalculated as well: a new calculation changes none of its results.
+        Dim results As String() = Enumerable.Range(0, AllDataMaxRows + 1).Select(Function(r) AllData(r, 6)).ToArray()
+        CalculateAll(6)
+        Assert.Equal(results, Enumerable.Range(0, AllDataMaxRows + 1).Select(Function(r) AllData(r, 6)))
     End Sub
 
     ''' <summary>Job 62: Scale-Up, from the menu and the toolbar, inserts the scaled copy; tip speed kept by default.</summary>
@@ -158,6 +173,30 @@ Public Class ToolsAndResultsJobTests
         ElseIf Not TypeOf c Is TableLayoutPanel Then
             Assert.NotEqual("", c.Text.Trim())
         End If
+    End Sub
+
+    ''' <summary>Application guide: an application listed under two industries is described as the chosen industry's.</summary>
+    <Fact>
+    Public Sub ApplicationGuideDescribesTheChosenIndustrysApplication()
+        ProgramFixture.Reset()
+        Ui.Click(AppMain.TsApplicationGuide)
+        AppMain.CB001industry.Focus()
+        AppMain.CB001industry.SelectedItem = "Pulp and paper"
+        Windows.Forms.Application.DoEvents()
+        AppMain.CB002application.Focus()
+        AppMain.CB002application.SelectedItem = "Clay storage"
+        Windows.Forms.Application.DoEvents()
+        Assert.StartsWith("Clay for coatings.", AppMain.TB007processdescription.Text)
+        Assert.Equal(AppMain.TB007processdescription.Text, AllData(25, DsgnActive))
+    End Sub
+
+    ''' <summary>An impossible liquid density is reported once, and the results are marked as failed.</summary>
+    <Fact>
+    Public Sub InvalidDensityIsReportedOnce()
+        ProgramFixture.Reset()
+        Ui.Enter(AppMain.TB021density1, "50")
+        Assert.Equal("▪ Invalid liquid density." & vbCrLf & "▪ Calculated results may not be valid." & vbCrLf, AppMain.TbResultMessages.Text)
+        Assert.Equal({"Invalid liquid density.", "Calculated results may not be valid.", "✘"}, {AllData(1310, DsgnActive), AllData(1311, DsgnActive), AllData(1086, DsgnActive)})
     End Sub
 
     ''' <summary>Job 72: the drawing is redrawn for the design, from the menu and by a click on the sketch.</summary>
