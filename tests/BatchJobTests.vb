@@ -1,7 +1,7 @@
 Imports System.Linq
 
 ''' <summary>
-''' Group L: the batch modes, each run in a child process behind the expiry check with the program's
+''' The batch modes, each run in a child process behind the expiry check with the program's
 ''' command line (switch, file); the tests read the files the run wrote.
 ''' </summary>
 <Collection("Program")>
@@ -31,7 +31,7 @@ Public Class BatchJobTests
         Return Directory.GetFiles(Dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray()
     End Function
 
-    ''' <summary>Job 101: each -processcsv switch writes the results CSV and what it asks for; the # commands scale the design.</summary>
+    ''' <summary>Each -processcsv switch writes the results CSV and what it asks for; the # commands scale the design.</summary>
     <Theory>
     <InlineData("-processcsv", "tank.csv tank_KM.csv")>
     <InlineData("-processcsvpng", "tank.csv tank_KM.csv tank_KM.png")>
@@ -48,7 +48,7 @@ Public Class BatchJobTests
         If switch.EndsWith("all") Then Assert.Equal({"2"}, Diameters(Path.Combine(Dir, "tank_KM.fenvino")))
     End Sub
 
-    ''' <summary>Job 102: the listed designs, in list order, every design of a file and a CSV at any place; blank lines, missing files and # lines add none.</summary>
+    ''' <summary>The listed designs, in list order, every design of a file and a CSV at any place; blank lines, missing files and # lines add none.</summary>
     <Fact>
     Public Sub CombineListJoinsTheListedDesignsInOrder()
         Dim list As String = Path.Combine(Dir, "list.txt")
@@ -59,7 +59,7 @@ Public Class BatchJobTests
         Assert.Equal({"1.1", "1.2", "2", "3", "1.4", "1.3"}, Diameters(list & ".fenvino"))
     End Sub
 
-    ''' <summary>Job 103: the combined designs and every design's drawing, report and CSV, then .DONE.</summary>
+    ''' <summary>The combined designs and every design's drawing, report and CSV, then .DONE.</summary>
     <Fact>
     Public Sub ProcessListExportsEveryListedDesign()
         Dim list As String = Path.Combine(Dir, "list.txt")
@@ -81,7 +81,7 @@ Public Class BatchJobTests
         Assert.False(File.Exists(list & ".DONE"))
     End Sub
 
-    ''' <summary>Job 104: the exports are named after the file without its extension.</summary>
+    ''' <summary>The exports are named after the file without its extension.</summary>
     <Fact>
     Public Sub ProcessFenviNoFileExportsEachDesign()
         Dim x As String = DesignFile("x.fenvino", "1.1")

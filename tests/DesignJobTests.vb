@@ -1,6 +1,6 @@
 Imports System.Linq
 
-''' <summary>Steps shared by the job tests of groups F to L.</summary>
+''' <summary>Steps shared by the job tests of the design, tools, results, settings and batch jobs.</summary>
 Public Module JobSteps
     ''' <summary>True when the item and every menu above it are offered.</summary>
     Public Function Shown(it As ToolStripItem) As Boolean
@@ -36,13 +36,13 @@ Public Module JobSteps
     End Sub
 End Module
 
-''' <summary>Groups F (design-input tabs, apart from the single input boxes) and G (create a new agitator design).</summary>
+''' <summary>The design-input tabs (apart from the single input boxes) and the creation of a new agitator design.</summary>
 <Collection("Program")>
 Public Class DesignJobTests
     Public Sub New(f As ProgramFixture)
     End Sub
 
-    ''' <summary>Jobs 45-56: the Process and Design menu items and toolbar buttons open their input tab (none for a removed tab).</summary>
+    ''' <summary>The Process and Design menu items and toolbar buttons open their input tab (none for a removed tab).</summary>
     <Theory>
     <InlineData("ToolStripMenuItem3", "TabApplication")>
     <InlineData("TGApplication", "TabApplication")>
@@ -69,7 +69,7 @@ Public Class DesignJobTests
         Assert.Equal(tab, AppMain.TabControlProcess.SelectedTab.Name)
     End Sub
 
-    ''' <summary>Job 45: a duty ticked on the Design tab stores its flag and shows its inputs.</summary>
+    ''' <summary>A duty ticked on the Design tab stores its flag and shows its inputs.</summary>
     <Fact>
     Public Sub GasDispersionDutyShowsTheGasInputs()
         ProgramFixture.Reset()
@@ -80,7 +80,7 @@ Public Class DesignJobTests
         Assert.True(AppMain.CheckGasSparger.Checked)
     End Sub
 
-    ''' <summary>Job 58: the preview settings switch the picture pickers, which show one list item while on.</summary>
+    ''' <summary>The preview settings switch the picture pickers, which show one list item while on.</summary>
     <Fact>
     Public Sub PreviewSettingsSwitchThePickers()
         Dim was As Boolean = PreviewImpellers
@@ -91,7 +91,7 @@ Public Class DesignJobTests
         Assert.Equal(was, PreviewImpellers)
     End Sub
 
-    ''' <summary>Job 59: Quick Agitator Design, from the Create menu and the toolbar, inserts the chosen system after the active design.</summary>
+    ''' <summary>Quick Agitator Design, from the Create menu and the toolbar, inserts the chosen system after the active design.</summary>
     <Theory, InlineData("TsQuickAgitatorDesign"), InlineData("TsAgitator")>
     Public Sub QuickAgitatorDesignInsertsTheChosenSystem(name As String)
         ProgramFixture.Reset()
@@ -109,7 +109,7 @@ Public Class DesignJobTests
         Assert.True(OpensAgainAndFreesTheWindow(AppMain.TsQuickAgitatorDesign))
     End Sub
 
-    ''' <summary>Job 60: each Create menu item the edition shows inserts a design with its impeller system.</summary>
+    ''' <summary>Each Create menu item the edition shows inserts a design with its impeller system.</summary>
     <Theory>
     <InlineData("TsPBTsystem", "PBT x2")>
     <InlineData("TsHydrofoil", "HF-N x2")>

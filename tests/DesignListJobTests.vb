@@ -1,6 +1,6 @@
 ''' <summary>
-''' Group E of the job table (the design list and its tool strip) and the editing jobs of group D
-''' (copy and paste of tab inputs, undo, redo), then the rules for inserting, moving and deleting
+''' The design list and its tool strip, and the editing jobs (copy and paste of tab inputs, undo,
+''' redo), then the rules for inserting, moving and deleting
 ''' designs.
 ''' </summary>
 <Collection("Program")>

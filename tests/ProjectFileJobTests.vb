@@ -1,4 +1,4 @@
-''' <summary>Set-up shared by the job tests of groups A, B, D and E.</summary>
+''' <summary>Set-up shared by the job tests of files, reports, editing and the design list.</summary>
 Public Module Jobs
     Private Count As Integer
 
@@ -61,7 +61,7 @@ Public Module Jobs
 End Module
 
 ''' <summary>
-''' Group A of the job table (project files and sessions), then the design-file rules the jobs rest
+''' Project files and sessions, then the design-file rules the jobs rest
 ''' on. File dialogs are answered as a user would (Jobs.Answer), so each job runs from its menu item.
 ''' </summary>
 <Collection("Program")>

@@ -1,6 +1,5 @@
 ''' <summary>
-''' Group B of the job table (reports and exports to file) and group D's printing and clipboard
-''' jobs. Save dialogs are answered as a user would (Jobs.Answer).
+''' Reports and exports to file, and the printing and clipboard jobs. Save dialogs are answered as a user would (Jobs.Answer).
 ''' </summary>
 <Collection("Program")>
 Public Class ReportJobTests

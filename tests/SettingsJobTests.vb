@@ -1,6 +1,6 @@
 Imports System.Linq
 
-''' <summary>Groups J (settings, units, display) and K (help, about, licence text), then the unit-conversion rule.</summary>
+''' <summary>Settings, units and display; help, about and the licence text; then the unit-conversion rule.</summary>
 <Collection("Program")>
 Public Class SettingsJobTests
     Private ReadOnly Log As String = Path.Combine(ProgramFixture.Home, "stand-in.log")
@@ -14,7 +14,7 @@ Public Class SettingsJobTests
         If how.StartsWith("Ctrl+") Then Jobs.Press(Keys.Control Or CType([Enum].Parse(GetType(Keys), how.Substring(5)), Keys)) Else Ui.Click(Ctl(how))
     End Sub
 
-    ''' <summary>Job 81: each way of switching the units shows the design in those units; AllData stays metric.</summary>
+    ''' <summary>Each way of switching the units shows the design in those units; AllData stays metric.</summary>
     <Theory>
     <InlineData("TsUSunits", "TsMetric")>
     <InlineData("USAToolStripMenuItem", "MetricToolStripMenuItem")>
@@ -50,7 +50,7 @@ Public Class SettingsJobTests
         Return Ctl(what).Text
     End Function
 
-    ''' <summary>Jobs 82, 83, 85, 86: a click on the setting changes what it shows, a second click puts it back.</summary>
+    ''' <summary>A click on the setting changes what it shows, a second click puts it back.</summary>
     <Theory>
     <InlineData("TsSpeedDLinRPM", "TsDrive1SpeedLabel")>
     <InlineData("TsPressureBar", "LB032oppressure")>
@@ -77,7 +77,7 @@ Public Class SettingsJobTests
         Assert.Equal(before, Probe(what))
     End Sub
 
-    ''' <summary>Jobs 82 and 6: a unit change shows every row of the design list in the new unit, not only the active one.</summary>
+    ''' <summary>A unit change shows every row of the design list in the new unit, not only the active one.</summary>
     <Fact>
     Public Sub EveryRowOfTheDesignListTakesTheUnits()
         Designs(2, 3)
@@ -94,7 +94,7 @@ Public Class SettingsJobTests
         Assert.Equal(VesselT(0, 8) / 0.0254, t(2), 0)
     End Sub
 
-    ''' <summary>Job 85: a new design turns the way the default rotation says.</summary>
+    ''' <summary>A new design turns the way the default rotation says.</summary>
     <Fact>
     Public Sub NewDesignTakesTheDefaultRotation()
         ProgramFixture.Reset()
@@ -105,7 +105,7 @@ Public Class SettingsJobTests
         Assert.Equal({"Clockwise", "Counter CW"}, {AllData(405, 6), AllData(405, 7)})
     End Sub
 
-    ''' <summary>Job 84: each drawing option redraws the sketch (solids lines on a design with solids; the floor in place of the rulers), and turning it back gives the first drawing again.</summary>
+    ''' <summary>Each drawing option redraws the sketch (solids lines on a design with solids; the floor in place of the rulers), and turning it back gives the first drawing again.</summary>
     <Theory>
     <InlineData("TsDrawFloor")>
     <InlineData("TsDrawRulers")>
@@ -127,7 +127,7 @@ Public Class SettingsJobTests
         Assert.Equal(before, again)
     End Sub
 
-    ''' <summary>Jobs 84 and 98: Exit keeps With Colors off for the next start (in a child process, as Exit ends it), and on again.</summary>
+    ''' <summary>Exit keeps With Colors off for the next start (in a child process, as Exit ends it), and on again.</summary>
     <Fact>
     Public Sub ExitKeepsDrawingWithColors()
         Dim marker As String = Path.Combine(ProgramFixture.Home, "batch", "config", "FenviNo", "~dontdrawcolors")
@@ -145,7 +145,7 @@ Public Class SettingsJobTests
         End Using
     End Function
 
-    ''' <summary>Job 84: Include Drawing in Saved Reports decides whether a saved report gets its picture.</summary>
+    ''' <summary>Include Drawing in Saved Reports decides whether a saved report gets its picture.</summary>
     <Fact>
     Public Sub IncludeDrawingDecidesThePictureBesideTheReport()
         ProgramFixture.Reset()
@@ -160,7 +160,7 @@ Public Class SettingsJobTests
         AppMain.TsIncludeDrawing.Checked = was
     End Sub
 
-    ''' <summary>Job 87: the menu bar in proper case and back in upper case.</summary>
+    ''' <summary>The menu bar in proper case and back in upper case.</summary>
     <Fact>
     Public Sub MenuBarCase()
         Ui.Click(AppMain.TsMenuProperCase)
@@ -170,7 +170,7 @@ Public Class SettingsJobTests
         Assert.Equal("FILESETTINGS", AppMain.FileToolStripMenuItem.Text & AppMain.SETTINGSToolStripMenuItem.Text)
     End Sub
 
-    ''' <summary>Job 89: the report text size sets the report viewer's zoom.</summary>
+    ''' <summary>The report text size sets the report viewer's zoom.</summary>
     <Theory>
     <InlineData("TsReportText180", 1.8)>
     <InlineData("TsReportText150", 1.5)>
@@ -185,7 +185,7 @@ Public Class SettingsJobTests
         Ui.Click(AppMain.TsReportText100)
     End Sub
 
-    ''' <summary>Job 89: the window zoom rescales the window and checks its item.</summary>
+    ''' <summary>The window zoom rescales the window and checks its item.</summary>
     <Theory>
     <InlineData("TsZoom125", 1.25)>
     <InlineData("TsZoom080", 0.8)>
@@ -200,7 +200,7 @@ Public Class SettingsJobTests
         Assert.InRange(widthNow, width * scale / start - 3, width * scale / start + 3)
     End Sub
 
-    ''' <summary>Job 89: Refresh and Standard Layout put the window's parts back in place.</summary>
+    ''' <summary>Refresh and Standard Layout put the window's parts back in place.</summary>
     <Theory, InlineData("RefreshToolStripMenuItem"), InlineData("TGrefresh"), InlineData("StandardLayoutToolStripMenuItem")>
     Public Sub RefreshAndStandardLayoutRestoreTheLayout(item As String)
         AppMain.LVdesignlist.Height = 5
@@ -208,7 +208,7 @@ Public Class SettingsJobTests
         Assert.Equal(LvDesignListHeightFromPanelHt(DispScale), AppMain.LVdesignlist.Height)
     End Sub
 
-    ''' <summary>Job 90: the About box names the edition and version.</summary>
+    ''' <summary>The About box names the edition and version.</summary>
     <Fact>
     Public Sub AboutShowsTheEdition()
         Dim shown As String = ""
@@ -217,7 +217,7 @@ Public Class SettingsJobTests
         Assert.Equal("FenviNo™ Student 2026C", shown)
     End Sub
 
-    ''' <summary>Job 94: Help › License Agreement shows the agreement; Accept ends it and the window takes input again.</summary>
+    ''' <summary>Help › License Agreement shows the agreement; Accept ends it and the window takes input again.</summary>
     <Fact>
     Public Sub LicenseAgreementIsShown()
         Dim shown As String = ""
@@ -231,7 +231,7 @@ Public Class SettingsJobTests
         Assert.True(OpensAgainAndFreesTheWindow(AppMain.TgLicensing))
     End Sub
 
-    ''' <summary>Job 98: closing the window asks first; "No, go back" keeps the program, and the window takes input again.</summary>
+    ''' <summary>Closing the window asks first; "No, go back" keeps the program, and the window takes input again.</summary>
     <Fact>
     Public Sub ExitBoxGoBackKeepsTheProgram()
         OnDialog(Sub(d) CType(d, PanelExit).NoGoBackButton.PerformClick())
@@ -240,7 +240,7 @@ Public Class SettingsJobTests
         Assert.True(OpensAgainAndFreesTheWindow(AppMain.ExitToolStripMenuItem1))
     End Sub
 
-    ''' <summary>Job 91: each Help guide item is offered and hands the shell a guide that ships beside the program (a PDF naming that guide).</summary>
+    ''' <summary>Each Help guide item is offered and hands the shell a guide that ships beside the program (a PDF naming that guide).</summary>
     <Theory>
     <InlineData("FenviNoOverviewMenu", 0, "Overview")>
     <InlineData("FenviNoInstallationMenu", 1, "Installation Guide")>
@@ -254,7 +254,7 @@ Public Class SettingsJobTests
         Ui.Click(Ctl(item))
     End Sub
 
-    ''' <summary>Job 93: the website and video items hand their address to the browser (through the cmd.exe stand-in).</summary>
+    ''' <summary>The website and video items hand their address to the browser (through the cmd.exe stand-in).</summary>
     <Theory>
     <InlineData("TsWebsite", "https://www.vendor.example")>
     <InlineData("TsYouTube", "https://www.youtube.com/@vendorchannel")>

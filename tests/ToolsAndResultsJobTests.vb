@@ -1,6 +1,6 @@
 Imports System.Linq
 
-''' <summary>Groups H (Tools menu calculations) and I (results views), then the scale-up criteria.</summary>
+''' <summary>The Tools menu calculations and the results views, then the scale-up criteria.</summary>
 <Collection("Program")>
 Public Class ToolsAndResultsJobTests
     Public Sub New(f As ProgramFixture)
@@ -20,7 +20,7 @@ Public Class ToolsAndResultsJobTests
         Return StandardSpeedsRPM.Skip(1).Contains(DriveRPM(0, DsgnActive)) Or StandardSpeedsRPS.Skip(1).Contains(DriveRPS(0, DsgnActive))
     End Function
 
-    ''' <summary>Job 61: Reposition puts the impeller at its standard clearance, 20% of the vessel diameter.</summary>
+    ''' <summary>Reposition puts the impeller at its standard clearance, 20% of the vessel diameter.</summary>
     <Theory, InlineData("RelocateToolStripMenuItem"), InlineData("TsRelocateButton")>
     Public Sub RepositionRestoresTheClearance(name As String)
         ProgramFixture.Reset()
@@ -29,7 +29,7 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal(0.2 * VesselT(0, DsgnActive), ImpFirstClearance(0, DsgnActive), 6)
     End Sub
 
-    ''' <summary>Jobs 63-66: speed, standard speed, resize and load motor, from the Tools menu and the toolbar.</summary>
+    ''' <summary>Speed, standard speed, resize and load motor, from the Tools menu and the toolbar.</summary>
     <Theory>
     <InlineData("RPMToolStripMenuItem", True, False, False)>
     <InlineData("TgBtnSpeed", True, False, False)>
@@ -50,7 +50,7 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal(resizes, ImpD(0, DsgnActive) <> d)
     End Sub
 
-    ''' <summary>Job 65: Resize leaves the impellers as they are on a drive allowed no load.</summary>
+    ''' <summary>Resize leaves the impellers as they are on a drive allowed no load.</summary>
     <Fact>
     Public Sub ResizeWithNoMaximumLoadKeepsTheDiameter()
         ProgramFixture.Reset()
@@ -60,7 +60,7 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal(d, ImpD(0, DsgnActive))
     End Sub
 
-    ''' <summary>Job 67: Resize Motors picks the smallest standard motor within the maximum load, for this design or all.</summary>
+    ''' <summary>Resize Motors picks the smallest standard motor within the maximum load, for this design or all.</summary>
     <Fact>
     Public Sub ResizeMotorsPicksTheSmallestStandardMotor()
         Jobs.Designs(1, 1.2)
@@ -75,7 +75,7 @@ Public Class ToolsAndResultsJobTests
         Assert.InRange(DriveKW(0, 6), 0.1, DriveKW(0, 7))
     End Sub
 
-    ''' <summary>Job 68: drives top or bottom entering, for the active design or all designs.</summary>
+    ''' <summary>Drives top or bottom entering, for the active design or all designs.</summary>
     <Theory>
     <InlineData("TsDriveTop", "Top Entering", False)>
     <InlineData("TsDriveTopAllDesigns", "Top Entering", True)>
@@ -95,7 +95,7 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal(results, Enumerable.Range(0, AllDataMaxRows + 1).Select(Function(r) AllData(r, 6)))
     End Sub
 
-    ''' <summary>Job 62: Scale-Up, from the menu and the toolbar, inserts the scaled copy; tip speed kept by default.</summary>
+    ''' <summary>Scale-Up, from the menu and the toolbar, inserts the scaled copy; tip speed kept by default.</summary>
     <Theory, InlineData("ScaleUpToolStripMenuItem"), InlineData("TsBtnScaleUp")>
     Public Sub ScaleUpInsertsTheScaledDesign(name As String)
         ProgramFixture.Reset()
@@ -147,7 +147,7 @@ Public Class ToolsAndResultsJobTests
         Assert.InRange(Kept(criterion, 7), 0.98 * before, 1.02 * before)
     End Sub
 
-    ''' <summary>Jobs 73-78 and 80: the Performance and Help items open their view, which shows the active design's results.</summary>
+    ''' <summary>The Performance and Help items open their view, which shows the active design's results.</summary>
     <Theory>
     <InlineData("TsmResults", "TabResults", "LbMainDriveValue", "", "")>
     <InlineData("PowerDrawToolStripMenuItem", "TabPowerLoads", "LB123powerungassed", "", "")>
@@ -199,7 +199,7 @@ Public Class ToolsAndResultsJobTests
         Assert.Equal({"Invalid liquid density.", "Calculated results may not be valid.", "✘"}, {AllData(1310, DsgnActive), AllData(1311, DsgnActive), AllData(1086, DsgnActive)})
     End Sub
 
-    ''' <summary>Job 72: the drawing is redrawn for the design, from the menu and by a click on the sketch.</summary>
+    ''' <summary>The drawing is redrawn for the design, from the menu and by a click on the sketch.</summary>
     <Fact>
     Public Sub DrawingShowsTheActiveDesign()
         ProgramFixture.Reset()

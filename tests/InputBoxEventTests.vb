@@ -1,9 +1,9 @@
 ''' <summary>
-''' Issue 5, families F01 to F32 of gaps/events.md: main-window input boxes, check boxes and radio
-''' buttons, Undo/Redo, the impeller picture picker and the mechanical navigation buttons.
+''' Main-window input boxes, check boxes and radio buttons, Undo/Redo, the impeller picture picker
+''' and the mechanical navigation buttons.
 ''' </summary>
 <Collection("Program")>
-Public Class EventHandlerTests_F01_F32
+Public Class InputBoxEventTests
     Public Sub New(f As ProgramFixture)
         ' The values below are metric.
         If Not MetricUnits Then Ui.Click(AppMain.TsMetric)
