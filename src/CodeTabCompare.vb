@@ -1183,10 +1183,10 @@ Module CodeTabCompare
 
                 ' "X.HTML" gives "X_A.png" to "X_D.png" in the same folder. The report refers to
                 ' them by file name only, so they must stay next to it.
-                Dim KreamTeken As String = FileWriteName.Replace(".HTML", "_A.png")
-                Dim KWTeken As String = FileWriteName.Replace(".HTML", "_B.png")
-                Dim KSDTeken As String = FileWriteName.Replace(".HTML", "_C.png")
-                Dim KFTTeken As String = FileWriteName.Replace(".HTML", "_D.png")
+                Dim KreamTeken As String = Path.ChangeExtension(FileWriteName, Nothing) & "_A.png"
+                Dim KWTeken As String = Path.ChangeExtension(FileWriteName, Nothing) & "_B.png"
+                Dim KSDTeken As String = Path.ChangeExtension(FileWriteName, Nothing) & "_C.png"
+                Dim KFTTeken As String = Path.ChangeExtension(FileWriteName, Nothing) & "_D.png"
 
                 ' 41 non-breaking spaces per cell make a spacer row that holds the image columns
                 ' open.
