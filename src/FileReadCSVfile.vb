@@ -147,10 +147,8 @@ Module FileReadCSVfile
         ' This is always reset after loading, whatever the file says.
         AllData(1629, DI) = False 'Dispersion system available
         '
-        'Close reading file
-        sr.Close()
-        sr.Dispose()
         Finally
+            'Close reading file
             sr.Dispose()
         End Try
     End Sub
@@ -249,23 +247,20 @@ Module FileReadCSVfile
     Public Sub FindCommaPositions(Tekst As String)
         '_________________________________________________________________________________________________________
         Dim Posities As New List(Of Integer)
+        Dim EveryComma As New List(Of Integer)
         Dim InQuotes As Boolean = False
 
         'Find comma positions, skipping commas inside a field that starts with a quote
         For Position As Integer = 0 To Tekst.Length - 1
             If Tekst(Position) = """"c Then
                 If InQuotes OrElse Position = 0 OrElse Tekst(Position - 1) = ","c Then InQuotes = Not InQuotes
-            ElseIf Tekst(Position) = ","c AndAlso Not InQuotes Then
-                Posities.Add(Position)
+            ElseIf Tekst(Position) = ","c Then
+                EveryComma.Add(Position)
+                If Not InQuotes Then Posities.Add(Position)
             End If
         Next
         ' A stray quote can hide the commas a layout needs; then every comma counts, as before.
-        If Posities.Count < NrCommas Then
-            Posities.Clear()
-            For Position As Integer = 0 To Tekst.Length - 1
-                If Tekst(Position) = ","c Then Posities.Add(Position)
-            Next
-        End If
+        If Posities.Count < NrCommas Then Posities = EveryComma
         'Store comma positions
         Select Case NrCommas
             Case Is = 5

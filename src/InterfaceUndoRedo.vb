@@ -125,10 +125,9 @@ Module InterfaceUndoRedo
         If UndoIsaDelete = False And UndoFromFile = True Then
             ' The current file must be saved as the redo file before FileRead replaces it.
             RedoWriteFile() ' Make the current file redofile
-            If RedoWriteFailed Then
-                FileSystem.Reset() ' Reset files
-                Exit Sub ' Current design is kept, undo and redo stay disabled
-            End If
+            ' RedoWriteFile has reset the files. The current design is kept, and undo and redo
+            ' stay disabled.
+            If RedoWriteFailed Then Exit Sub
             If IO.File.Exists(PathUndoFile) Then
                 ' Read the original file. current mode (ChangeData) is kept.
                 FileRead(PathUndoFile, 0)
