@@ -131,7 +131,7 @@ Partial Public Class AppMainWF
                 If MetricUnits Then
                     AppMain.TB091bladewidth1.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive)))
                 Else
-                    AppMain.TB091bladewidth1.Text = DecSepUI(PFN(0.0254 * widthRatio * ImpD(IX, DsgnActive)))
+                    AppMain.TB091bladewidth1.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive) / 0.0254))
                 End If
             Else
                 ' FillImpellerBladeWidth takes the 1-based field number, not the swapped IX.
@@ -225,7 +225,7 @@ Partial Public Class AppMainWF
                 If MetricUnits Then
                     AppMain.TB093bladewidth3.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive)))
                 Else
-                    AppMain.TB093bladewidth3.Text = DecSepUI(PFN(0.0254 * widthRatio * ImpD(IX, DsgnActive)))
+                    AppMain.TB093bladewidth3.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive) / 0.0254))
                 End If
             Else
                 CodeTabImpellers.FillImpellerBladeWidth(3, True)
@@ -270,7 +270,7 @@ Partial Public Class AppMainWF
                 If MetricUnits Then
                     AppMain.TB094bladewidth4.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive)))
                 Else
-                    AppMain.TB094bladewidth4.Text = DecSepUI(PFN(0.0254 * widthRatio * ImpD(IX, DsgnActive)))
+                    AppMain.TB094bladewidth4.Text = DecSepUI(PFN(widthRatio * ImpD(IX, DsgnActive) / 0.0254))
                 End If
             Else
                 CodeTabImpellers.FillImpellerBladeWidth(4, True)

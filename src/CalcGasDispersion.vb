@@ -408,7 +408,7 @@ Module CalcGasDispersion
 
         Dim WeightedImpellerHeight As Double
         Dim U_g As Double = GasFlowVsgFts(DI) 'Superficial Gas Velocity, ft/s
-        Dim V_T As Double = VolumeOperating(DI) / 3.785411784 ' Volume in US gallons
+        Dim V_T As Double = VolumeOperating(DI) / 3.785411784 ' Volume in thousands of US gallons
         Dim P_v As Double = PowerTotal(DI) * 1.34102 'power in horsepower
 
         If U_g * V_T * P_v <= 0 Then Return 0.0

@@ -152,10 +152,10 @@ Module CalcShaftForces
                     ' Percent of the allowable stress, to one decimal. The cell is left blank when
                     ' no limit is set.
                     AllData(1508 + 4 + j, DI) = Format(100 * ConvertDbl(AllData(1454 + j, DI)) / WettedPartsMaxShearStress(DI), "0.0")
-                    AllData(1508 + 16 + j, DI) = Format(100 * ConvertDbl(AllData(1508 + 12 + j, DI)) / WettedPartsMaxShearStress(DI), "0.0")
+                    AllData(1508 + 20 + j, DI) = Format(100 * ConvertDbl(AllData(1508 + 12 + j, DI)) / WettedPartsMaxShearStress(DI), "0.0")
                 Else
                     AllData(1508 + 4 + j, DI) = ""
-                    AllData(1508 + 16 + j, DI) = ""
+                    AllData(1508 + 20 + j, DI) = ""
                 End If
 
                 ' Normal stress 16·(M + √(M² + T²))·D / (π(D⁴ − d⁴)).
@@ -169,10 +169,10 @@ Module CalcShaftForces
                     AllData(1508 + 4 + 4 + j, DI) = Format(100 * ConvertDbl(AllData(1458 + j, DI)) / WettedPartsMaxTensileStress(DI), "0.0")
                     ' Reads the scaled tensile stress that was just stored under 1508 + 16 + j.
                     ' This line must stay after the one that writes it.
-                    AllData(1508 + 16 + 4 + j, DI) = Format(100 * ConvertDbl(AllData(1508 + 12 + 4 + j, DI)) / WettedPartsMaxTensileStress(DI), "0.0")
+                    AllData(1508 + 20 + 4 + j, DI) = Format(100 * ConvertDbl(AllData(1508 + 12 + 4 + j, DI)) / WettedPartsMaxTensileStress(DI), "0.0")
                 Else
                     AllData(1508 + 4 + 4 + j, DI) = ""
-                    AllData(1508 + 16 + 4 + j, DI) = ""
+                    AllData(1508 + 20 + 4 + j, DI) = ""
                 End If
 
             Else
@@ -183,8 +183,8 @@ Module CalcShaftForces
                 AllData(1508 + 4 + 4 + j, DI) = ""
                 AllData(1508 + 12 + j, DI) = ""
                 AllData(1508 + 12 + 4 + j, DI) = ""
-                AllData(1508 + 16 + j, DI) = ""
-                AllData(1508 + 16 + 4 + j, DI) = ""
+                AllData(1508 + 20 + j, DI) = ""
+                AllData(1508 + 20 + 4 + j, DI) = ""
             End If
         Next j
         ' Bending and combined moments are scaled by torque at 100 % load over the running torque.

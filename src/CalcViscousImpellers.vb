@@ -421,7 +421,7 @@ Module CalcViscousImpellers
             ' gets GeometryFactor 1.
             Case Else
                 'For all else
-                ImpPoViscous = ImpPoTurb(i, DI) * F_Re_Po(NrLayer, ImpRey(i, DI), ImpBWR(i, DI)) * F_Baffle_Po(i, DI)
+                ImpPoViscous = ImpPoTurb(i, DI) * F_Re_Po(NrLayer, nRe, ImpBWR(i, DI)) * F_Baffle_Po(i, DI)
                 GeometryFactor = 1.0
         End Select
     End Function
@@ -614,7 +614,7 @@ Module CalcViscousImpellers
                 T1 = AppMain.CB054imptype4.Text
                 Ntxt = AppMain.TB124impnr4
                 Ftxt = AppMain.TB134firstc4
-                Ltxt = AppMain.TB143lastc3
+                Ltxt = AppMain.TB144lastc4
             Case Else
                 Exit Sub
         End Select
@@ -841,7 +841,7 @@ Module CalcViscousImpellers
                 T1 = AppMain.CB054imptype4.Text
                 Ntxt = AppMain.TB124impnr4
                 Ftxt = AppMain.TB134firstc4
-                Ltxt = AppMain.TB143lastc3
+                Ltxt = AppMain.TB144lastc4
             Case Else
                 Exit Sub
         End Select

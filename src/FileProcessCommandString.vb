@@ -775,6 +775,7 @@ Module FileProcessCommandString
         BackupTsAdditionalNjsmethods = AppMain.TsAdditionalNjsmethods.Checked
         BackupTsMphase = AppMain.TsMphase.Checked
         BackupTsMixingIntensity = AppMain.TsMixingIntensity.Checked
+        BackupTsMetricUnits = MetricUnits
     End Sub
 
     Public Sub RestoreGUIsettingsFromBackup()
@@ -803,7 +804,7 @@ Module FileProcessCommandString
         DrawWithColors = BackupTSDrawColors
         DrawSolidsLines = BackupTSDrawSolids
 
-        ' BackupTsMetricUnits is written only by BackupGUIunitsSettings.
+        ' BackupTsMetricUnits is written by BackupGUIsettings and BackupGUIunitsSettings.
         MetricUnits = BackupTsMetricUnits
         AppMain.MetricToolStripMenuItem.Checked = MetricUnits
         AppMain.USAToolStripMenuItem.Checked = Not MetricUnits

@@ -133,4 +133,16 @@ Public Class BatchJobTests
         Assert.Equal(3, ConvertDbl(AllData(1068, d)))
         Assert.Equal(StandardMotorKW.Skip(1).First(Function(k) k >= 100 * DrivePowerUsage(0, d) / DriveMaxLoad(0, d)), DriveKW(0, d))
     End Sub
+
+    ''' <summary>A batch run that does not end the program gives the user back the units chosen before it.</summary>
+    <Fact>
+    Public Sub BatchSettingsComeBackWithTheUsersUnits()
+        ProgramFixture.Reset()
+        If Not MetricUnits Then Ui.Click(AppMain.TsMetric)
+        BackupGUIsettings()
+        SetGUIsettingsToDefaultForCSVfileProcessing()
+        RestoreGUIsettingsFromBackup()
+        Assert.True(MetricUnits)
+        Assert.True(AppMain.TsMetric.Checked)
+    End Sub
 End Class

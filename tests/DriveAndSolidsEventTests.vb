@@ -78,6 +78,19 @@ Public Class DriveAndSolidsEventTests
         Assert.Equal("0.05", AllData(1467, DsgnActive))
     End Sub
 
+    ''' <summary>
+    ''' Each scaled stress and its percent of the allowed stress have a row of their own: shear and
+    ''' tensile stresses in 1520-1527, their percents in 1528-1535.
+    ''' </summary>
+    <Fact>
+    Public Sub ScaledShaftStressesKeepTheirPercents()
+        CalculateAll(DsgnActive)
+        Dim shear As Double = ConvertDbl(AllData(1520, DsgnActive)), tensile As Double = ConvertDbl(AllData(1524, DsgnActive))
+        Assert.True(shear > 0 And tensile > shear)
+        Assert.Equal(Format(100 * shear / 40000000.0, "0.0"), AllData(1528, DsgnActive))
+        Assert.Equal(Format(100 * tensile / 66200000.0, "0.0"), AllData(1532, DsgnActive))
+    End Sub
+
     ''' <summary>Clicking a check box or a size-method button stores its state.</summary>
     <Theory>
     <InlineData("CkD30", 1570, "True")>                      ' default off

@@ -33,6 +33,13 @@ Public Class ImpellerCatalogueTests
         AssertCalculated("horizontal vessel, dish of depth 0")
     End Sub
 
+    ''' <summary>Outside the viscous families, Po follows the Reynolds number it is given (the turbulent Po at high Re).</summary>
+    <Fact>
+    Public Sub PowerNumberFollowsTheGivenReynoldsNumber()
+        ProgramFixture.Reset()
+        Assert.True(ImpPoViscous(0, DsgnActive, 10.0) > ImpPoViscous(0, DsgnActive, 1000000.0))
+    End Sub
+
     <Fact>
     Public Sub EveryTypeThePickerOffersCalculates()
         ProgramFixture.Reset()

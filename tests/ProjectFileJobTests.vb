@@ -115,6 +115,7 @@ Public Class ProjectFileJobTests
         Answer(f)
         Ui.Click(AppMain.OpenProjectToolStripMenuItem)
         Assert.Equal(2.54, VesselT(0, 6), 6)
+        Assert.Equal(2.54, ConvertDbl(AppMain.TB011vesseldiameter.Text), 6) ' the diameter box shows the diameter read
         Assert.Equal(20, ConvertDbl(AllData(65, 6)), 6)
         Assert.Equal(6, DsgnLast)
         Assert.Equal({"", ""}, {ActiveFileName, AllData(0, 6)}) ' Save asks for a name, now and after the session is restored
