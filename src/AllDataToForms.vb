@@ -263,7 +263,6 @@ Module AllDataToForms
         AppMain.TB011vesseldiameter.Text = AllData(51, DJ2)
         AppMain.TB011vesseldiameter2.Text = AllData(52, DJ2)
         AppMain.TB012vesselwidth.Text = AllData(53, DJ2)
-        AppMain.TB011vesseldiameter.Text = AllData(51, DJ2)
 
         AppMain.CB001bottomstyle.SelectedItem = AllData(55, DJ2)
         AppMain.TB013bottomdepth.Text = AllData(56, DJ2)

@@ -775,7 +775,7 @@ Module FileProcessCommandString
         BackupTsAdditionalNjsmethods = AppMain.TsAdditionalNjsmethods.Checked
         BackupTsMphase = AppMain.TsMphase.Checked
         BackupTsMixingIntensity = AppMain.TsMixingIntensity.Checked
-        BackupTsMetricUnits = MetricUnits
+        BackupGUIunitsSettings()
     End Sub
 
     Public Sub RestoreGUIsettingsFromBackup()
@@ -804,7 +804,7 @@ Module FileProcessCommandString
         DrawWithColors = BackupTSDrawColors
         DrawSolidsLines = BackupTSDrawSolids
 
-        ' BackupTsMetricUnits is written by BackupGUIsettings and BackupGUIunitsSettings.
+        ' BackupTsMetricUnits is written by BackupGUIunitsSettings, which BackupGUIsettings calls.
         MetricUnits = BackupTsMetricUnits
         AppMain.MetricToolStripMenuItem.Checked = MetricUnits
         AppMain.USAToolStripMenuItem.Checked = Not MetricUnits

@@ -87,8 +87,8 @@ Public Class DriveAndSolidsEventTests
         CalculateAll(DsgnActive)
         Dim shear As Double = ConvertDbl(AllData(1520, DsgnActive)), tensile As Double = ConvertDbl(AllData(1524, DsgnActive))
         Assert.True(shear > 0 And tensile > shear)
-        Assert.Equal(Format(100 * shear / 40000000.0, "0.0"), AllData(1528, DsgnActive))
-        Assert.Equal(Format(100 * tensile / 66200000.0, "0.0"), AllData(1532, DsgnActive))
+        Assert.Equal(Format(100 * shear / WettedPartsMaxShearStress(DsgnActive), "0.0"), AllData(1528, DsgnActive))
+        Assert.Equal(Format(100 * tensile / WettedPartsMaxTensileStress(DsgnActive), "0.0"), AllData(1532, DsgnActive))
     End Sub
 
     ''' <summary>Clicking a check box or a size-method button stores its state.</summary>
